@@ -1,0 +1,317 @@
+Imports Word = Microsoft.Office.Interop.Word
+Partial Public Class AnalytischeGeometrie
+    Inherits System.Windows.Forms.UserControl
+
+    '*** Rubberband ****
+    'Position des Startpunktes, von der die Bewegung beginnt
+    'Aktuelle Größe des Zeichenbereichs
+    'Flag für Bewegung des Rubberbandes
+    'Stift vom Typ Rubberband
+    'Rechteck für das Rubberband
+    'Wird zum Löschen des Rubberbandes beim Draw-Ereignis benötigt
+
+    'Wenn der Text nicht transparent gezeichnet wird, gibt die Variable in was für einen 
+    '(imaginären) Rahmen die Textkoordinaten eingepasst werden
+    ' Wenn der Text transparent ist also nicht übermalt werden soll,
+    'wird 1 übergeben
+
+    Private Sub TextAusgabeVorschau(ByVal g As Graphics, ByVal Text As String, _
+    ByVal X As Single, ByVal Y As Single, ByVal Ausr As Single, ByVal transparent As Boolean)
+
+        ' Draws Text in black at (X, Y). Ausr picks the anchor: 1 is top-left, 2 is top-centre, 6
+        ' is right edge at mid-height and 9 is bottom-right. Any other value leaves xp and yp at
+        ' 0, so the text lands at the top-left corner of g.
+        Dim xz, yz, xp, yp, FaktorHoehe As Single
+        Dim xd, yd As Int32
+        Dim Schriftart As String = cmdFont.Font.Name
+        Dim schriftsize As Single = lblBreite.Font.Height * 0.65
+        Dim bold, italic As Boolean
+        bold = lblBreite.Font.Bold
+        italic = lblBreite.Font.Italic
+        FaktorHoehe = 1
+        Dim zeichensatz As Font
+        zeichensatz = New Font(Schriftart, schriftsize)
+        ' The box size is read from lblBreite after it receives the text, so this assignment has
+        ' to come before reading Size.
+        lblBreite.Text = Text
+        Dim breiteHoehe As Drawing.Size = lblBreite.Size
+        ' Only 90% of the label width is used. Example: a width of 100 gives xz 90, and with Ausr
+        ' 2 the text starts 45 left of X. Boxbreite and BoxHoehe keep this last measured box.
+        xz = breiteHoehe.Width * 0.9
+        Boxbreite = xz
+        yz = lblBreite.Font.Height
+        BoxHoehe = yz
+        Select Case Ausr
+            Case 1
+                xp = X
+                yp = Y
+            Case 2
+                xp = X - xz / 2
+                yp = Y
+            Case 6
+                yp = Y - yz / 2
+                xp = X - xz
+            Case 9
+                yp = Y - yz
+                xp = X - xz
+        End Select
+        g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+        g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+
+        ' Bold text is drawn here and the method returns, so the regular DrawString below does not
+        ' draw it a second time.
+        If bold = True Then
+            g.DrawString(Text, New Font(Schriftart, schriftsize, FontStyle.Bold), New SolidBrush(Color.Black), CInt(xp), CInt(yp))
+            Exit Sub
+        End If
+
+        g.DrawString(Text, New Font(Schriftart, schriftsize), New SolidBrush(Color.Black), CInt(xp), CInt(yp))
+
+    End Sub
+    ''' <summary>
+    ''' Refresh clears any rectangle left from an earlier drag before the new start point is taken.
+    ''' </summary>
+    Private Sub PictureBox5_MouseDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseDown
+        RBPen.DashStyle = Drawing2D.DashStyle.Dash
+        PictureBox5.Refresh()
+        'Start des Rubberbandes
+        Xstart = e.X
+        Ystart = e.Y
+        'Anfang des Rubberbandes
+        bRB = True
+    End Sub
+    Private Sub PictureBox5_MouseMove_1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove
+        'Rubberband aufziehen
+        'Wenn Benutzer die linke Maustaste gedrückt hält
+        If bRB = True Then
+            'Erst mal den vorhandenen Inhalt löschen
+            PictureBox5.Refresh()
+            'Neue Werte berechnen
+            'Bewegung nur innerhalb des Zeichenbereichs
+            Select Case e.X
+                ' Each case keeps the rectangle inside 0..PBWidth and makes Width non-negative,
+                ' whichever side of the start the mouse is on. Example: Xstart 50 and e.X 20 give
+                ' X 20 and Width 30.
+                Case Is < 0
+                    RBRectangle.X = 0
+                    RBRectangle.Width = Xstart
+                Case 0 To Xstart
+                    RBRectangle.X = e.X
+                    RBRectangle.Width = Xstart - e.X
+                Case Xstart To PBWidth
+                    RBRectangle.X = Xstart
+                    RBRectangle.Width = e.X - Xstart
+                Case Is > PBWidth
+                    RBRectangle.X = Xstart
+                    RBRectangle.Width = PBWidth - Xstart
+            End Select
+            ' Same clamping for the vertical direction, limited to 0..PBHeight.
+            Select Case e.Y
+                Case Is < 0
+                    RBRectangle.Y = 0
+                    RBRectangle.Height = Ystart
+                Case 0 To Ystart
+                    RBRectangle.Y = e.Y
+                    RBRectangle.Height = Ystart - e.Y
+                Case Ystart To PBHeight
+                    RBRectangle.Y = Ystart
+                    RBRectangle.Height = e.Y - Ystart
+                Case Is > PBHeight
+                    RBRectangle.Y = Ystart
+                    RBRectangle.Height = PBHeight - Ystart
+            End Select
+            'Dann neu zeichnen
+            PictureBox5.CreateGraphics.DrawRectangle(RBPen, RBRectangle)
+        End If
+    End Sub
+    ''' <summary>
+    ''' The limits hold the last valid pixel index, one less than the size. They stay 0 until the
+    ''' first Resize.
+    ''' </summary>
+    Private Sub PictureBox5_Resize_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox5.Resize
+        PBWidth = PictureBox5.Width - 1
+        PBHeight = PictureBox5.Height - 1
+    End Sub
+    ''' <summary>
+    ''' Only a drag that started in this box is handled. The release point becomes the second corner
+    ''' of the zoom.
+    ''' </summary>
+    Private Sub PictureBox5_MouseUp_1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseUp
+        If bRB = True Then  'Ende des Rubberbandes
+            bRB = False
+            xz2 = (e.X)
+            yz2 = (e.Y)
+
+            Zoomwerteberechnen()
+            zeichnenVorschau()
+        End If
+    End Sub
+    Private Sub SwapR(ByRef x As Double, ByRef y As Double)
+        Dim dhilf As Double
+        dhilf = x : x = y : y = dhilf
+    End Sub
+    ''' <summary>
+    ''' Steps away from zero in half units until strictly past x. Examples with Einheit 1: 1.3 gives
+    ''' 1.5, 1.0 gives 1.5, and -1.3 gives -1.5. Values within 0.001 of zero come back unchanged.
+    ''' Einheit must be positive, otherwise the loop never ends.
+    ''' </summary>
+    Private Function WerteRunden(ByVal x As Double, ByVal Einheit As Double) As Double
+        ' suchen, welches Vielfache der Einheit ist immer größer und zugleich
+        ' der nächste größere Wert in Bezug auf den Parameter x
+        ' da die Einheit schon nur halb so groß ist, wie die Werte der Zahlenbeschriftung reicht
+        Dim k As Double
+        If Math.Abs(x) > 0.001 Then
+            k = 0
+            If x > 0 Then
+                Do While k <= x
+                    k = k + Einheit / 2
+                Loop
+            Else
+                Do While k >= x
+                    k = k - Einheit / 2
+                Loop
+            End If
+            WerteRunden = k
+        Else
+            WerteRunden = x
+        End If
+    End Function
+    Private Sub Zoomwerteberechnen()
+        Dim x1, x2, y1, y2, fMIN, fMAX As Double
+        Dim PosX, PosY As Double
+        Dim Ausr As Boolean
+        Dim maxX, maxY As Double
+        Dim einheitW, einheitH As Double
+        ' Drags of 20 pixels or less in either direction are ignored, so a plain click does not
+        ' zoom.
+        If Math.Abs(Xstart - xz2) > 20 And Math.Abs(Ystart - yz2) > 20 Then
+            fMIN = Interpreter.fWert(normstr(txtxMin.Text), 0, 0, 0)
+            fMAX = Interpreter.fWert(normstr(txtyMax.Text), 0, 0, 0)
+            einheitW = Interpreter.fWert(normstr(txtx1Einheit.Text), 0, 0, 0)
+            einheitH = Interpreter.fWert(normstr(txtx2Einheit.Text), 0, 0, 0)
+            maxX = cm_to_pt(fMIN / einheitW - 0.5)
+            maxY = cm_to_pt(fMAX / einheitH + 0.5)
+            ' Example for the pixel-to-value mapping: Xstart 85.5, einheitW 1 and fMIN -5 give
+            ' (85.5 - 28.5) / 28.5 - 5 = -3. Y grows downward in pixels, so the vertical formula
+            ' subtracts from fMAX.
+            PosX = (Xstart - 28.5) / 28.5 * einheitW + fMIN
+            x1 = (xz2 - 28.5) / 28.5 * einheitW + fMIN
+            x2 = (yz2 - 28.5) / 28.5 * einheitW + fMIN
+            PosY = (28.5 - Ystart) / 28.5 * einheitH + fMAX
+            y1 = (28.5 - (yz2)) / 28.5 * einheitH + fMAX
+
+            PosX = WerteRunden(PosX, einheitW)
+            x1 = WerteRunden(x1, einheitW)
+
+            PosY = WerteRunden(PosY, einheitH)
+            y1 = WerteRunden(y1, einheitH)
+
+            ' After rounding, the corners are ordered so the minimum fields always get the smaller
+            ' value, whatever direction the drag went.
+            If x1 < PosX Then
+                SwapR(PosX, x1)
+            End If
+
+            If y1 < PosY Then
+                SwapR(PosY, y1)
+
+            End If
+            txtxMin.Text = Format(PosX, "0.00")
+            txtxMax.Text = Format(x1, "0.00")
+            txtyMin.Text = Format(PosY, "0.00")
+            txtyMax.Text = Format(y1, "0.00")
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' Restores the default view: unit 1 on all three axes and both ranges from -5 to 7. Then it
+    ''' redraws.
+    ''' </summary>
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
+        txtx1Einheit.Text = "1,0"
+        txtx2Einheit.Text = "1,0"
+        txtx3Einheit.Text = "1,0"
+        txtxMin.Text = "-5,0"
+        txtxMax.Text = "7,0"
+        txtyMin.Text = "-5,0"
+        txtyMax.Text = "7,0"
+        zeichnenVorschau()
+    End Sub
+
+    ''' <summary>
+    ''' Widens each range by a quarter of its span on both sides, then rounds outward to half units.
+    ''' Example: -5..7 with unit 1 gives dx 3, then -8..10, then -8.5..10.5.
+    ''' </summary>
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
+
+        chkautoscale.Checked = True
+        Dim fx1 As Double = Interpreter.fWert(normstr(txtxMin.Text), 0, 0, 0)
+        Dim fx2 As Double = Interpreter.fWert(normstr(txtxMax.Text), 0, 0, 0)
+        Dim fy1 As Double = Interpreter.fWert(normstr(txtyMin.Text), 0, 0, 0)
+        Dim fy2 As Double = Interpreter.fWert(normstr(txtyMax.Text), 0, 0, 0)
+        Dim dx As Double = (fx2 - fx1) / 4
+        Dim dy As Double = (fy2 - fy1) / 4
+        fx1 = fx1 - dx
+        fx2 = fx2 + dx
+        fy1 = fy1 - dy
+        fy2 = fy2 + dy
+        Dim einheit1 As Double = Interpreter.fWert(normstr(txtx1Einheit.Text), 0, 0, 0)
+        Dim einheit2 As Double = Interpreter.fWert(normstr(txtx2Einheit.Text), 0, 0, 0)
+        fx1 = WerteRunden(fx1, einheit1)
+        fx2 = WerteRunden(fx2, einheit1)
+        fy1 = WerteRunden(fy1, einheit2)
+        fy2 = WerteRunden(fy2, einheit2)
+        txtxMin.Text = Format(fx1, "0.00")
+        txtxMax.Text = Format(fx2, "0.00")
+        txtyMin.Text = Format(fy1, "0.00")
+        txtyMax.Text = Format(fy2, "0.00")
+
+        zeichnenVorschau()
+    End Sub
+
+    Private Sub Button24_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
+        zeichnenVorschau()
+    End Sub
+
+    Private Sub chknx1Achse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chknx1Achse.Click,
+    Chknx2Achse.Click, Chknx3Achse.Click
+        zeichnenVorschau()
+    End Sub
+
+    ''' <summary>
+    ''' Shared by all unit and range boxes. Empty text counts as 0. On an interpreter error the
+    ''' message is shown and focus returns to the box so the text can be corrected, and nothing is
+    ''' redrawn.
+    ''' </summary>
+    Private Sub txtxMin_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtx2Einheit.Leave, txtx1Einheit.Leave, txtx3Einheit.Leave, txtxMin.Leave, txtxMax.Leave, txtyMax.Leave, txtyMin.Leave
+        sender.Text = normstr(sender.Text)
+        Dim xp As Double
+        If sender.Text <> "" Then
+            xp = Interpreter.fWert(sender.Text, xp, 1, 0)
+        Else
+            xp = 0
+        End If
+        If Interpreter.FehlerFlag Then
+            MsgBox(Interpreter.Fehler)
+            sender.Focus()
+            sender.SelectAll()
+        Else
+            sender.text = Format(xp, "0.00")
+            aktualisieren()
+            Call zeichnenVorschau()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' The option boxes change the drawing settings, so aktualisieren runs before the preview is
+    ''' redrawn.
+    ''' </summary>
+    Private Sub chkAchsen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAchsen.Click,
+ Chksx1.Click, Chkx1.Click, Chkxall.Click, Chksxall.Click, Heftdarstellung.Click
+        aktualisieren()
+        Call zeichnenVorschau()
+
+    End Sub
+
+End Class

@@ -1,0 +1,61 @@
+Partial Class AnalytischeGeometrie
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+
+    Friend WithEvents optPfeil1 As System.Windows.Forms.RadioButton
+    Friend WithEvents optPfeil2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optPfeil4 As System.Windows.Forms.RadioButton
+    Friend WithEvents optPfeil3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents cmdAchsenfarbe As System.Windows.Forms.Button
+    Friend WithEvents Achsenlinienbreite As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkAchsen As System.Windows.Forms.CheckBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtxMin As System.Windows.Forms.TextBox
+    Friend WithEvents txtxMax As System.Windows.Forms.TextBox
+    Friend WithEvents txtyMin As System.Windows.Forms.TextBox
+    Friend WithEvents txtyMax As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents ListPunktBreite As System.Windows.Forms.ListBox
+    Friend WithEvents ListPunktArt As System.Windows.Forms.ListBox
+    Friend WithEvents ListTransparenz As System.Windows.Forms.ListBox
+    Friend WithEvents Groupbox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents btnPunktauf As System.Windows.Forms.Button
+    Friend WithEvents btnPunktab As System.Windows.Forms.Button
+    Friend WithEvents PunktName As System.Windows.Forms.TextBox
+    Friend WithEvents Punktliste As System.Windows.Forms.ListBox
+    Friend WithEvents x3str As System.Windows.Forms.TextBox
+    Friend WithEvents x2str As System.Windows.Forms.TextBox
+    Friend WithEvents x1str As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents cmdDel As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Public WithEvents lblBreite As System.Windows.Forms.Label
+    Friend WithEvents ListPunktfarbe As System.Windows.Forms.ListBox
+    Friend WithEvents ListLinienArt As System.Windows.Forms.ListBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents btnAb As System.Windows.Forms.Button
+    Friend WithEvents BtnAuf As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents txtKoeffD As System.Windows.Forms.TextBox
+    Friend WithEvents Polygonliste As System.Windows.Forms.ListBox
+    Friend WithEvents txtKoeffC As System.Windows.Forms.TextBox
+    Friend WithEvents txtPolygonStr As System.Windows.Forms.TextBox
+    Friend WithEvents txtKoeffB As System.Windows.Forms.TextBox
+    Friend WithEvents txtKoeffA As System.Windows.Forms.TextBox
+End Class
