@@ -68,6 +68,50 @@ Partial Public Class AnalytischeGeometrie
         g.DrawString(Text, New Font(Schriftart, schriftsize), New SolidBrush(Color.Black), CInt(xp), CInt(yp))
 
     End Sub
+
+    ''' <summary>
+    ''' Writes Text into the document as a borderless text box without fill, measured as
+    ''' TextAusgabeVorschau measures (Boxbreite, BoxHoehe) and placed by the same corner choice
+    ''' Ausr. Faktor scales the box and the font: 0.6 sets an index smaller.
+    ''' </summary>
+    Private Sub TextAusgabe(ByVal Text As String, ByVal X As Single, ByVal Y As Single, ByVal Ausr As Single, ByVal Faktor As Single)
+
+        Dim xp, yp As Single
+
+        lblBreite.Text = Text
+        Boxbreite = lblBreite.Size.Width * 0.9 * Faktor
+        BoxHoehe = lblBreite.Font.Height * Faktor
+        Select Case Ausr
+            Case 1
+                xp = X
+                yp = Y
+            Case 2
+                xp = X - Boxbreite / 2
+                yp = Y
+            Case 6
+                yp = Y - BoxHoehe / 2
+                xp = X - Boxbreite
+            Case 9
+                yp = Y - BoxHoehe
+                xp = X - Boxbreite
+        End Select
+
+        Dim tb As Word.Shape = WdApp.ActiveDocument.Shapes.AddTextbox(Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal, xp, yp, Boxbreite, BoxHoehe)
+        tb.Line.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
+        tb.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
+        tb.TextFrame.MarginLeft = 0
+        tb.TextFrame.MarginRight = 0
+        tb.TextFrame.MarginTop = 0
+        tb.TextFrame.MarginBottom = 0
+        With tb.TextFrame.TextRange
+            .Text = Text
+            .Font.Name = cmdFont.Font.Name
+            .Font.Size = lblBreite.Font.Height * 0.75 * Faktor
+            .Font.Bold = lblBreite.Font.Bold
+            .Font.Italic = lblBreite.Font.Italic
+        End With
+
+    End Sub
     ''' <summary>
     ''' Refresh clears any rectangle left from an earlier drag before the new start point is taken.
     ''' </summary>

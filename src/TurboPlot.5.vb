@@ -69,18 +69,18 @@ Partial Public Class TurboPlot
         Call Registry_Schreiben()
         Interpreter.dx = dx
 
-        xmin = fWert(normstr(txtxMin.Text), 0, 0, 0)
-        xmax = fWert(normstr(txtxMax.Text), 0, 0, 0)
-        ymin = fWert(normstr(txtyMin.Text), 0, 0, 0)
-        ymax = fWert(normstr(txtyMax.Text), 0, 0, 0)
+        xmin = Interpreter.fWert(normstr(txtxMin.Text), 0, 0, 0)
+        xmax = Interpreter.fWert(normstr(txtxMax.Text), 0, 0, 0)
+        ymin = Interpreter.fWert(normstr(txtyMin.Text), 0, 0, 0)
+        ymax = Interpreter.fWert(normstr(txtyMax.Text), 0, 0, 0)
 
-        Px1 = fWert(normstr(txtp1.Text), 0, 0, 0)
-        Px2 = fWert(normstr(txtp2.Text), 0, 0, 0)
-        dP = fWert(normstr(txtdp.Text), 0, 0, 0)
+        Px1 = Interpreter.fWert(normstr(txtp1.Text), 0, 0, 0)
+        Px2 = Interpreter.fWert(normstr(txtp2.Text), 0, 0, 0)
+        dP = Interpreter.fWert(normstr(txtdp.Text), 0, 0, 0)
         ' Fix truncates toward zero, so 2.7 gives 2 and -2.7 gives -2.
-        n1 = Fix(fWert(normstr(txtn1.Text), 0, 0, 0))
-        n2 = Fix(fWert(normstr(txtn2.Text), 0, 0, 0))
-        dn = Fix(fWert(normstr(txtdn.Text), 0, 0, 0))
+        n1 = Fix(Interpreter.fWert(normstr(txtn1.Text), 0, 0, 0))
+        n2 = Fix(Interpreter.fWert(normstr(txtn2.Text), 0, 0, 0))
+        dn = Fix(Interpreter.fWert(normstr(txtdn.Text), 0, 0, 0))
 
         ' Swapped so that n1 ≤ n2.
         If n1 > n2 Then
@@ -93,8 +93,8 @@ Partial Public Class TurboPlot
         If dn = 0 Then dn = 1
 
 
-        nvon = Fix(fWert(normstr(txtnvon.Text), 0, 0, 0))
-        nbis = Fix(fWert(normstr(txtnbis.Text), 0, 0, 0))
+        nvon = Fix(Interpreter.fWert(normstr(txtnvon.Text), 0, 0, 0))
+        nbis = Fix(Interpreter.fWert(normstr(txtnbis.Text), 0, 0, 0))
         ' A negative nvon becomes 1 and an nbis below 1 becomes 1, but zero stays allowed for
         ' nvon. The two are then put in order.
         If nvon < 0 Then nvon = 1
@@ -105,8 +105,8 @@ Partial Public Class TurboPlot
             nvon = Flast
         End If
 
-        wk1 = Fix(fWert(normstr(txtk1.Text), 0, 0, 0))
-        wk2 = Fix(fWert(normstr(txtk2.Text), 0, 0, 0))
+        wk1 = Fix(Interpreter.fWert(normstr(txtk1.Text), 0, 0, 0))
+        wk2 = Fix(Interpreter.fWert(normstr(txtk2.Text), 0, 0, 0))
         ' A negative wk1 becomes 0 and a negative wk2 becomes 1. Afterwards wk1 ≤ wk2, which the
         ' fill-colour tests in the bar loops rely on.
         If wk1 < 0 Then wk1 = 0
@@ -117,8 +117,8 @@ Partial Public Class TurboPlot
             wk1 = Flast
         End If
 
-        wk3 = Fix(fWert(normstr(txtk3.Text), 0, 0, 0))
-        wk4 = Fix(fWert(normstr(txtk4.Text), 0, 0, 0))
+        wk3 = Fix(Interpreter.fWert(normstr(txtk3.Text), 0, 0, 0))
+        wk4 = Fix(Interpreter.fWert(normstr(txtk4.Text), 0, 0, 0))
         If wk3 < 0 Then wk3 = 0
         If wk4 < 0 Then wk4 = 1
         If wk3 > wk4 Then
@@ -127,8 +127,8 @@ Partial Public Class TurboPlot
             wk3 = Flast
         End If
 
-        TreffP = fWert(normstr(txtptreffer.Text), 0, 0, 0)
-        AnzN = Fix(fWert(normstr(txtnStichprobe.Text), 0, 0, 0))
+        TreffP = Interpreter.fWert(normstr(txtptreffer.Text), 0, 0, 0)
+        AnzN = Fix(Interpreter.fWert(normstr(txtnStichprobe.Text), 0, 0, 0))
 
         ' The button back colours are turned into RGB integers once, before the bar loops use
         ' them.
@@ -147,15 +147,15 @@ Partial Public Class TurboPlot
             txtxEinheit.Text = Format(x00, "0.000")
             txtyEinheit.Text = Format(y00, "0.000")
         Else
-            x00 = fWert(normstr(txtxEinheit.Text), 0, 0, 0)
-            y00 = fWert(normstr(txtyEinheit.Text), 0, 0, 0)
+            x00 = Interpreter.fWert(normstr(txtxEinheit.Text), 0, 0, 0)
+            y00 = Interpreter.fWert(normstr(txtyEinheit.Text), 0, 0, 0)
         End If
 
 
-        KonstA = fWert(normstr(txtKonstA.Text), 0, 0, 0)
-        KonstB = fWert(normstr(txtKonstB.Text), 0, 0, 0)
-        KonstC = fWert(normstr(txtKonstC.Text), 0, 0, 0)
-        KonstD = fWert(normstr(txtKonstD.Text), 0, 0, 0)
+        Interpreter.KonstA = Interpreter.fWert(normstr(txtKonstA.Text), 0, 0, 0)
+        Interpreter.KonstB = Interpreter.fWert(normstr(txtKonstB.Text), 0, 0, 0)
+        Interpreter.KonstC = Interpreter.fWert(normstr(txtKonstC.Text), 0, 0, 0)
+        Interpreter.KonstD = Interpreter.fWert(normstr(txtKonstD.Text), 0, 0, 0)
 
         ' Curve samples are dx / 10 cm of paper apart, which is dx / 10 * x00 in x units. Example:
         ' dx = 1 and x00 = 2 give 0.2 x units per step.
@@ -407,15 +407,15 @@ nxTB:
             ' Slots 1 to 5 are curves y = f(x). Slots 6 and 7 are vertical lines x = value,
             ' handled in the Else branch.
             For i = 1 To 7
-                tflag = False
+                Interpreter.tflag = False
 
                 ProgressBar1.Value = 80 + i * 2
-                nflag = False
+                Interpreter.nflag = False
                 ' Evaluated before the empty check. tflag, reset above, is read right after it to
                 ' choose between a single value and the parameter list from Parameterkontrolle.
-                Fkt = fWert(Fx(i), Fkt, 1, 1)
+                Fkt = Interpreter.fWert(Fx(i), Fkt, 1, 1)
                 If (Trim(Fx(i)) = "") Or Fcheck(i) = False Then GoTo NextFunktion
-                If tflag = False Then
+                If Interpreter.tflag = False Then
                     AnzahlParameterWerte = 1
                 Else
                     Parameterkontrolle()
@@ -436,8 +436,8 @@ nxTB:
 
                         For Fkt = xmin - 0.5 * x00 To xmax + 0.5 * x00 Step dx / 10 * x00     ' Einstellung x-Achse und Infostring
                             r = False
-                            Fehler = ""
-                            IntervallFlag = False
+                            Interpreter.Fehler = ""
+                            Interpreter.IntervallFlag = False
                             yy = fvonx(Fx(i), Fkt, Parameterwert) / y00
                             ' Values are clamped to yminZahl..ymaxZahl before any slope or
                             ' crossing is computed.
@@ -447,7 +447,7 @@ nxTB:
                             ' An evaluation error, or a zero flagged by IntervallFlag, ends the
                             ' current run. The curve then stays undrawable until the next valid
                             ' sample.
-                            If Fehler <> "" Or (yy = 0 And IntervallFlag) Then
+                            If Interpreter.Fehler <> "" Or (yy = 0 And Interpreter.IntervallFlag) Then
                                 yy = 0          'Außerhalb des Definitionsbereichs
                                 qdrawvor = False
                                 GoTo verzweigen
@@ -561,7 +561,7 @@ verzweigen:
                         End If
 
                     Else
-                        Fkt = fWert(Fx(i), Fkt, Parameterwert, 1)
+                        Fkt = Interpreter.fWert(Fx(i), Fkt, Parameterwert, 1)
                         ' Only drawn when the value lies strictly inside xmin..xmax. The line runs
                         ' from the lower clip bound up to ymax, without the upper margin.
                         If Fkt > xmin And Fkt < xmax Then                ' Einstellung x-Achse senkrechte Kurve
@@ -594,15 +594,15 @@ NextFunktion:
 
             For xWert = Px1 To Px2 Step dP
                 r = False
-                Fehler = ""
-                IntervallFlag = False
+                Interpreter.Fehler = ""
+                Interpreter.IntervallFlag = False
                 Fkt = fvonx(Fx(8), Fkt, xWert)
                 yy = fvonx(Fx(9), Fkt, xWert) / y00
 
 
                 If yy > ymaxZahl Then yy = ymaxZahl
                 If yy < yminZahl Then yy = yminZahl
-                If Fehler <> "" Or (yy = 0 And IntervallFlag) Then
+                If Interpreter.Fehler <> "" Or (yy = 0 And Interpreter.IntervallFlag) Then
                     yy = 0          'Außerhalb des Definitionsbereichs
                     qdrawvor = False
                     GoTo verzweigenXY
@@ -701,7 +701,7 @@ verzweigenXY:
             ' Sequence a(n): n itself is the x value, and fWert gets n as its last argument.
             For i = nvon To nbis
                 Fkt = i
-                yy = fWert(txtan.Text, 0, 0, i)
+                yy = Interpreter.fWert(txtan.Text, 0, 0, i)
 
                 ' x must lie within xmin..xmax, while y may exceed the range by one unit y00.
                 If (Fkt >= xmin And Fkt <= xmax And yy >= ymin - y00 And yy <= ymax + y00) Then
@@ -797,8 +797,8 @@ verzweigenXY:
         '-----------------------------------------------------------------------------------------------------
         'Liste der Punkte auszeichnen  #####################################################################################################################################################
         For i = 0 To xWertetabelle.Items.Count - 1
-            Fkt = fWert(normstr(xWertetabelle.Items(i)), 0, 0, 0)
-            yy = fWert(normstr(yWertetabelle.Items(i)), 0, 0, 0)
+            Fkt = Interpreter.fWert(normstr(xWertetabelle.Items(i)), 0, 0, 0)
+            yy = Interpreter.fWert(normstr(yWertetabelle.Items(i)), 0, 0, 0)
 
             ' Unlike sequence points, listed points also allow one unit of overshoot on x.
             If (Fkt >= xmin - x00 And Fkt <= xmax + x00 And yy >= ymin - y00 And yy <= ymax + y00) Then
@@ -942,7 +942,7 @@ verzweigenXY:
             If Fkt1 < xmin Then Fkt1 = Int(xmin)
             If Fkt2 > xmax Then Fkt2 = Int(xmax)
             For Fkt = Fkt1 To Fkt2
-                yWert = DBinomial(Fkt, AnzN, TreffP)
+                yWert = Interpreter.DBinomial(Fkt, AnzN, TreffP)
                 xx = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
                 yy = P0y1 - cm_to_pt(yWert / y00) + mm_to_pt(5)
 
@@ -980,7 +980,7 @@ verzweigenXY:
             If Fkt1 < xmin Then Fkt1 = Int(xmin)
             If Fkt2 > xmax Then Fkt2 = Int(xmax)
             For Fkt = Fkt1 To Fkt2
-                yWert = CBinomial(Fkt, AnzN, TreffP)       '1.reduziert
+                yWert = Interpreter.CBinomial(Fkt, AnzN, TreffP)       '1.reduziert
                 xx = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
                 yy = P0y1 - cm_to_pt(yWert / y00) + mm_to_pt(5)
 
@@ -1013,7 +1013,7 @@ verzweigenXY:
             If Fkt1 < xmin Then Fkt1 = Int(xmin)
             If Fkt2 > xmax Then Fkt2 = Int(xmax)
             For Fkt = Fkt1 To Fkt2
-                yWert = DBinomial(Fkt, AnzN2, TreffP2)
+                yWert = Interpreter.DBinomial(Fkt, AnzN2, TreffP2)
 
                 xx = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
                 yy = P0y1 - cm_to_pt(yWert / y00) + mm_to_pt(5)
@@ -1048,7 +1048,7 @@ verzweigenXY:
             If Fkt1 < xmin Then Fkt1 = Int(xmin)
             If Fkt2 > xmax Then Fkt2 = Int(xmax)
             For Fkt = Fkt1 To Fkt2
-                yWert = CBinomial(Fkt, AnzN2, TreffP2)       '1.reduziert
+                yWert = Interpreter.CBinomial(Fkt, AnzN2, TreffP2)       '1.reduziert
                 xx = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
                 yy = P0y1 - cm_to_pt(yWert / y00) + mm_to_pt(5)
 

@@ -132,6 +132,39 @@ Partial Class TurboPlot
     End Sub
 
     ''' <summary>
+    ''' The preview's twin of TextAusgabe: draws Text on the preview bitmap with the same font and
+    ''' the same corner choice Ausr; as the box of TextAusgabe, a white background where transparent
+    ''' is True.
+    ''' </summary>
+    Private Sub TextAusgabeVorschau(ByVal Text As String, ByVal X As Single, ByVal Y As Single, ByVal Ausr As Single, ByVal transparent As Boolean)
+
+        Dim LfX, LfY, L, H As Single
+
+        lblBreite.Text = Text
+        L = lblBreite.Size.Width * 0.9
+        H = lblBreite.Font.Height
+
+        Select Case Ausr
+            Case 1
+                LfX = X
+                LfY = Y
+            Case 2
+                LfX = X - L / 2
+                LfY = Y
+            Case 6
+                LfY = Y - H / 2
+                LfX = X - L
+            Case 9
+                LfY = Y - H
+                LfX = X - L
+        End Select
+
+        If transparent Then g.FillRectangle(Brushes.White, LfX, LfY, L, H)
+        g.DrawString(Text, New Font(lblBreite.Font.Name, lblBreite.Font.Height * 0.65!, lblBreite.Font.Style), Brushes.Black, LfX, LfY)
+
+    End Sub
+
+    ''' <summary>
     ''' Aufgerufen bei Start nach dem die Komponents geladen worden sind 
     ''' hier wird die Standard Voreinstellung für Linienart und Farbe 
     ''' ausgefüllt

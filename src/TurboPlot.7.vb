@@ -11,31 +11,31 @@ Partial Public Class TurboPlot
 
     Private Sub aktualisieren()
         'Interpretierer initialisierung
-        tflag = False
+        Interpreter.tflag = False
         ' Each term is evaluated with tflag reset just before, so tflags(1..7) records only that
         ' term's result. Slots 1 to 5 are txtFkt1 to txtFkt5, 6 and 7 are txtSenkr1 and txtSenkr2.
         ' Linienattribute_setzen reads these slots, so the order must stay in step with the
         ' buttons cmdfkt1 to cmdfkt7.
-        x = fWert(txtFkt1.Text, x, 1, 0)
-        tflags(1) = tflag
-        tflag = False
-        x = fWert(txtFkt2.Text, x, 1, 0)
-        tflags(2) = tflag
-        tflag = False
-        x = fWert(txtFkt3.Text, x, 1, 0)
-        tflags(3) = tflag
-        tflag = False
-        x = fWert(txtFkt4.Text, x, 1, 0)
-        tflags(4) = tflag
-        tflag = False
-        x = fWert(txtFkt5.Text, x, 1, 0)
-        tflags(5) = tflag
-        tflag = False
-        x = fWert(txtSenkr1.Text, x, 1, 0)
-        tflags(6) = tflag
-        tflag = False
-        x = fWert(txtSenkr2.Text, x, 1, 0)
-        tflags(7) = tflag
+        x = Interpreter.fWert(txtFkt1.Text, x, 1, 0)
+        Interpreter.tflags(1) = Interpreter.tflag
+        Interpreter.tflag = False
+        x = Interpreter.fWert(txtFkt2.Text, x, 1, 0)
+        Interpreter.tflags(2) = Interpreter.tflag
+        Interpreter.tflag = False
+        x = Interpreter.fWert(txtFkt3.Text, x, 1, 0)
+        Interpreter.tflags(3) = Interpreter.tflag
+        Interpreter.tflag = False
+        x = Interpreter.fWert(txtFkt4.Text, x, 1, 0)
+        Interpreter.tflags(4) = Interpreter.tflag
+        Interpreter.tflag = False
+        x = Interpreter.fWert(txtFkt5.Text, x, 1, 0)
+        Interpreter.tflags(5) = Interpreter.tflag
+        Interpreter.tflag = False
+        x = Interpreter.fWert(txtSenkr1.Text, x, 1, 0)
+        Interpreter.tflags(6) = Interpreter.tflag
+        Interpreter.tflag = False
+        x = Interpreter.fWert(txtSenkr2.Text, x, 1, 0)
+        Interpreter.tflags(7) = Interpreter.tflag
 
 
         Dim xmin, xmax, ymin, ymax, xeinheit, yeinheit As Single
@@ -62,14 +62,14 @@ Partial Public Class TurboPlot
                 optPfeil4.Checked = True
         End Select
         'Funktionstermini sichern
-        fktTerm(1) = txtFkt1.Text
-        fktTerm(2) = txtFkt2.Text
-        fktTerm(3) = txtFkt3.Text
-        fktTerm(4) = txtFkt4.Text
-        fktTerm(5) = txtFkt5.Text
-        fktTerm(6) = txtpfkt1.Text
-        fktTerm(7) = txtpfkt2.Text
-        fktTerm(8) = txtan.Text
+        Interpreter.fktTerm(1) = txtFkt1.Text
+        Interpreter.fktTerm(2) = txtFkt2.Text
+        Interpreter.fktTerm(3) = txtFkt3.Text
+        Interpreter.fktTerm(4) = txtFkt4.Text
+        Interpreter.fktTerm(5) = txtFkt5.Text
+        Interpreter.fktTerm(6) = txtpfkt1.Text
+        Interpreter.fktTerm(7) = txtpfkt2.Text
+        Interpreter.fktTerm(8) = txtan.Text
 
         ' With autoscale on, the unit fields are recomputed from the range on every update, so
         ' they are made read-only to keep typed values from being overwritten.
@@ -77,10 +77,10 @@ Partial Public Class TurboPlot
             txtxEinheit.ReadOnly = True
             txtyEinheit.ReadOnly = True
             ' The range limits are evaluated as expressions, not plain numbers.
-            xmin = fWert(normstr(txtxMin.Text), 0, 0, 0)
-            xmax = fWert(normstr(txtxMax.Text), 0, 0, 0)
-            ymin = fWert(normstr(txtyMin.Text), 0, 0, 0)
-            ymax = fWert(normstr(txtyMax.Text), 0, 0, 0)
+            xmin = Interpreter.fWert(normstr(txtxMin.Text), 0, 0, 0)
+            xmax = Interpreter.fWert(normstr(txtxMax.Text), 0, 0, 0)
+            ymin = Interpreter.fWert(normstr(txtyMin.Text), 0, 0, 0)
+            ymax = Interpreter.fWert(normstr(txtyMax.Text), 0, 0, 0)
             xeinheit = skalieren(xmax, xmin)
             yeinheit = skalieren(ymax, ymin)
             ' For example, a unit of 0.5 is shown as "0.500", using the current culture's decimal
@@ -321,7 +321,7 @@ Partial Public Class TurboPlot
 
         ' Only slots 1 to 7 of tflags are filled by aktualisieren, which matches the numbers
         ' passed by cmdfkt1 to cmdfkt7.
-        If tflags(n) = True Then
+        If Interpreter.tflags(n) = True Then
             dialog.tFarbeFlag = True
         Else
             dialog.tFarbeFlag = False

@@ -52,10 +52,10 @@ Partial Public Class TurboPlot
 
         ' Achsen: Defaultwerte einsetzen
         Achsenlinienbreite.Value = 1.25
-        cmdAchsenfarbe.BackColor = Farbe(0.0!)
+        cmdAchsenfarbe.BackColor = FarbConverter.Farbe(0.0!)
         Gitterlinienbreite.Value = 1
         MarkierungstrichLaenge.Value = 2
-        cmdKaestchenfarbe.BackColor = Farbe(12632256)
+        cmdKaestchenfarbe.BackColor = FarbConverter.Farbe(12632256)
         KaestchenStil = 2
         Schriftart = "Arial"
         Schriftgroesse = 8.0!
@@ -155,12 +155,12 @@ Partial Public Class TurboPlot
 
         ChkHW.Checked = False
 
-        cmdfuellfarbe1.BackColor = Farbe(wfuellfarbe1)
-        cmdfuellfarbe2.BackColor = Farbe(wfuellfarbe2)
-        cmdfuellfarbe3.BackColor = Farbe(wfuellfarbe3)
-        cmdfuellfarbe4.BackColor = Farbe(wfuellfarbe4)
-        cmdfuellfarbe5.BackColor = Farbe(wfuellfarbe5)
-        cmdfuellfarbe6.BackColor = Farbe(wfuellfarbe6)
+        cmdfuellfarbe1.BackColor = FarbConverter.Farbe(wfuellfarbe1)
+        cmdfuellfarbe2.BackColor = FarbConverter.Farbe(wfuellfarbe2)
+        cmdfuellfarbe3.BackColor = FarbConverter.Farbe(wfuellfarbe3)
+        cmdfuellfarbe4.BackColor = FarbConverter.Farbe(wfuellfarbe4)
+        cmdfuellfarbe5.BackColor = FarbConverter.Farbe(wfuellfarbe5)
+        cmdfuellfarbe6.BackColor = FarbConverter.Farbe(wfuellfarbe6)
 
         ' Settings are applied first, then the preview is drawn from them.
         aktualisieren()
@@ -316,10 +316,10 @@ Partial Public Class TurboPlot
                 s = sReader.ReadLine()
                 ' Colours are stored as the integer from RGB(R, G, B), which is R + 256*G +
                 ' 65536*B; pure red (255, 0, 0) is saved as 255.
-                cmdAchsenfarbe.BackColor = Farbe(CSng(s))
+                cmdAchsenfarbe.BackColor = FarbConverter.Farbe(CSng(s))
                 Gitterlinienbreite.Value = CDec(sReader.ReadLine())
                 s = sReader.ReadLine()
-                cmdKaestchenfarbe.BackColor = Farbe(CSng(s))
+                cmdKaestchenfarbe.BackColor = FarbConverter.Farbe(CSng(s))
                 KaestchenStil = CByte(sReader.ReadLine())
                 txtxBeschriftung.Text = sReader.ReadLine()
                 txtyBeschriftung.Text = sReader.ReadLine()
@@ -519,9 +519,9 @@ Partial Public Class TurboPlot
         Do While (Len(sListe) > 1)
             pp = InStr(1, sListe, ";", CompareMethod.Binary)
             If pp > 0 Then
-                ParameterT = fWert(Mid(sListe, 1, pp - 1), ParameterT, 1.0, 0.0)
+                ParameterT = Interpreter.fWert(Mid(sListe, 1, pp - 1), ParameterT, 1.0, 0.0)
                 ' Entries that fWert flags as invalid are skipped and not counted.
-                If Not FehlerFlag Then
+                If Not Interpreter.FehlerFlag Then
                     ParameterListe(ii) = ParameterT
                     ii = ii + 1
                 End If
@@ -530,18 +530,18 @@ Partial Public Class TurboPlot
         Loop
         AnzahlParameterWerte = ii
         '2.) Bereichswerte auswerten
-        ParameterAnfang = fWert(normstr(txtt1.Text), 0.0, 0.0, 0.0)
-        ParameterEnde = fWert(normstr(txtt2.Text), 0.0, 0.0, 0.0)
+        ParameterAnfang = Interpreter.fWert(normstr(txtt1.Text), 0.0, 0.0, 0.0)
+        ParameterEnde = Interpreter.fWert(normstr(txtt2.Text), 0.0, 0.0, 0.0)
         ' Start and end are swapped so the range always runs upward, then parsed again from the
         ' swapped text.
         If ParameterAnfang > ParameterEnde Then
             dt = txtt1.Text
             txtt1.Text = txtt2.Text
             txtt2.Text = dt
-            ParameterAnfang = fWert(normstr(txtt1.Text), 0.0, 0.0, 0.0)
-            ParameterEnde = fWert(normstr(txtt2.Text), 0.0, 0.0, 0.0)
+            ParameterAnfang = Interpreter.fWert(normstr(txtt1.Text), 0.0, 0.0, 0.0)
+            ParameterEnde = Interpreter.fWert(normstr(txtt2.Text), 0.0, 0.0, 0.0)
         End If
-        dt = fWert(normstr(txtdt.Text), 0.0, 0.0, 0.0)
+        dt = Interpreter.fWert(normstr(txtdt.Text), 0.0, 0.0, 0.0)
         'Die Anzahl ParameterRange der Parameterwerte berechnen
         ParameterRange = 1 + Round((ParameterEnde - ParameterAnfang) / dt)
         For p1 = 1 To ParameterRange
@@ -566,8 +566,8 @@ Partial Public Class TurboPlot
         Do While (Len(sListe) > 1)
             pp = InStr(1, sListe, ";", CompareMethod.Binary)
             If pp > 0 Then
-                p = fWert(Mid(sListe, 1, pp - 1), p, 1.0, 0.0)
-                If Not FehlerFlag Then
+                p = Interpreter.fWert(Mid(sListe, 1, pp - 1), p, 1.0, 0.0)
+                If Not Interpreter.FehlerFlag Then
                     ParameterListe(pw) = p
                     pw = pw + 1
                 End If
@@ -594,8 +594,8 @@ Partial Public Class TurboPlot
         Dim dxv, dyv As Single
         Dim xmin, xmax, ymin, ymax As Single
 
-        TreffP = fWert(normstr(txtptreffer.Text), 0.0!, 0.0!, 0.0!)
-        AnzN = CInt(Fix(fWert(normstr(txtnStichprobe.Text), 0.0!, 0.0!, 0.0!)))
+        TreffP = Interpreter.fWert(normstr(txtptreffer.Text), 0.0!, 0.0!, 0.0!)
+        AnzN = CInt(Fix(Interpreter.fWert(normstr(txtnStichprobe.Text), 0.0!, 0.0!, 0.0!)))
 
         ' Standard deviation and mean of the binomial distribution. Defaults n = 20, p = 0,5 give
         ' mean 10 and sigma about 2,236.
@@ -627,10 +627,10 @@ Partial Public Class TurboPlot
 
         ' The bounds are read back from the formatted text, so the axis units are computed from
         ' the rounded values actually shown.
-        xmin = fWert(normstr(txtxMin.Text), 0.0!, 0.0!, 0.0!)
-        xmax = fWert(normstr(txtxMax.Text), 0.0!, 0.0!, 0.0!)
-        ymin = fWert(normstr(txtyMin.Text), 0.0!, 0.0!, 0.0!)
-        ymax = fWert(normstr(txtyMax.Text), 0.0!, 0.0!, 0.0!)
+        xmin = Interpreter.fWert(normstr(txtxMin.Text), 0.0!, 0.0!, 0.0!)
+        xmax = Interpreter.fWert(normstr(txtxMax.Text), 0.0!, 0.0!, 0.0!)
+        ymin = Interpreter.fWert(normstr(txtyMin.Text), 0.0!, 0.0!, 0.0!)
+        ymax = Interpreter.fWert(normstr(txtyMax.Text), 0.0!, 0.0!, 0.0!)
         dxv = skalieren(xmax, xmin)
         dyv = skalieren(ymax, ymin)
 

@@ -6,6 +6,8 @@ Partial Friend NotInheritable Class Globals
 
     Private Shared _ThisRibbonCollection As ThisRibbonCollection
 
+    Private Shared _ThisAddIn As ThisAddIn
+
     ''' <summary>
     ''' The private constructor means only the shared members are used and no instance is created.
     ''' </summary>
