@@ -300,7 +300,8 @@ Namespace Microsoft.Office.Interop.Word
             text.Append(New String(" "c, 2 * depth)).Append(Kind)
             text.Append(String.Format(inv, " at ({0:0.##}, {1:0.##}) size {2:0.##} x {3:0.##}", Left, Top, Width, Height))
             If Nodes.Count > 0 Then
-                text.Append(" nodes " & String.Join(" ", Nodes.Select(Function(p) String.Format(inv, "({0:0.##}, {1:0.##})", p.X, p.Y))))
+                Dim shown = If(Nodes.Count > 4, {Nodes.First(), Nodes.Last()}, Nodes.ToArray())
+                text.Append(String.Format(" {0} nodes ", Nodes.Count) & String.Join(If(Nodes.Count > 4, " ... ", " "), shown.Select(Function(p) String.Format(inv, "({0:0.##}, {1:0.##})", p.X, p.Y))))
             End If
             If Members.Count = 0 Then
                 text.Append(String.Format(inv, " line {0} {1:0.##}pt {2}", If(LineData.Visible = MsoTriState.msoFalse, "none", ColorText(LineData.Fore)), LineData.Weight, LineData.DashStyle))
