@@ -70,8 +70,8 @@ Partial Public Class AnalytischeGeometrie
             txtx2Einheit.Text = Format(y2invers, "0.000")
 
         Else 'x2Einheit und y2Einheit manuell einstellen
-            x2invers = Interpreter.fWert(normstr(txtx1Einheit.Text), 0, 0, 0)
-            y2invers = Interpreter.fWert(normstr(txtx2Einheit.Text), 0, 0, 0)
+            x2invers = Interpreter.fWert(normstr(txtx2Einheit.Text), 0, 0, 0)
+            y2invers = Interpreter.fWert(normstr(txtx3Einheit.Text), 0, 0, 0)
         End If
 
         'Damit die eingelesenen Werte bei der Funktion die gleiche Genauigkeit wie xMin, xMax, yMin und yMax aufweisen

@@ -348,6 +348,31 @@ Partial Public Class AnalytischeGeometrie
     End Sub
 
     ''' <summary>
+    ''' Shared by the coordinate, coefficient, vector and factor boxes, whose values are read later
+    ''' with CDbl or packed into the point strings: a term such as "1/3" is evaluated here and its
+    ''' value written back, or the interpreter's message is shown and focus returns to the box.
+    ''' </summary>
+    Private Sub txtKoeffA_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKoeffA.Leave, txtKoeffB.Leave, txtKoeffC.Leave, txtKoeffD.Leave,
+    txtp1.Leave, txtp2.Leave, txtp3.Leave, txtq1.Leave, txtq2.Leave, txtq3.Leave, txtr1.Leave, txtr2.Leave, txts1.Leave, txts2.Leave,
+    txtt1.Leave, txtt2.Leave, txtu1.Leave, txtu2.Leave, txtu3.Leave, txtv1.Leave, txtv2.Leave, txtv3.Leave,
+    txtw1.Leave, txtw2.Leave, txtw3.Leave, x1str.Leave, x2str.Leave, x3str.Leave
+        sender.Text = normstr(sender.Text)
+        Dim xp As Double
+        If sender.Text <> "" Then
+            xp = Interpreter.fWert(sender.Text, xp, 1, 0)
+        Else
+            xp = 0
+        End If
+        If Interpreter.FehlerFlag Then
+            MsgBox(Interpreter.Fehler)
+            sender.Focus()
+            sender.SelectAll()
+        Else
+            sender.text = Format(xp, "0.00")
+        End If
+    End Sub
+
+    ''' <summary>
     ''' The option boxes change the drawing settings, so aktualisieren runs before the preview is
     ''' redrawn.
     ''' </summary>

@@ -309,7 +309,7 @@ Partial Public Class AnalytischeGeometrie
         Schriftgroesse = cmdFont.Font.Size
         SaveSetting(Reg1, Reg2, "Schriftname", Schriftart)
         SaveSetting(Reg1, Reg2, "Schriftgröße", CStr(Schriftgroesse))
-        SaveSetting(Reg1, Reg2, "PfeilArt", CStr(Pfeilart))
+        SaveSetting(Reg1, Reg2, "Pfeilart", CStr(Pfeilart))
 
         SaveSetting(Reg1, Reg2, "xmin", txtxMin.Text)
         SaveSetting(Reg1, Reg2, "xmax", txtxMax.Text)
@@ -338,7 +338,7 @@ Partial Public Class AnalytischeGeometrie
     ''' The first checked button found sets the value and the later checks leave it alone. If none
     ''' is checked, Pfeilart keeps its old value.
     ''' </summary>
-    Private Sub optPfeil1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub optPfeil1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optPfeil1.Click, optPfeil2.Click, optPfeil3.Click, optPfeil4.Click
         If optPfeil1.Checked = True Then Pfeilart = 1
         If optPfeil2.Checked = True Then Pfeilart = 2
         If optPfeil3.Checked = True Then Pfeilart = 3
@@ -346,7 +346,7 @@ Partial Public Class AnalytischeGeometrie
         aktualisieren()
     End Sub
 
-    Private Sub KStil1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub KStil1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KStil1.Click, KStil2.Click, KStil3.Click, KStil4.Click
         If KStil1.Checked = True Then KaestchenStil = 1
         If KStil2.Checked = True Then KaestchenStil = 2
         If KStil3.Checked = True Then KaestchenStil = 3

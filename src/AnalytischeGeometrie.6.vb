@@ -85,19 +85,18 @@ Partial Public Class AnalytischeGeometrie
             x2str.Text = PointStr.Substring(10, 7)
             x3str.Text = PointStr.Substring(18, 7)
 
-            Punktliste.Items.Remove(Punktliste.SelectedItem)
+            Punktliste.Items.RemoveAt(Index)
 
-            ' Each attribute is read by index before its row is removed. Removing by SelectedItem
-            ' assumes Punktliste_Click has given the attribute lists the same selection.
+            ' Each attribute is read by index before its row is removed at the same index.
             PunktBreite = ListPunktBreite.Items.Item(Index)
-            ListPunktBreite.Items.Remove(ListPunktBreite.SelectedItem)
+            ListPunktBreite.Items.RemoveAt(Index)
             Punktgroesse = ListPunktGroesse.Items.Item(Index)
-            ListPunktGroesse.Items.Remove(ListPunktGroesse.SelectedItem)
+            ListPunktGroesse.Items.RemoveAt(Index)
             PunktFarbe = ListPunktfarbe.Items.Item(Index)
-            ListPunktfarbe.Items.Remove(ListPunktfarbe.SelectedItem)
+            ListPunktfarbe.Items.RemoveAt(Index)
             PunktArt = ListPunktArt.Items.Item(Index)
 
-            ListPunktArt.Items.Remove(ListPunktArt.SelectedItem)
+            ListPunktArt.Items.RemoveAt(Index)
 
             zeichnenVorschau()
         End If
@@ -225,7 +224,7 @@ Partial Public Class AnalytischeGeometrie
         zeichnenVorschau()
 
     End Sub
-    Private Sub chkautoscale_Click(sender As Object, e As EventArgs)
+    Private Sub chkautoscale_Click(sender As Object, e As EventArgs) Handles chkautoscale.Click
 
 
         aktualisieren()
@@ -344,22 +343,20 @@ Partial Public Class AnalytischeGeometrie
             txtPolygonStr.Text = CType(Polygonliste.SelectedItem, String)
             ' The index is captured before the removal, because SelectedIndex changes afterwards.
             Dim Index = Polygonliste.SelectedIndex
-            Polygonliste.Items.Remove(Polygonliste.SelectedItem)
+            Polygonliste.Items.RemoveAt(Index)
             Fuellfarbe = ListFuellFarbe.Items.Item(Index)
-            ' Removing by SelectedItem relies on Polygonliste_Click having selected the same row
-            ' in each attribute list.
-            ListFuellFarbe.Items.Remove(ListFuellFarbe.SelectedItem)
+            ListFuellFarbe.Items.RemoveAt(Index)
             Randfarbe = ListRandFarbe.Items.Item(Index)
-            ListRandFarbe.Items.Remove(ListRandFarbe.SelectedItem)
+            ListRandFarbe.Items.RemoveAt(Index)
             Linienbreite = ListLinienBreite.Items.Item(Index)
-            ListLinienBreite.Items.Remove(ListLinienBreite.SelectedItem)
+            ListLinienBreite.Items.RemoveAt(Index)
             Linienart = ListLinienArt.Items.Item(Index)
-            ListLinienArt.Items.Remove(ListLinienArt.SelectedItem)
+            ListLinienArt.Items.RemoveAt(Index)
             Transparenz = ListTransparenz.Items.Item(Index)
-            ListTransparenz.Items.Remove(ListTransparenz.SelectedItem)
+            ListTransparenz.Items.RemoveAt(Index)
 
             Vektorpfeilart = ListVektorPfeile.Items.Item(Index)
-            ListVektorPfeile.Items.Remove(ListVektorPfeile.SelectedItem)
+            ListVektorPfeile.Items.RemoveAt(Index)
 
         End If
 
@@ -525,8 +522,8 @@ Partial Public Class AnalytischeGeometrie
 
     End Sub
     ''' <summary>
-    ''' Keeps every attribute list's selection on the clicked row, which the delete, edit and move
-    ''' handlers depend on.
+    ''' Keeps every attribute list's selection on the clicked row, which the move handlers depend
+    ''' on.
     ''' </summary>
     Private Sub Polygonliste_Click(sender As Object, e As EventArgs) Handles Polygonliste.Click
         Dim Index As Integer = Polygonliste.SelectedIndex
@@ -588,8 +585,8 @@ Partial Public Class AnalytischeGeometrie
         End If
     End Sub
     ''' <summary>
-    ''' Keeps the point attribute lists selected on the clicked row, which cmddel_Click and the move
-    ''' buttons depend on.
+    ''' Keeps the point attribute lists selected on the clicked row, which the move buttons depend
+    ''' on.
     ''' </summary>
     Private Sub Punktliste_Click(sender As Object, e As EventArgs) Handles Punktliste.Click
         Dim Index = Punktliste.SelectedIndex

@@ -127,7 +127,8 @@ Partial Public Class AnalytischeGeometrie
             ' The folder is stored so the next open or save dialog starts there.
             Pfad = Path.GetDirectoryName(sFileName)
             SaveSetting(Reg1, Reg5, "Pfad", Pfad)
-            SaveSetting(Reg1, Reg5, "Dateiname", LetzterDateiname)
+            LetzterDateiname = Path.GetFileName(sFileName)
+            SaveSetting(Reg1, Reg5, Reg5, LetzterDateiname)
             datei = System.IO.File.CreateText(sFileName) 'Anweisung zum ffnen
             ' Every line below is read back by position in BtnLoad_Click, so any change to order
             ' or count here must be mirrored there line for line.
