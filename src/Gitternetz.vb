@@ -174,19 +174,19 @@ Public Class Gitternetz
         Dim lstyle As Microsoft.Office.Core.MsoLineDashStyle
         ' Overwritten below once the shape count is known.
         ShapesStart = 1
-        If chkxlin.Checked Then xdl = Val(txtxLaenge.Text)
-        If chkylin.Checked Then ydl = Val(txtyLaenge.Text)
+        If chkxlin.Checked Then xdl = Val(Replace(txtxLaenge.Text, ",", "."))
+        If chkylin.Checked Then ydl = Val(Replace(txtyLaenge.Text, ",", "."))
         ' In log mode the axis length is the decade length times the decade count, e.g. 8 cm × 2
         ' decades = 16 cm.
-        If chkxlog.Checked Then xdl = Val(txtxdlaenge.Text) * UpDowndx.Value
-        If chkylog.Checked Then ydl = Val(txtydlaenge.Text) * UpDowndy.Value
+        If chkxlog.Checked Then xdl = Val(Replace(txtxdlaenge.Text, ",", ".")) * UpDowndx.Value
+        If chkylog.Checked Then ydl = Val(Replace(txtydlaenge.Text, ",", ".")) * UpDowndy.Value
         Dim LogX As Single = Math.Log(10)
         ldx = cm(xdl)
         ldy = cm(ydl)
-        khx = cm(Val(txtxdlaenge.Text))
-        khy = cm(Val(txtydlaenge.Text))
-        dx = mm(Val(txtdxLaenge.Text))
-        dy = mm(Val(txtdyLaenge.Text))
+        khx = cm(Val(Replace(txtxdlaenge.Text, ",", ".")))
+        khy = cm(Val(Replace(txtydlaenge.Text, ",", ".")))
+        dx = mm(Val(Replace(txtdxLaenge.Text, ",", ".")))
+        dy = mm(Val(Replace(txtdyLaenge.Text, ",", ".")))
 
         Call Registry_Schreiben()
         lstyle = ConvertDrawStyle(Linienstil)

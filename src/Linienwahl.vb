@@ -34,6 +34,11 @@ Public Class Linienwahl
         ' A stored width outside 1 to 16 lies outside the spinner's range, and setting Value then
         ' throws.
         spnpt.value = Linieneinstellungen(Nr) / 4
+        If Linieneinstellungen(Nr + 7) = 0 Then Stil1.Checked = True
+        If Linieneinstellungen(Nr + 7) = 1 Then Stil2.Checked = True
+        If Linieneinstellungen(Nr + 7) = 2 Then Stil3.Checked = True
+        If Linieneinstellungen(Nr + 7) = 3 Then Stil4.Checked = True
+        If Linieneinstellungen(Nr + 7) = 4 Then Stil5.Checked = True
 
         zeichnen()
 
