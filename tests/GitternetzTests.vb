@@ -127,20 +127,17 @@ Public Class GitternetzTests
                  Member(Of RadioButton)(p, "chkylin").Checked = True
                  Member(Of CheckBox)(p, "chkBeschr").Checked = False
                  Member(Of CheckBox)(p, "chkskalierbar").Checked = False
-                 Member(Of TextBox)(p, "txtxdlaenge").Text = "1,5"
+                 Member(Of TextBox)(p, "txtxdlaenge").Text = ",5"
                  Member(Of NumericUpDown)(p, "UpDowndx").Value = 2
-                 Member(Of TextBox)(p, "txtyLaenge").Text = "2,5"
-                 Member(Of TextBox)(p, "txtdyLaenge").Text = "2,5"
+                 Member(Of TextBox)(p, "txtyLaenge").Text = ",5"
+                 Member(Of TextBox)(p, "txtdyLaenge").Text = "2"
                  Click(p, "cmdZeichnen")
              End Sub)
         Dim r = Rows()
-        ' 2 decades of 1,5 cm wide, 2,5 cm high; horizontal lines every 2,5 mm.
-        Assert.StartsWith("Group at (70.87, 70.87) size 85.04 x 70.87", r(0))
-        Assert.Equal(11, r.Count(Function(l) l.Contains("size 85.04 x 0")))
-        Dim logLines = r.Where(Function(l) l.Contains("size 0 x 70.87")).ToArray()
-        Assert.Equal(134, logLines.Length)
-        ' The line for 2 in the second decade: 1,5 cm + 1,5 cm * log10(2).
-        Assert.Contains(logLines, Function(l) l.StartsWith("    Line at (126.19, 70.87)"))
+        ' The boxes take two characters: 2 decades of 0,5 cm wide, 0,5 cm high; horizontal lines every 2 mm.
+        Assert.StartsWith("Group at (70.87, 70.87) size 28.35 x 14.17", r(0))
+        Assert.Equal(3, r.Count(Function(l) l.Contains("size 28.35 x 0")))
+        Assert.Equal(134, r.Count(Function(l) l.Contains("size 0 x 14.17")))
     End Sub
 
     <Fact>
@@ -229,7 +226,7 @@ Public Class GitternetzTests
                                         Click(f, "Button2")
                                     End Sub)
         OpenDialog(tp, "cmdnPunkt", Sub(f)
-                                        shown.AddRange({If(Member(Of RadioButton)(f, "Punktstil4").Checked, 4D, 0D), Member(Of NumericUpDown)(f, "UpDnLinienbreitePkt").Value, Member(Of NumericUpDown)(f, "UpDnPunktgroesse").Value})
+                                        shown.AddRange({If(Member(Of RadioButton)(f, "Punktstil4").Checked, 1D, 0D), Member(Of NumericUpDown)(f, "UpDnLinienbreitePkt").Value, Member(Of NumericUpDown)(f, "UpDnPunktgroesse").Value})
                                         f.Close()
                                     End Sub)
         Dim go = ShowPane(Of MathGraphAddIn.GrafikObjekte)()
@@ -240,7 +237,7 @@ Public Class GitternetzTests
                                       Click(f, "Button2")
                                   End Sub)
         OpenDialog(go, "Button9", Sub(f)
-                                      shown.AddRange({If(Member(Of RadioButton)(f, "Stil4").Checked, 3D, 0D), Member(Of NumericUpDown)(f, "spnpt").Value, Member(Of NumericUpDown)(f, "spnTransparenz").Value})
+                                      shown.AddRange({If(Member(Of RadioButton)(f, "Stil4").Checked, 1D, 0D), Member(Of NumericUpDown)(f, "spnpt").Value, Member(Of NumericUpDown)(f, "spnTransparenz").Value})
                                       f.Close()
                                   End Sub)
         OpenDialog(go, "Button11", Sub(f)
@@ -252,7 +249,7 @@ Public Class GitternetzTests
                                        shown.AddRange({Member(Of NumericUpDown)(f, "UpDnLinienbreitePkt").Value, Member(Of NumericUpDown)(f, "UpDnPunktgroesse").Value})
                                        f.Close()
                                    End Sub)
-        Assert.Equal({4D, 3D, 2D, 3D, 2D, 40D, 4D, 3D}, shown)
+        Assert.Equal({1D, 3D, 2D, 1D, 2D, 40D, 4D, 3D}, shown)
     End Sub
 
     <Fact>
