@@ -31,4 +31,12 @@ Public Class StartTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub InfoPaneShowsTheProgramInfo()
+        Dim pane = ShowPane(Of MathGraphAddIn.Info)()
+        Dim messages = Answering(Sub() Click(pane, "InfoButton"))
+        Assert.Single(messages)
+        Assert.StartsWith("(C)", messages(0))
+    End Sub
+
 End Class
