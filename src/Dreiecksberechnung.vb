@@ -54,7 +54,7 @@ Friend Class Dreiecksberechnung
                 f = "Die Winkelweite ist falsch. ( Die Summe zweier Winkelweiten ist bereits größer als 180°!)"
                 hilf = fehler
             End If
-
+            If hilf = fehler Then Return hilf
         End If
 
         ' Two given angles complete the third from the 180° sum. Example: beta 50 and gamma 60
@@ -174,7 +174,6 @@ Friend Class Dreiecksberechnung
             End If
         End If
 
-        hilf = nichts
         ' Three sides: the triangle inequality is checked, then each angle not yet marked comes
         ' from the law of cosines. Example: 3, 4 and 5 give gamma = acos(0) = 90.
         If (wissen = 3) Then    ' alle drei Seiten bekannt
@@ -192,6 +191,7 @@ Friend Class Dreiecksberechnung
                 f = "Die Dreiecksungleichung c + a > b ist nicht erfüllt!"
                 hilf = fehler
             End If
+            If hilf = fehler Then Return hilf
             ' (ab)*cos(gamma)=(a^2+b^2-c^2)/-2
             If (h(3) = 0) Then
                 alpha = acos((a * a - b * b - c * c) / (-2 * b * c))

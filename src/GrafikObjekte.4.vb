@@ -265,12 +265,12 @@ Partial Public Class GrafikObjekte
     ''' </summary>
     Private Sub TextAusgabe(Text As String, X As Single, Y As Single, Ausr As Single, transparent As Boolean)
 
-        lblBreite.Font = txtTextfeld.Font
+        lblBreite.Font = cmdFont.Font
         lblBreite.Text = Text
 
         Dim B As Single, H As Single, xx As Single, yy As Single
 
-        ' The label is measured with the text box font. Width and height are scaled by 0.9 and
+        ' The label is measured with the chosen font. Width and height are scaled by 0.9 and
         ' 0.825 to fit the box to the text.
         B = lblBreite.Size.Width * 0.9
         H = lblBreite.Font.Height * 0.825

@@ -36,8 +36,8 @@ Partial Public Class GrafikObjekte
         ' The style is stored as its numeric FontStyle value, so 0 means regular and 3 means Bold
         ' Or Italic.
         Schriftstil = CType(CInt(GetSetting(Reg1, Reg2, "Schriftstil", CStr(0))), FontStyle)
-        ' The button shows the chosen font in that font, and Registry_Schreiben takes the name and
-        ' size from this Font.
+        ' The button shows the chosen font in that font, and Registry_Schreiben takes the name,
+        ' size and style from this Font.
         cmdFont.Font = New Font(Schriftart, Schriftgroesse, Schriftstil)
         cmdFont.Text = cmdFont.Font.Name
         flag2d = False
@@ -65,10 +65,10 @@ Partial Public Class GrafikObjekte
         SaveSetting(Reg1, Reg4, "PORandfarbe2", CStr(Randfarbe2))
 
         SaveSetting(Reg1, Reg2, "Gruppierung", CStr(chkGruppierung.Checked))
-        ' Name and size are refreshed from the button first, while Schriftstil is written as it
-        ' currently stands.
+        ' Name, size and style are refreshed from the button first.
         Schriftart = cmdFont.Font.Name
         Schriftgroesse = cmdFont.Font.Size
+        Schriftstil = cmdFont.Font.Style
         SaveSetting(Reg1, Reg2, "Schriftname", Schriftart)
         SaveSetting(Reg1, Reg2, "Schriftgröße", CStr(Schriftgroesse))
         ' CStr on an enum yields its number, which matches the CInt read in Initialize.

@@ -105,7 +105,6 @@ Partial Public Class GrafikObjekte
             hkst = 10 * KommaPunkt(txthkst.Text)
             hhkst = 10 * KommaPunkt(txthhkst.Text)
         End If
-        ypos = hilfs - rkst   ' Zeichenposition: oben liegende Grundfläche
         ' Assigning the Single to an Integer rounds to whole millimetres, so the centre sits at
         ' xpos + hilfs, up to 0.5 mm from rkst. Example: rkst 30.4 gives hilfs 30.
         hilfs = rkst

@@ -46,7 +46,7 @@ Partial Public Class GrafikObjekte
         Dreieck.beta = KommaPunkt(txtdrbeta.Text)
         Dreieck.gamma = KommaPunkt(txtdrgamma.Text)
         Do
-            ' cont keeps the first result of this pass.
+            ' cont keeps the result of this pass.
             cont = Dreieck.berechne
             ' Only boxes whose flag is 1 after berechne are rewritten, rounded to one decimal,
             ' e.g. 4.267 shows as 4.3.
@@ -68,13 +68,12 @@ Partial Public Class GrafikObjekte
             If Dreieck.h(5) = 1 Then
                 txtdrgamma.Text = Format$(Dreieck.gamma, "0.0")
             End If
-            ' berechne is run again for each of these checks; -1 shows the text in Dreieck.f,
-            ' 0 ends the method.
-            If Dreieck.berechne = -1 Then
+            ' -1 shows the text in Dreieck.f, 0 ends the method.
+            If cont = -1 Then
                 MsgBox(Dreieck.f)
             End If
-            If Dreieck.berechne = 0 Then Exit Sub
-            ' Another pass follows only when the first call of this pass returned 1.
+            If cont = 0 Then Exit Sub
+            ' Another pass follows only when this pass returned 1.
             If cont <> 1 Then Exit Do
         Loop
     End Sub

@@ -427,7 +427,6 @@ Partial Public Class GrafikObjekte
 
   Private Sub txtdra_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtdrbeta.Leave, txtdrb.Leave, txtdrgamma.Leave, txtdrc.Leave, txtdralpha.Leave, txtdra.Leave
     Dreieckberechnen()
-    Dreieckberechnen()
   End Sub
 
   Private Sub btnDreieckberechnen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDreieckberechnen.Click
