@@ -130,6 +130,8 @@ Partial Public Class TurboPlot
 
         TreffP = Interpreter.fWert(normstr(txtptreffer.Text), 0, 0, 0)
         AnzN = CInt(Fix(Interpreter.fWert(normstr(txtnStichprobe.Text), 0, 0, 0)))
+        TreffP2 = Interpreter.fWert(normstr(txtptreffer2.Text), 0, 0, 0)
+        AnzN2 = CInt(Fix(Interpreter.fWert(normstr(txtnStichprobe2.Text), 0, 0, 0)))
 
         w1fuellfarbe1 = RGB(cmdfuellfarbe1.BackColor.R, cmdfuellfarbe1.BackColor.G, cmdfuellfarbe1.BackColor.B)
         w2fuellfarbe2 = RGB(cmdfuellfarbe2.BackColor.R, cmdfuellfarbe2.BackColor.G, cmdfuellfarbe2.BackColor.B)
@@ -910,8 +912,8 @@ Partial Public Class TurboPlot
 
         If ChkBnk2.Checked Then
 
-            ' AnzN2 and TreffP2 are not read from the form in this method. This distribution
-            ' uses colours 4–6 and the thresholds wk3 and wk4.
+            ' This distribution uses colours 4–6, the thresholds wk3 and wk4 and its own
+            ' transparency and border.
             sigma2 = CSng(Math.Sqrt(AnzN2 * TreffP2 * (1 - TreffP2)))
             Mittelwert2 = AnzN2 * TreffP2
 
@@ -931,10 +933,10 @@ Partial Public Class TurboPlot
                 If xwert > wk3 Then wfuellfarbe = w5fuellfarbe5
                 If xwert >= wk4 Then wfuellfarbe = w6fuellfarbe6
 
-                g.FillRectangle(New SolidBrush(Drawing.Color.FromArgb(CInt(255 - 255 * spnwTransparenz.Value / 100), FarbConverter.ColorRed(wfuellfarbe), FarbConverter.ColorGreen(wfuellfarbe), FarbConverter.ColorBlue(wfuellfarbe))), CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
-                myPen.Color = ColorTranslator.FromOle(wRandfarbe)
-                myPen.DashStyle = CType(ConvertDrawStyle(CByte(wLinienart)) - 1, Drawing2D.DashStyle)
-                myPen.Width = CSng(wLinienbreite)
+                g.FillRectangle(New SolidBrush(Drawing.Color.FromArgb(CInt(255 - 255 * spnwTransparenz2.Value / 100), FarbConverter.ColorRed(wfuellfarbe), FarbConverter.ColorGreen(wfuellfarbe), FarbConverter.ColorBlue(wfuellfarbe))), CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
+                myPen.Color = ColorTranslator.FromOle(wRandfarbe2)
+                myPen.DashStyle = CType(ConvertDrawStyle(CByte(wLinienart2)) - 1, Drawing2D.DashStyle)
+                myPen.Width = CSng(wLinienbreite2)
 
                 g.DrawRectangle(myPen, CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
             Next
@@ -964,10 +966,10 @@ Partial Public Class TurboPlot
                 If xwert > wk3 Then wfuellfarbe = w5fuellfarbe5
                 If xwert >= wk4 Then wfuellfarbe = w6fuellfarbe6
 
-                g.FillRectangle(New SolidBrush(Drawing.Color.FromArgb(CInt(255 - 255 * spnwTransparenz.Value / 100), FarbConverter.ColorRed(wfuellfarbe), FarbConverter.ColorGreen(wfuellfarbe), FarbConverter.ColorBlue(wfuellfarbe))), CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
-                myPen.Color = ColorTranslator.FromOle(wRandfarbe)
-                myPen.DashStyle = CType(ConvertDrawStyle(CByte(wLinienart)) - 1, Drawing2D.DashStyle)
-                myPen.Width = CSng(wLinienbreite)
+                g.FillRectangle(New SolidBrush(Drawing.Color.FromArgb(CInt(255 - 255 * spnwTransparenz2.Value / 100), FarbConverter.ColorRed(wfuellfarbe), FarbConverter.ColorGreen(wfuellfarbe), FarbConverter.ColorBlue(wfuellfarbe))), CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
+                myPen.Color = ColorTranslator.FromOle(wRandfarbe2)
+                myPen.DashStyle = CType(ConvertDrawStyle(CByte(wLinienart2)) - 1, Drawing2D.DashStyle)
+                myPen.Width = CSng(wLinienbreite2)
 
                 g.DrawRectangle(myPen, CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
 

@@ -129,6 +129,8 @@ Partial Public Class TurboPlot
 
         TreffP = Interpreter.fWert(normstr(txtptreffer.Text), 0, 0, 0)
         AnzN = Fix(Interpreter.fWert(normstr(txtnStichprobe.Text), 0, 0, 0))
+        TreffP2 = Interpreter.fWert(normstr(txtptreffer2.Text), 0, 0, 0)
+        AnzN2 = Fix(Interpreter.fWert(normstr(txtnStichprobe2.Text), 0, 0, 0))
 
         ' The button back colours are turned into RGB integers once, before the bar loops use
         ' them.
@@ -975,7 +977,7 @@ verzweigenXY:
             Mittelwert = AnzN * TreffP
             Fkt2 = Round(Mittelwert + 3.5 * sigma)
             Fkt1 = Round(Mittelwert - 3.5 * sigma)
-            If Fkt2 > AnzN2 Then Fkt2 = AnzN
+            If Fkt2 > AnzN Then Fkt2 = AnzN
             If Fkt1 < 0 Then Fkt1 = 0
             If Fkt1 < xmin Then Fkt1 = Int(xmin)
             If Fkt2 > xmax Then Fkt2 = Int(xmax)

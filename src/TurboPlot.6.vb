@@ -231,8 +231,8 @@ Partial Class TurboPlot
         cmdfuellfarbe6.BackColor = FarbConverter.Farbe(wfuellfarbe6)      ' Farbfeld davor
 
 
-        wLinienart = CInt(GetSetting(Reg1, Reg6, "LinienArt", "0"))
-        wLinienart = CInt(GetSetting(Reg1, Reg6, "LinienArt2", "0"))
+        wLinienart = CInt(GetSetting(Reg1, Reg6, "Linienart", "0"))
+        wLinienart2 = CInt(GetSetting(Reg1, Reg6, "Linienart2", "0"))
         wLinienbreite = CInt(GetSetting(Reg1, Reg6, "LinienBreite", "1"))
         wLinienbreite2 = CInt(GetSetting(Reg1, Reg6, "LinienBreite2", "1"))
         wTransparenz = CSng(GetSetting(Reg1, Reg6, "Transparenz", "80"))
@@ -333,7 +333,7 @@ Partial Class TurboPlot
         txtyBeschriftung.Text = GetSetting(Reg1, Reg2, "yBeschr", "y")
         Schriftart = GetSetting(Reg1, Reg2, "Schriftname", "Arial")
         Schriftgroesse = CSng(GetSetting(Reg1, Reg2, "Schriftgröße", "10"))
-        Schriftstil = CInt(GetSetting(Reg1, Reg2, "Schrifstil", CStr(0)))
+        Schriftstil = CInt(GetSetting(Reg1, Reg2, "Schriftstil", CStr(0)))
 
         ' Schriftstil is passed in as the FontStyle flags of the font.
         cmdFont.Font = New Drawing.Font(Schriftart, Schriftgroesse, Schriftstil)

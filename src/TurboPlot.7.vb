@@ -232,15 +232,16 @@ Partial Public Class TurboPlot
         SaveSetting(Reg1, Reg2, "yEinheit", txtyEinheit.Text)
         SaveSetting(Reg1, Reg2, "autoscale", CStr(chkautoscale.Checked))
         SaveSetting(Reg1, Reg2, "skalierbareGrafik", CStr(chkskalierbar.Checked))
-        ' Name and size are taken from the button's font so the stored values match what the user
-        ' picked.
+        ' Name, size and style are taken from the button's font so the stored values match what the
+        ' user picked.
         Schriftart = cmdFont.Font.Name
         Schriftgroesse = cmdFont.Font.Size
+        Schriftstil = cmdFont.Font.Style
         SaveSetting(Reg1, Reg2, "Schriftname", Schriftart)
         SaveSetting(Reg1, Reg2, "Schriftgröße", CStr(Schriftgroesse))
         SaveSetting(Reg1, Reg2, "Schriftstil", CStr(Schriftstil))
 
-        SaveSetting(Reg1, Reg2, "PfeilArt", CStr(Pfeilart))
+        SaveSetting(Reg1, Reg2, "Pfeilart", CStr(Pfeilart))
         SaveSetting(Reg1, Reg2, "xmin", txtxMin.Text)
         SaveSetting(Reg1, Reg2, "xmax", txtxMax.Text)
         SaveSetting(Reg1, Reg2, "ymin", txtyMin.Text)

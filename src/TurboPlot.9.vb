@@ -145,6 +145,8 @@ Partial Public Class TurboPlot
 
         wTransparenz = 80
         wTransparenz2 = 80
+        spnwTransparenz.Value = CDec(wTransparenz)
+        spnwTransparenz2.Value = CDec(wTransparenz2)
 
         wfuellfarbe1 = 49344
         wfuellfarbe2 = 16744576
@@ -254,6 +256,14 @@ Partial Public Class TurboPlot
                 wLinienbreite2 = CInt(sReader.ReadLine())
                 wTransparenz = CSng(sReader.ReadLine())
                 wTransparenz2 = CSng(sReader.ReadLine())
+                cmdfuellfarbe1.BackColor = FarbConverter.Farbe(wfuellfarbe1)
+                cmdfuellfarbe2.BackColor = FarbConverter.Farbe(wfuellfarbe2)
+                cmdfuellfarbe3.BackColor = FarbConverter.Farbe(wfuellfarbe3)
+                cmdfuellfarbe4.BackColor = FarbConverter.Farbe(wfuellfarbe4)
+                cmdfuellfarbe5.BackColor = FarbConverter.Farbe(wfuellfarbe5)
+                cmdfuellfarbe6.BackColor = FarbConverter.Farbe(wfuellfarbe6)
+                spnwTransparenz.Value = CDec(wTransparenz)
+                spnwTransparenz2.Value = CDec(wTransparenz2)
                 txtptreffer.Text = sReader.ReadLine
                 txtptreffer2.Text = sReader.ReadLine
                 txtnStichprobe.Text = sReader.ReadLine
@@ -369,7 +379,8 @@ Partial Public Class TurboPlot
             ' dialog opens there.
             Pfad = System.IO.Path.GetDirectoryName(fname)
             SaveSetting(Reg1, Reg5, "Pfad", Pfad)
-            SaveSetting(Reg1, Reg5, "Dateiname", LetzterDateiname)
+            LetzterDateiname = System.IO.Path.GetFileName(fname)
+            SaveSetting(Reg1, Reg5, Reg5, LetzterDateiname)
             sWriter = File.CreateText(fname)
             sWriter.WriteLine("MathGraph - TurboPlot")
             sWriter.WriteLine(txtFkt1.Text)
@@ -404,18 +415,18 @@ Partial Public Class TurboPlot
             sWriter.WriteLine(nPunktArt)
             sWriter.WriteLine(wRandfarbe)
             sWriter.WriteLine(wRandfarbe2)
-            sWriter.WriteLine(wfuellfarbe1)
-            sWriter.WriteLine(wfuellfarbe2)
-            sWriter.WriteLine(wfuellfarbe3)
-            sWriter.WriteLine(wfuellfarbe4)
-            sWriter.WriteLine(wfuellfarbe5)
-            sWriter.WriteLine(wfuellfarbe6)
+            sWriter.WriteLine(RGB(CInt(cmdfuellfarbe1.BackColor.R), cmdfuellfarbe1.BackColor.G, cmdfuellfarbe1.BackColor.B))
+            sWriter.WriteLine(RGB(CInt(cmdfuellfarbe2.BackColor.R), cmdfuellfarbe2.BackColor.G, cmdfuellfarbe2.BackColor.B))
+            sWriter.WriteLine(RGB(CInt(cmdfuellfarbe3.BackColor.R), cmdfuellfarbe3.BackColor.G, cmdfuellfarbe3.BackColor.B))
+            sWriter.WriteLine(RGB(CInt(cmdfuellfarbe4.BackColor.R), cmdfuellfarbe4.BackColor.G, cmdfuellfarbe4.BackColor.B))
+            sWriter.WriteLine(RGB(CInt(cmdfuellfarbe5.BackColor.R), cmdfuellfarbe5.BackColor.G, cmdfuellfarbe5.BackColor.B))
+            sWriter.WriteLine(RGB(CInt(cmdfuellfarbe6.BackColor.R), cmdfuellfarbe6.BackColor.G, cmdfuellfarbe6.BackColor.B))
             sWriter.WriteLine(wLinienart)
             sWriter.WriteLine(wLinienart2)
             sWriter.WriteLine(wLinienbreite)
             sWriter.WriteLine(wLinienbreite2)
-            sWriter.WriteLine(wTransparenz)
-            sWriter.WriteLine(wTransparenz2)
+            sWriter.WriteLine(spnwTransparenz.Value)
+            sWriter.WriteLine(spnwTransparenz2.Value)
             sWriter.WriteLine(txtptreffer.Text)
             sWriter.WriteLine(txtptreffer2.Text)
             sWriter.WriteLine(txtnStichprobe.Text)
@@ -515,6 +526,8 @@ Partial Public Class TurboPlot
         AnzahlParameterWerte = 0
         sListe = normstr(txtParameterListe.Text)
         txtParameterListe.Text = sListe
+        ' The trailing ';' lets the loop take the last value too.
+        sListe = sListe + ";"
         '1.) Wertepaare auswerten und in Parameterliste eintragen
         Do While (Len(sListe) > 1)
             pp = InStr(1, sListe, ";", CompareMethod.Binary)
@@ -588,14 +601,17 @@ Partial Public Class TurboPlot
         Hilfefenster.ShowDialog()
     End Sub
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click, Button19.Click
 
         Dim xv, yv As Single
         Dim dxv, dyv As Single
         Dim xmin, xmax, ymin, ymax As Single
+        Dim txtp As TextBox = txtptreffer, txtn As TextBox = txtnStichprobe, chkc As CheckBox = ChkCnk
 
-        TreffP = Interpreter.fWert(normstr(txtptreffer.Text), 0.0!, 0.0!, 0.0!)
-        AnzN = CInt(Fix(Interpreter.fWert(normstr(txtnStichprobe.Text), 0.0!, 0.0!, 0.0!)))
+        ' Button19 does the same for distribution 2.
+        If sender Is Button19 Then txtp = txtptreffer2 : txtn = txtnStichprobe2 : chkc = ChkCnk2
+        TreffP = Interpreter.fWert(normstr(txtp.Text), 0.0!, 0.0!, 0.0!)
+        AnzN = CInt(Fix(Interpreter.fWert(normstr(txtn.Text), 0.0!, 0.0!, 0.0!)))
 
         ' Standard deviation and mean of the binomial distribution. Defaults n = 20, p = 0,5 give
         ' mean 10 and sigma about 2,236.
@@ -621,8 +637,8 @@ Partial Public Class TurboPlot
         ' With the defaults this gives about 0,18.
         txtyMax.Text = Format(0.4 / sigma, "0.00")
 
-        ' With ChkCnk checked, the y range is fixed to 0 to 1.
-        If ChkCnk.Checked Then txtyMax.Text = "1,00"
+        ' With ChkCnk (ChkCnk2) checked, the y range is fixed to 0 to 1.
+        If chkc.Checked Then txtyMax.Text = "1,00"
         txtyMin.Text = Format(0.0, "0.00")
 
         ' The bounds are read back from the formatted text, so the axis units are computed from
@@ -637,6 +653,88 @@ Partial Public Class TurboPlot
         txtxEinheit.Text = Format(dxv, "0.000")
         txtyEinheit.Text = Format(dyv, "0.000")
 
+    End Sub
+
+    ''' <summary>
+    ''' Left- (l), right- (r) and two-sided (z) test of distribution 1 at level alpha: k1 is the
+    ''' largest k with P(X ≤ k) ≤ alpha, k2 the smallest k with P(X ≥ k) ≤ alpha (alpha / 2 each
+    ''' for the two-sided test); a side not tested gets -1 or n + 1.
+    ''' </summary>
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click, Button9.Click, Button5.Click
+        walpha = Interpreter.fWert(normstr(txtwalpha.Text), 0.0!, 0.0!, 0.0!)
+        TreffP = Interpreter.fWert(normstr(txtptreffer.Text), 0.0!, 0.0!, 0.0!)
+        AnzN = CInt(Fix(Interpreter.fWert(normstr(txtnStichprobe.Text), 0.0!, 0.0!, 0.0!)))
+        kGrenzen(sender IsNot Button9, sender IsNot Button7, AnzN, TreffP, walpha, txtk1, txtk2)
+    End Sub
+
+    ' Die Tests l, r, z für Verteilung 2
+    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click, Button12.Click, Button14.Click
+        walpha2 = Interpreter.fWert(normstr(txtwalpha2.Text), 0.0!, 0.0!, 0.0!)
+        TreffP2 = Interpreter.fWert(normstr(txtptreffer2.Text), 0.0!, 0.0!, 0.0!)
+        AnzN2 = CInt(Fix(Interpreter.fWert(normstr(txtnStichprobe2.Text), 0.0!, 0.0!, 0.0!)))
+        kGrenzen(sender IsNot Button12, sender IsNot Button13, AnzN2, TreffP2, walpha2, txtk3, txtk4)
+    End Sub
+
+    Private Sub kGrenzen(links As Boolean, rechts As Boolean, n As Integer, p As Single, alpha As Single, tk1 As TextBox, tk2 As TextBox)
+        Dim ka As Integer = -1, kb As Integer = n + 1
+        If links And rechts Then alpha = alpha / 2
+        Do While links AndAlso ka < n AndAlso Interpreter.CBinomial(ka + 1, n, p) <= alpha
+            ka = ka + 1
+        Loop
+        Do While rechts AndAlso kb > 0 AndAlso 1 - Interpreter.CBinomial(kb - 2, n, p) <= alpha
+            kb = kb - 1
+        Loop
+        tk1.Text = CStr(ka)
+        tk2.Text = CStr(kb)
+        aktualisieren()
+        Vorschauzeichnen()
+    End Sub
+
+    ''' <summary>
+    ''' Puts the normal approximation, mu = n p and sigma = sqrt(n p (1 - p)), of distribution 1
+    ''' into y1 (density) or y2 (cumulative), of distribution 2 into y3 or y4, and shows it.
+    ''' </summary>
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click, Button11.Click, Button21.Click, Button20.Click
+        TreffP = Interpreter.fWert(normstr(txtptreffer.Text), 0.0!, 0.0!, 0.0!)
+        AnzN = CInt(Fix(Interpreter.fWert(normstr(txtnStichprobe.Text), 0.0!, 0.0!, 0.0!)))
+        Mittelwert = AnzN * TreffP
+        sigma = Sqrt(AnzN * TreffP * (1 - TreffP))
+        TreffP2 = Interpreter.fWert(normstr(txtptreffer2.Text), 0.0!, 0.0!, 0.0!)
+        AnzN2 = CInt(Fix(Interpreter.fWert(normstr(txtnStichprobe2.Text), 0.0!, 0.0!, 0.0!)))
+        Mittelwert2 = AnzN2 * TreffP2
+        sigma2 = Sqrt(AnzN2 * TreffP2 * (1 - TreffP2))
+        If sender Is Button10 Then txtFkt1.Text = "normal(x;" & CStr(Mittelwert) & ";" & CStr(sigma) & ")" : ChkG1.Checked = True
+        If sender Is Button11 Then txtFkt2.Text = "phi(x;" & CStr(Mittelwert) & ";" & CStr(sigma) & ")" : ChkG2.Checked = True
+        If sender Is Button21 Then txtFkt3.Text = "normal(x;" & CStr(Mittelwert2) & ";" & CStr(sigma2) & ")" : ChkG3.Checked = True
+        If sender Is Button20 Then txtFkt4.Text = "phi(x;" & CStr(Mittelwert2) & ";" & CStr(sigma2) & ")" : ChkG4.Checked = True
+        aktualisieren()
+        Vorschauzeichnen()
+    End Sub
+
+    ' Rand der Säulen von Verteilung 1: Linienart, Linienbreite und Randfarbe
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        Dim Linie As New Linienattribute
+        Linie.Linienart = wLinienart
+        Linie.Linienbreite = wLinienbreite
+        Linie.Linienfarbe = wRandfarbe
+        Linie.ShowDialog()
+        wLinienart = Linie.Linienart
+        wLinienbreite = CInt(Linie.Linienbreite)
+        wRandfarbe = Linie.Linienfarbe
+        Vorschauzeichnen()
+    End Sub
+
+    ' Rand der Säulen von Verteilung 2
+    Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
+        Dim Linie As New Linienattribute
+        Linie.Linienart = wLinienart2
+        Linie.Linienbreite = wLinienbreite2
+        Linie.Linienfarbe = wRandfarbe2
+        Linie.ShowDialog()
+        wLinienart2 = Linie.Linienart
+        wLinienbreite2 = CInt(Linie.Linienbreite)
+        wRandfarbe2 = Linie.Linienfarbe
+        Vorschauzeichnen()
     End Sub
 
 End Class
