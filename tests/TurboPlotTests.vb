@@ -292,7 +292,7 @@ Public Class TurboPlotTests
         Assert.Equal(3, Shapes(Draw(p), "Polyline").Count)
         ' Cumulative distribution 1 stops at its own n, whatever n of distribution 2 is.
         OnUi(Sub()
-                 Fill(p, "txtFkt1", "", "txtnStichprobe", "10", "txtptreffer", "0,5", "txtnStichprobe2", "300")
+                 Fill(p, "txtFkt1", "", "txtParameterListe", "1", "txtnStichprobe", "10", "txtptreffer", "0,5", "txtnStichprobe2", "300")
                  Check(p, "ChkCnk")
                  Press(p, "Button8")
              End Sub)
