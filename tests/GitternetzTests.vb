@@ -15,18 +15,9 @@ Public Class GitternetzTests
         Return Listing().Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
     End Function
 
-    ''' <summary>Selects the tab pages a control sits on, as the user does before clicking it.</summary>
-    Private Shared Sub ShowTabOf(c As Control)
-        While c IsNot Nothing
-            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
-            c = c.Parent
-        End While
-    End Sub
-
     ''' <summary>Opens a dialog by a pane's button; the dialog is set up by setUp (on the dialog's own loop) and closed by it.</summary>
     Private Shared Sub OpenDialog(pane As Control, button As String, setUp As Action(Of Form), Optional colour As Color = Nothing)
         Answering(Sub()
-                      ShowTabOf(Member(Of Button)(pane, button))
                       Click(pane, button)
                   End Sub,
                   Function(f)

@@ -148,9 +148,18 @@ Public Module Panes
         Throw New MissingMemberException(owner.GetType().Name, name)
     End Function
 
-    ''' <summary>Clicks a pane's button by its name, as the user does.</summary>
+    ''' <summary>Selects the tab pages a control sits on, as the user does before using it.</summary>
+    Public Sub Reveal(c As Control)
+        While c IsNot Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+            c = c.Parent
+        End While
+    End Sub
+
+    ''' <summary>Clicks a pane's button by its name, as the user does: its tab pages shown first.</summary>
     Public Sub Click(owner As Object, buttonName As String)
         Dim b = Member(Of Button)(owner, buttonName)
+        Reveal(b)
         If Not b.CanSelect Then Throw New InvalidOperationException(buttonName & " can't be clicked: it is hidden or disabled")
         b.PerformClick()
     End Sub

@@ -31,7 +31,7 @@ Public Class TurboPlotTests
                                      Fill(p, "txtpfkt1", "3*cos(t)", "txtpfkt2", "3*sin(t)", "txtp1", "-pi", "txtp2", "pi", "txtdp", "0,05",
                                           "txtan", "n/2", "txtnvon", "1", "txtnbis", "4")
                                      Check(p, "ChbLinie")
-                                     Press(p, "cmdnPunkt")
+                                     Click(p, "cmdnPunkt")
                                  End Sub, Function(f) Pick(f, "Punktstil4"))
         Assert.Empty(messages)
         Dim doc = Draw(p)
@@ -46,27 +46,27 @@ Public Class TurboPlotTests
     Public Sub ValueTableAddsRemovesClearsAndDrawsMarkers()
         Dim p = NewPane()
         Answering(Sub()
-                      Press(p, "cmdMesspunktfarbe")
+                      Click(p, "cmdMesspunktfarbe")
                       For Each xy In {"1|2", "3|-1", "5|5"}
                           Fill(p, "xwertMess", xy.Split("|"c)(0), "ywertMess", xy.Split("|"c)(1))
-                          Press(p, "Button4")
+                          Click(p, "Button4")
                       Next
                   End Sub, Function(f) Pick(f, "PunktStil3"))
         OnUi(Sub()
                  Dim xs = Member(Of ListBox)(p, "xWertetabelle")
                  Assert.Equal(3, xs.Items.Count)
                  Choose(xs, 1)
-                 Press(p, "cmdDel")
+                 Click(p, "cmdDel")
                  Assert.Equal("3", Member(Of TextBox)(p, "xwertMess").Text)
                  Assert.Equal({"1", "5"}, xs.Items.Cast(Of String)().ToArray())
                  Choose(xs, 1)
              End Sub)
-        Answering(Sub() Press(p, "Button16"), Function(f) Pick(f, "PunktStil2"))
+        Answering(Sub() Click(p, "Button16"), Function(f) Pick(f, "PunktStil2"))
         Dim doc = Draw(p)
         Assert.Single(Shapes(doc, "Rectangle"))
         Assert.Single(Shapes(doc, "Oval"))
         OnUi(Sub()
-                 Press(p, "Button6")
+                 Click(p, "Button6")
                  Assert.Equal(0, Member(Of ListBox)(p, "xWertetabelle").Items.Count + Member(Of ListBox)(p, "ListPunktArt").Items.Count)
              End Sub)
         Assert.Empty(Shapes(Draw(p), "Rectangle"))
@@ -81,15 +81,15 @@ Public Class TurboPlotTests
                  Fill(p, "txtnStichprobe", "20", "txtptreffer", "0,5", "txtwalpha", "0,05")
                  Check(p, "ChkBnk")
                  For Each b In {"Button7", "Button9", "Button5"}
-                     Press(p, b)
+                     Click(p, b)
                      bounds.Add(Member(Of TextBox)(p, "txtk1").Text & ".." & Member(Of TextBox)(p, "txtk2").Text)
                  Next
-                 Press(p, "Button8")
+                 Click(p, "Button8")
                  Member(Of NumericUpDown)(p, "spnwTransparenz").Value = 40
              End Sub)
         Assert.Equal({"5..21", "-1..15", "5..15"}, bounds)
-        Answering(Sub() Press(p, "cmdfuellfarbe1"), Function(f) PickColour(f, Color.Red))
-        Answering(Sub() Press(p, "Button3"), Function(f) Pick(f, "Stil2", 2))
+        Answering(Sub() Click(p, "cmdfuellfarbe1"), Function(f) PickColour(f, Color.Red))
+        Answering(Sub() Click(p, "Button3"), Function(f) Pick(f, "Stil2", 2))
         Dim doc = Draw(p)
         Assert.Equal(17, Shapes(doc, "Rectangle", "2pt msoLineDash fill").Count)
         Assert.Equal(4, Shapes(doc, "Rectangle", "fill RGB(255,0,0) transparency 0.4").Count)
@@ -99,15 +99,15 @@ Public Class TurboPlotTests
                  Uncheck(p, "ChkBnk")
                  Check(p, "ChkBnk2")
                  Fill(p, "txtnStichprobe2", "10", "txtptreffer2", "0,5", "txtwalpha2", "0,05")
-                 Press(p, "Button19")
+                 Click(p, "Button19")
                  Assert.Equal("11,00", Member(Of TextBox)(p, "txtxMax").Text)
-                 Press(p, "Button14")
+                 Click(p, "Button14")
                  Assert.Equal("1..9", Member(Of TextBox)(p, "txtk3").Text & ".." & Member(Of TextBox)(p, "txtk4").Text)
                  Member(Of NumericUpDown)(p, "spnwTransparenz2").Value = 0
                  Member(Of NumericUpDown)(p, "spnwTransparenz").Value = 100
              End Sub)
-        Answering(Sub() Press(p, "cmdfuellfarbe4"), Function(f) PickColour(f, Color.Yellow))
-        Answering(Sub() Press(p, "Button15"), Function(f) Pick(f, "Stil3", 3))
+        Answering(Sub() Click(p, "cmdfuellfarbe4"), Function(f) PickColour(f, Color.Yellow))
+        Answering(Sub() Click(p, "Button15"), Function(f) Pick(f, "Stil3", 3))
         doc = Draw(p)
         Assert.Equal(11, Shapes(doc, "Rectangle", "3pt msoLineRoundDot fill").Count)
         Assert.Equal(2, Shapes(doc, "Rectangle", "fill RGB(255,255,0) transparency 0").Count)
@@ -121,7 +121,7 @@ Public Class TurboPlotTests
         Dim terms = OnUi(Function()
                              Fill(p, "txtnStichprobe", "20", "txtptreffer", "0,5", "txtnStichprobe2", "10", "txtptreffer2", "0,5")
                              For Each b In {"Button10", "Button11", "Button21", "Button20"}
-                                 Press(p, b)
+                                 Click(p, b)
                              Next
                              Return {"txtFkt1", "txtFkt2", "txtFkt3", "txtFkt4"}.Select(Function(n) Member(Of TextBox)(p, n).Text).ToArray()
                          End Function)
@@ -136,16 +136,16 @@ Public Class TurboPlotTests
         Dim seen = OnUi(Function()
                             Fill(p, "txtFkt1", "x^2")
                             Check(p, "ChkG1")
-                            Press(p, "btnVorschau")
+                            Click(p, "btnVorschau")
                             Dim pb = Member(Of PictureBox)(p, "PictureBox5")
                             Assert.NotNull(pb.Image)
                             Mouse(pb, "OnMouseDown", 60, 60)
                             Mouse(pb, "OnMouseMove", 200, 180)
                             Mouse(pb, "OnMouseUp", 200, 180)
                             Dim zoomed = range()
-                            Press(p, "Button25")
+                            Click(p, "Button25")
                             Dim out = range()
-                            Press(p, "Button26")
+                            Click(p, "Button26")
                             Return {zoomed, out, range()}
                         End Function)
         Assert.Equal("-5,00 0,50 1,00 5,00", seen(0))
@@ -159,10 +159,10 @@ Public Class TurboPlotTests
         Answering(Sub()
                       Fill(p, "txtFkt1", "x", "txtpfkt1", "t", "txtpfkt2", "1", "txtp1", "0", "txtp2", "1", "txtdp", "0,1")
                       Check(p, "ChkG1", "KStil1", "optPfeil2")
-                      Press(p, "cmdfkt1")
-                      Press(p, "cmdpfkt")
-                      Press(p, "cmdAchsenfarbe")
-                      Press(p, "cmdFont")
+                      Click(p, "cmdfkt1")
+                      Click(p, "cmdpfkt")
+                      Click(p, "cmdAchsenfarbe")
+                      Click(p, "cmdFont")
                   End Sub,
                   Function(f)
                       If TypeOf f Is MathGraphAddIn.Linienwahl Then Return Pick(f, "Stil2", 2)
@@ -192,10 +192,10 @@ Public Class TurboPlotTests
                       Fill(p, "txtFkt1", "x^3")
                       Check(p, "optPfeil2")
                       Member(Of NumericUpDown)(p, "spnwTransparenz2").Value = 35
-                      Press(p, "cmdFont")
-                      Press(p, "Button3")
-                      Press(p, "Button15")
-                      Press(p, "cmdfuellfarbe5")
+                      Click(p, "cmdFont")
+                      Click(p, "Button3")
+                      Click(p, "Button15")
+                      Click(p, "cmdfuellfarbe5")
                   End Sub,
                   Function(f)
                       If TypeOf f Is MathGraphAddIn.Linienattribute Then Return Pick(f, "Stil2", 1)
@@ -205,7 +205,7 @@ Public Class TurboPlotTests
                       Return True
                   End Function)
         Draw(p)
-        Answering(Sub() Press(p, "BtnSave"), Function(f) SaveAs(f, file))
+        Answering(Sub() Click(p, "BtnSave"), Function(f) SaveAs(f, file))
         Assert.Equal("MathGraph - TurboPlot", IO.File.ReadLines(file).First())
 
         ' The next run starts a new pane from the kept settings.
@@ -218,9 +218,9 @@ Public Class TurboPlotTests
                       Assert.Equal(FontStyle.Bold Or FontStyle.Italic, again.Controls.Find("cmdFont", True)(0).Font.Style)
                       Assert.True(Member(Of RadioButton)(again, "optPfeil2").Checked)
                       Assert.Equal(35D, Member(Of NumericUpDown)(again, "spnwTransparenz2").Value)
-                      Press(again, "Button3")
-                      Press(again, "Button15")
-                      Press(again, "BtnLoad")
+                      Click(again, "Button3")
+                      Click(again, "Button15")
+                      Click(again, "BtnLoad")
                       form.Close()
                   End Sub,
                   Function(f)
@@ -237,21 +237,21 @@ Public Class TurboPlotTests
         Answering(Sub()
                       Fill(p, "txtFkt1", "x")
                       Member(Of NumericUpDown)(p, "spnwTransparenz2").Value = 80
-                      Press(p, "cmdfuellfarbe5")
+                      Click(p, "cmdfuellfarbe5")
                   End Sub, Function(f) PickColour(f, Color.Red))
-        Answering(Sub() Press(p, "BtnLoad"), Function(f) SaveAs(f, file))
+        Answering(Sub() Click(p, "BtnLoad"), Function(f) SaveAs(f, file))
         OnUi(Sub()
                  Assert.Equal("x^3", Member(Of TextBox)(p, "txtFkt1").Text)
                  Assert.Equal(35D, Member(Of NumericUpDown)(p, "spnwTransparenz2").Value)
                  Assert.Equal(Color.Lime.ToArgb(), Member(Of Button)(p, "cmdfuellfarbe5").BackColor.ToArgb())
-                 Press(p, "cmdDefault")
+                 Click(p, "cmdDefault")
                  Assert.Equal("", Member(Of TextBox)(p, "txtFkt1").Text)
                  Assert.True(Member(Of RadioButton)(p, "optPfeil4").Checked)
                  Assert.Equal(80D, Member(Of NumericUpDown)(p, "spnwTransparenz2").Value)
                  Assert.Equal(Color.FromArgb(255, 0, 0).ToArgb(), Member(Of Button)(p, "cmdfuellfarbe5").BackColor.ToArgb())
              End Sub)
         Dim help As Form = Nothing
-        Answering(Sub() Press(p, "HilfeBtn"), Function(f)
+        Answering(Sub() Click(p, "HilfeBtn"), Function(f)
                                                    help = f
                                                    Return False
                                                End Function)
@@ -270,7 +270,7 @@ Public Class TurboPlotTests
                                          box.Focus()
                                          box.Text = term
                                          Member(Of TextBox)(p, "txtFkt2").Focus()
-                                         Press(p, "cmdZeichnen")
+                                         Click(p, "cmdZeichnen")
                                      End Sub)
             Assert.NotEmpty(messages)
             Assert.All(messages, Sub(m) Assert.Equal("Syntaxerror: unbekannte Funktion!", m))
@@ -294,7 +294,7 @@ Public Class TurboPlotTests
         OnUi(Sub()
                  Fill(p, "txtFkt1", "", "txtParameterListe", "1", "txtnStichprobe", "10", "txtptreffer", "0,5", "txtnStichprobe2", "300")
                  Check(p, "ChkCnk")
-                 Press(p, "Button8")
+                 Click(p, "Button8")
              End Sub)
         Assert.Equal(11, Shapes(Draw(p), "Rectangle").Count)
     End Sub
@@ -305,8 +305,8 @@ Public Class TurboPlotTests
     Private Shared Function NewPane() As MathGraphAddIn.TurboPlot
         Dim p = ShowPane(Of MathGraphAddIn.TurboPlot)()
         OnUi(Sub()
-                 Press(p, "cmdDefault")
-                 Press(p, "Button6")
+                 Click(p, "cmdDefault")
+                 Click(p, "Button6")
                  Uncheck(p, "ChkBnk", "ChkCnk", "ChkBnk2", "ChkCnk2", "ChkHW", "ChkG1", "ChkG2", "ChkG3", "ChkG4", "ChkG5", "ChkG6", "ChkG7", "ChbLinie")
                  Fill(p, "txtk1", "0", "txtk2", "0", "txtk3", "0", "txtk4", "0")
              End Sub)
@@ -317,23 +317,10 @@ Public Class TurboPlotTests
         OnUi(Sub()
                  Host.Word.ActiveDocument.Select()
                  Host.Word.Selection.Delete()
-                 Press(p, "cmdZeichnen")
+                 Click(p, "cmdZeichnen")
              End Sub)
         Return Listing()
     End Function
-
-    ''' <summary>Clicks a button of the pane as the user does: its tab page shown first.</summary>
-    Private Shared Sub Press(p As Object, name As String)
-        Reveal(Member(Of Button)(p, name))
-        Click(p, name)
-    End Sub
-
-    Private Shared Sub Reveal(c As Control)
-        While c IsNot Nothing
-            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
-            c = c.Parent
-        End While
-    End Sub
 
     Private Shared Sub Fill(p As Object, ParamArray pairs() As String)
         For i = 0 To pairs.Length - 1 Step 2
@@ -398,7 +385,7 @@ Public Class TurboPlotTests
     End Sub
 
     Private Shared Function PreviewHas(p As Object, c As Color) As Boolean
-        Press(p, "btnVorschau")
+        Click(p, "btnVorschau")
         Dim image = CType(Member(Of PictureBox)(p, "PictureBox5").Image, Bitmap)
         For x = 0 To image.Width - 1 Step 2
             For y = 0 To image.Height - 1 Step 2
