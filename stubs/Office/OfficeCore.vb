@@ -25,15 +25,11 @@ Namespace Microsoft.Office.Core
     End Enum
 
     Public Enum MsoArrowheadLength
-        msoArrowheadShort = 1
         msoArrowheadLengthMedium = 2
-        msoArrowheadLong = 3
     End Enum
 
     Public Enum MsoArrowheadWidth
-        msoArrowheadNarrow = 1
         msoArrowheadWidthMedium = 2
-        msoArrowheadWide = 3
     End Enum
 
     Public Enum MsoAutoShapeType
@@ -54,7 +50,6 @@ Namespace Microsoft.Office.Core
 
     Public Enum MsoSegmentType
         msoSegmentLine = 0
-        msoSegmentCurve = 1
     End Enum
 
     Public Enum MsoTextOrientation
@@ -62,7 +57,6 @@ Namespace Microsoft.Office.Core
     End Enum
 
     Public Enum RibbonControlSize
-        RibbonControlSizeRegular = 0
         RibbonControlSizeLarge = 1
     End Enum
 

@@ -2,7 +2,6 @@
 ' It keeps a real document: every shape the add-in adds, groups, formats, copies, deletes or pastes
 ' is recorded from the calls it receives, and Document.Listing prints it. Only the members the
 ' add-in calls; it renders nothing.
-Imports System.Collections
 Imports System.Collections.Generic
 Imports System.Drawing
 Imports System.Globalization
@@ -54,10 +53,6 @@ Namespace Microsoft.Office.Interop.Word
         Public Function PointsToCentimeters(Points As Single) As Single
             Return Points * 2.54F / 72.0F
         End Function
-
-        Public Sub Quit()
-            If Running Is Me Then Running = Nothing
-        End Sub
     End Class
 
     Public Class Document
@@ -89,8 +84,6 @@ Namespace Microsoft.Office.Interop.Word
     End Class
 
     Public Class Shapes
-        Implements IEnumerable
-
         Friend ReadOnly Doc As Document
         Friend ReadOnly Items As New List(Of Shape)
 
@@ -160,9 +153,6 @@ Namespace Microsoft.Office.Interop.Word
             Return New ShapeRange(Doc, picked)
         End Function
 
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Items.GetEnumerator()
-        End Function
     End Class
 
     Public Class FreeformBuilder
@@ -330,8 +320,6 @@ Namespace Microsoft.Office.Interop.Word
 
     ''' <summary>Several shapes at once; what is set on it reaches each of them.</summary>
     Public Class ShapeRange
-        Implements IEnumerable
-
         Private ReadOnly Doc As Document
         Private ReadOnly Picked As List(Of Shape)
 
@@ -339,18 +327,6 @@ Namespace Microsoft.Office.Interop.Word
             Me.Doc = doc
             Me.Picked = picked
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Picked.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(Index As Object) As Shape
-            Get
-                Return Picked(CInt(Index) - 1)
-            End Get
-        End Property
 
         ''' <summary>Takes the shapes out of the document and appends one group of them last.</summary>
         Public Function Group() As Shape
@@ -430,9 +406,6 @@ Namespace Microsoft.Office.Interop.Word
             Next
         End Sub
 
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Picked.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>The selection: shapes, or the text of one text box; and Word's clipboard for shapes.</summary>
