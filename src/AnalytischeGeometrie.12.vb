@@ -336,9 +336,7 @@ Partial Public Class AnalytischeGeometrie
             xp = 0
         End If
         If Interpreter.FehlerFlag Then
-            MsgBox(Interpreter.Fehler)
-            sender.Focus()
-            sender.SelectAll()
+            Eingabefehler.Melden(sender, Interpreter.Fehler)
         Else
             sender.text = Format(xp, "0.00")
             aktualisieren()
@@ -364,9 +362,7 @@ Partial Public Class AnalytischeGeometrie
             xp = 0
         End If
         If Interpreter.FehlerFlag Then
-            MsgBox(Interpreter.Fehler)
-            sender.Focus()
-            sender.SelectAll()
+            Eingabefehler.Melden(sender, Interpreter.Fehler)
         Else
             sender.text = Format(xp, "0.00")
         End If

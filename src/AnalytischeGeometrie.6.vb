@@ -384,9 +384,7 @@ Partial Public Class AnalytischeGeometrie
             If InStr(Str, Punkt) = 0 Then Flag = True
         Next
         If Flag = True Then                                                         'Standard Liste (PunktName)
-            MsgBox("Eingabefehler: Punkt nicht definiert!")
-            sender.focus()
-            sender.selectall()
+            Eingabefehler.Melden(sender, "Eingabefehler: Punkt nicht definiert!")
             Exit Sub
         End If
         ' PolygonStr is updated only when every letter was found.

@@ -426,7 +426,7 @@ Partial Public Class GrafikObjekte
   End Sub
 
   Private Sub txtdra_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtdrbeta.Leave, txtdrb.Leave, txtdrgamma.Leave, txtdrc.Leave, txtdralpha.Leave, txtdra.Leave
-    Dreieckberechnen()
+    If Eingabefehler.Verlassen(sender) Then Dreieckberechnen()
   End Sub
 
   Private Sub btnDreieckberechnen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDreieckberechnen.Click

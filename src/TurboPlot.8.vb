@@ -29,9 +29,7 @@ Partial Public Class TurboPlot
         ' the term. Any other error keeps focus in the field and skips aktualisieren.
         If Interpreter.FehlerFlag = True And Interpreter.Fehler <> "Nicht definiert!" And _
          Interpreter.Fehler <> "Division durch Null!" Then
-            MsgBox(Interpreter.Fehler)
-            sender.Focus()
-            sender.SelectAll()
+            Eingabefehler.Melden(sender, Interpreter.Fehler)
             Exit Sub
         End If
         aktualisieren()
@@ -50,9 +48,7 @@ Partial Public Class TurboPlot
             x = 0
         End If
         If Interpreter.FehlerFlag Then
-            MsgBox(Interpreter.Fehler)
-            sender.Focus()
-            sender.SelectAll()
+            Eingabefehler.Melden(sender, Interpreter.Fehler)
             Exit Sub
         End If
         ' Format follows the current culture's decimal separator, e.g. 1/3 shows as "0.33" or
@@ -68,9 +64,7 @@ Partial Public Class TurboPlot
             x = 0
         End If
         If Interpreter.FehlerFlag Then
-            MsgBox(Interpreter.Fehler)
-            sender.Focus()
-            sender.SelectAll()
+            Eingabefehler.Melden(sender, Interpreter.Fehler)
             Exit Sub
         End If
         ' Units keep four decimals, e.g. 0.125 becomes "0.1250".
@@ -93,9 +87,7 @@ Partial Public Class TurboPlot
             x = 1
         End If
         If Interpreter.FehlerFlag Then
-            MsgBox(Interpreter.Fehler)
-            sender.Focus()
-            sender.SelectAll()
+            Eingabefehler.Melden(sender, Interpreter.Fehler)
             Exit Sub
         End If
         sender.text = Format(x, "0.000")
@@ -110,9 +102,7 @@ Partial Public Class TurboPlot
             x = 0
         End If
         If Interpreter.FehlerFlag Then
-            MsgBox(Interpreter.Fehler)
-            sender.Focus()
-            sender.SelectAll()
+            Eingabefehler.Melden(sender, Interpreter.Fehler)
             Exit Sub
         End If
         sender.text = Format(x, "0.000")
@@ -134,9 +124,7 @@ Partial Public Class TurboPlot
             x = 0
         End If
         If Interpreter.FehlerFlag Then
-            MsgBox(Interpreter.Fehler)
-            sender.Focus()
-            sender.SelectAll()
+            Eingabefehler.Melden(sender, Interpreter.Fehler)
             Exit Sub
         End If
         ' Counts show as whole numbers, e.g. 3.6 shows as "4", though x keeps the fraction.

@@ -37,6 +37,10 @@ Public Module Panes
                 If failure Is Nothing Then Application.Run()
             End Sub)
         ui.IsBackground = True
+        ' Mono's registry, which keeps the add-in's settings, writes a changed key from a timer 3 s later.
+        ' The runner's exit aborts the timer thread, and an abort while it sorts its timers fails the run:
+        ' the exit waits for them.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Thread.Sleep(3500)
         ui.SetApartmentState(ApartmentState.STA)
         ui.Start()
         ready.Wait()
