@@ -92,8 +92,9 @@ Public Class Gitternetz
             ix = 0
 
             ' One line is drawn per step from 0 to xdl inclusive, so 120 mm at 5 mm spacing gives
-            ' 25 lines. Every Nwf-th line, counting from the first, is drawn at double width.
-            For tx = 0 To xdl Step dx
+            ' 25 lines. Every Nwf-th line, counting from the first, is drawn at double width. The
+            ' summed Single steps may overshoot xdl by rounding; the bound's slack keeps the last line.
+            For tx = 0 To xdl * 1.0001 Step dx
                 ' And does not short-circuit, so ix Mod Nwf is evaluated even when highlighting is
                 ' off. txtnwFett must therefore hold a non-zero number, or the integer Mod throws.
                 If ix Mod Nwf = 0 And weiss = True Then
@@ -110,7 +111,7 @@ Public Class Gitternetz
             ProgressBar1.Value = 50
 
             iy = 0
-            For ty = 0 To ydl Step dy
+            For ty = 0 To ydl * 1.0001 Step dy
                 ' As with the vertical lines, Nsf must be non-zero even when ChksMarkierung is
                 ' unchecked.
                 If iy Mod Nsf = 0 And Schwarz = True Then
@@ -199,7 +200,7 @@ Public Class Gitternetz
             ' that the final gruppieren merges all subgroups into one.
             ShapesStart0 = ShapesStart
             If chkxlin.Checked Then
-                For ix = 0 To ldx Step dx
+                For ix = 0 To ldx * 1.0001 Step dx
                     .AddLine(ix + XXL1, XXL2, ix + XXL1, ldy + XXL2)
                 Next
                 gruppieren(ShapesStart)
@@ -214,7 +215,7 @@ Public Class Gitternetz
                 ShapesStart = .Count + 1
             End If
             If chkylin.Checked Then
-                For iy = 0 To ldy Step dy
+                For iy = 0 To ldy * 1.0001 Step dy
                     .AddLine(XXL1, iy + XXL2, ldx + XXL1, iy + XXL2)
                 Next
                 gruppieren(ShapesStart)

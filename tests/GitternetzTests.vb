@@ -182,6 +182,56 @@ Public Class GitternetzTests
     End Sub
 
     <Fact>
+    Public Sub ColourDialogCancelledAfterAnotherColourKeepsTheOldColour()
+        Dim p = GridPane("TabPage1")
+        OnUi(Sub() Member(Of CheckBox)(p, "chkskalierbar").Checked = False)
+        Answering(Sub() Click(p, "Button1"),
+                  Function(f)
+                      Dim chooser = TryCast(CommonDialogOf(f), ColorDialog)
+                      If chooser Is Nothing Then
+                          f.BeginInvoke(New MethodInvoker(Sub()
+                                                              Click(f, "cmdFarbe1")
+                                                              Click(f, "Button2")
+                                                          End Sub))
+                      Else
+                          ' Clicks the blue swatch as the user does; under Mono that changes Color at once.
+                          Dim swatch = Member(Of Control)(chooser, "baseColorControl").Controls.Cast(Of Control)().First(Function(c) c.GetType().Name = "SmallColorControl" AndAlso Member(Of Color)(c, "InternalColor") = Color.Blue)
+                          swatch.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(swatch, {EventArgs.Empty})
+                          f.DialogResult = DialogResult.Cancel
+                      End If
+                      Return True
+                  End Function)
+        OnUi(Sub() Click(p, "cmdZeichnen"))
+        Assert.Contains("line RGB(128,128,128) 0.75pt", Rows()(1))
+    End Sub
+
+    <Fact>
+    Public Sub GridsEndWithTheirClosingLines()
+        Dim p = GridPane("TabPage1")
+        Dim entries = {"x_Max|9", "y_max|6", "deltaXE|5", "deltaYE|2", "txtxLaenge|2", "txtyLaenge|1", "txtdxLaenge|,5", "txtdyLaenge|1"}
+        OnUi(Sub()
+                 Member(Of CheckBox)(p, "chkskalierbar").Checked = False
+                 For Each e In entries
+                     Member(Of TextBox)(p, e.Split("|"c)(0)).Text = e.Split("|"c)(1)
+                 Next
+                 Click(p, "cmdZeichnen")
+             End Sub)
+        Dim karos = Rows()
+        OnUi(Sub()
+                 Host.Word.ActiveDocument.Select()
+                 Host.Word.Selection.Delete()
+                 Member(Of TabControl)(p, "TabControl1").SelectedTab = Member(Of TabPage)(p, "TabPage2")
+                 Member(Of RadioButton)(p, "chkxlin").Checked = True
+                 Member(Of RadioButton)(p, "chkylin").Checked = True
+                 Click(p, "cmdZeichnen")
+             End Sub)
+        Dim log = Rows()
+        ' 9 x 6 cm at 5 and 2 mm: 19 and 31 lines; linear 2 x 1 cm at 0,5 and 1 mm: 41 and 11 lines.
+        Assert.Equal({19, 31, 41, 11}, {karos.Count(Function(l) l.Contains("size 0 x 170.08")), karos.Count(Function(l) l.Contains("size 255.12 x 0")),
+                                        log.Count(Function(l) l.Contains("size 0 x 28.35")), log.Count(Function(l) l.Contains("size 56.69 x 0"))})
+    End Sub
+
+    <Fact>
     Public Sub LinienwahlRestoresAndReturnsTheDashStyleAndWidthOfItsSlot()
         Dim tp = ShowPane(Of MathGraphAddIn.TurboPlot)()
         Dim shown As New List(Of Object)
