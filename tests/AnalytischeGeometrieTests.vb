@@ -256,9 +256,9 @@ Public Class AnalytischeGeometrieTests
         Dim answer = Function(f As Form)
                          Dim dialog = CType(CommonDialogOf(f), FileDialog)
                          proposed = dialog.FileName
-                         dialog.FileName = file
-                         GetType(FileDialog).GetField("disable_form_closed_event", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(dialog, True)
-                         f.DialogResult = DialogResult.OK
+                         Dim part = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+                         CType(part("fileNameComboBox"), ComboBox).Text = file
+                         CType(part("openSaveButton"), Button).PerformClick()
                          Return True
                      End Function
         Answering(Sub()

@@ -355,15 +355,12 @@ Public Class TurboPlotTests
         Return True
     End Function
 
-    ''' <summary>
-    ''' Answers a file dialog with the given file, as its Open/Save button does. Mono's button checks the
-    ''' name against the dialog's file list, which loads meanwhile: the run could hang in its message box.
-    ''' </summary>
+    ''' <summary>Answers a file dialog as the user does: types the name, then its Open/Save button.</summary>
     Private Shared Function SaveAs(f As Form, file As String) As Boolean
         Dim dialog = CommonDialogOf(f)
-        CType(dialog, FileDialog).FileName = file
-        GetType(FileDialog).GetField("disable_form_closed_event", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(dialog, True)
-        f.DialogResult = DialogResult.OK
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), Control).Text = file
+        CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
         Return True
     End Function
 
