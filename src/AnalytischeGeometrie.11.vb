@@ -32,8 +32,8 @@ Partial Public Class AnalytischeGeometrie
         If chkautoscale.Checked Then 'Autoscale ist aktiv
             x2invers = skalieren(f, e)
             y2invers = skalieren(n, h)
-            txtx1Einheit.Text = Format(x2invers, "0.000")
-            txtx2Einheit.Text = Format(y2invers, "0.000")
+            txtx2Einheit.Text = Format(x2invers, "0.000")
+            txtx3Einheit.Text = Format(y2invers, "0.000")
         Else 'x2Einheit und y2Einheit manuell einstellen
             x2invers = Interpreter.fWert(normstr(txtx1Einheit.Text), 0, 0, 0)
             y2invers = Interpreter.fWert(normstr(txtx2Einheit.Text), 0, 0, 0)
@@ -56,9 +56,7 @@ Partial Public Class AnalytischeGeometrie
         'hinzugefügt 15.5.12
         x2invers = CDbl(KommaPunkt(txtx2Einheit.Text))
         y2invers = CDbl(KommaPunkt(txtx3Einheit.Text))
-        ' In autoscale mode txtx1Einheit was just overwritten with the autoscaled x2 unit, so
-        ' x1inverseEinheit ends up equal to that unit. The x2invers and y2invers read here are
-        ' replaced by the block below.
+        ' The x2invers and y2invers read here are replaced by the block below.
         x1inverseEinheit = CDbl(KommaPunkt(txtx1Einheit.Text))
 
         'hinzugefügt 25.5.2014 automatische Ermittlung von x2Einheit, falls checkautoscale aktiv
@@ -66,8 +64,8 @@ Partial Public Class AnalytischeGeometrie
 
             x2invers = skalieren(f, e)
             y2invers = skalieren(n, h)
-            txtx1Einheit.Text = Format(x2invers, "0.000")
-            txtx2Einheit.Text = Format(y2invers, "0.000")
+            txtx2Einheit.Text = Format(x2invers, "0.000")
+            txtx3Einheit.Text = Format(y2invers, "0.000")
 
         Else 'x2Einheit und y2Einheit manuell einstellen
             x2invers = Interpreter.fWert(normstr(txtx2Einheit.Text), 0, 0, 0)

@@ -70,7 +70,8 @@ Partial Public Class AnalytischeGeometrie
     End Sub
 
     ''' <summary>
-    ''' Writes Text into the document as a borderless text box without fill, measured as
+    ''' Writes Text into the document as a borderless text box, without fill only when
+    ''' "Textfelder transparent" (chktransparent) is ticked, measured as
     ''' TextAusgabeVorschau measures (Boxbreite, BoxHoehe) and placed by the same corner choice
     ''' Ausr. Faktor scales the box and the font: 0.6 sets an index smaller.
     ''' </summary>
@@ -98,7 +99,7 @@ Partial Public Class AnalytischeGeometrie
 
         Dim tb As Word.Shape = WdApp.ActiveDocument.Shapes.AddTextbox(Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal, xp, yp, Boxbreite, BoxHoehe)
         tb.Line.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
-        tb.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
+        tb.Fill.Visible = Not chktransparent.Checked
         tb.TextFrame.MarginLeft = 0
         tb.TextFrame.MarginRight = 0
         tb.TextFrame.MarginTop = 0
@@ -231,18 +232,20 @@ Partial Public Class AnalytischeGeometrie
         If Math.Abs(Xstart - xz2) > 20 And Math.Abs(Ystart - yz2) > 20 Then
             fMIN = Interpreter.fWert(normstr(txtxMin.Text), 0, 0, 0)
             fMAX = Interpreter.fWert(normstr(txtyMax.Text), 0, 0, 0)
-            einheitW = Interpreter.fWert(normstr(txtx1Einheit.Text), 0, 0, 0)
-            einheitH = Interpreter.fWert(normstr(txtx2Einheit.Text), 0, 0, 0)
+            einheitW = Interpreter.fWert(normstr(txtx2Einheit.Text), 0, 0, 0)
+            einheitH = Interpreter.fWert(normstr(txtx3Einheit.Text), 0, 0, 0)
             maxX = cm_to_pt(fMIN / einheitW - 0.5)
             maxY = cm_to_pt(fMAX / einheitH + 0.5)
-            ' Example for the pixel-to-value mapping: Xstart 85.5, einheitW 1 and fMIN -5 give
-            ' (85.5 - 28.5) / 28.5 - 5 = -3. Y grows downward in pixels, so the vertical formula
-            ' subtracts from fMAX.
-            PosX = (Xstart - 28.5) / 28.5 * einheitW + fMIN
-            x1 = (xz2 - 28.5) / 28.5 * einheitW + fMIN
+            ' The box stretches myBitMap to its own size, so the mouse pixels are scaled back to
+            ' bitmap pixels first. Example for the pixel-to-value mapping: bitmap pixel 85.5,
+            ' einheitW 1 and fMIN -5 give (85.5 - 28.5) / 28.5 - 5 = -3. Y grows downward in
+            ' pixels, so the vertical formula subtracts from fMAX.
+            Dim sx As Double = myBitMap.Width / PictureBox5.Width, sy As Double = myBitMap.Height / PictureBox5.Height
+            PosX = (Xstart * sx - 28.5) / 28.5 * einheitW + fMIN
+            x1 = (xz2 * sx - 28.5) / 28.5 * einheitW + fMIN
             x2 = (yz2 - 28.5) / 28.5 * einheitW + fMIN
-            PosY = (28.5 - Ystart) / 28.5 * einheitH + fMAX
-            y1 = (28.5 - (yz2)) / 28.5 * einheitH + fMAX
+            PosY = (28.5 - Ystart * sy) / 28.5 * einheitH + fMAX
+            y1 = (28.5 - (yz2 * sy)) / 28.5 * einheitH + fMAX
 
             PosX = WerteRunden(PosX, einheitW)
             x1 = WerteRunden(x1, einheitW)
@@ -299,8 +302,8 @@ Partial Public Class AnalytischeGeometrie
         fx2 = fx2 + dx
         fy1 = fy1 - dy
         fy2 = fy2 + dy
-        Dim einheit1 As Double = Interpreter.fWert(normstr(txtx1Einheit.Text), 0, 0, 0)
-        Dim einheit2 As Double = Interpreter.fWert(normstr(txtx2Einheit.Text), 0, 0, 0)
+        Dim einheit1 As Double = Interpreter.fWert(normstr(txtx2Einheit.Text), 0, 0, 0)
+        Dim einheit2 As Double = Interpreter.fWert(normstr(txtx3Einheit.Text), 0, 0, 0)
         fx1 = WerteRunden(fx1, einheit1)
         fx2 = WerteRunden(fx2, einheit1)
         fy1 = WerteRunden(fy1, einheit2)

@@ -347,7 +347,7 @@ Partial Public Class AnalytischeGeometrie
             End If
             ShapesStart = WdApp.ActiveDocument.Shapes.Count + 1
 
-            If Chknx2Achse.Checked = True Then
+            If Chknx3Achse.Checked = True Then
                 xStrich = mm_to_pt(5) - x1Einh
                 yStrich = x2Ende - x2Einh + mm_to_pt(5)
                 ObjShapes.AddLine(xStart + xStrich, yStart + yStrich, xStart + xStrich, yStart)
@@ -376,7 +376,8 @@ Partial Public Class AnalytischeGeometrie
 
             With ObjShapes.Range(ObjShapes.Count).Line
                 ' Extensions for negative values are drawn at one third of the axis line width.
-                .Weight = Achsenlinienbreite.Value / 3
+                ' With none drawn, the last shape is the axes, which keep the full width.
+                .Weight = If(ObjShapes.Count >= ShapesStart, Achsenlinienbreite.Value / 3, Achsenlinienbreite.Value)
                 .ForeColor.RGB = RGB(cmdAchsenfarbe.BackColor.R, cmdAchsenfarbe.BackColor.G, cmdAchsenfarbe.BackColor.B)
                 .BackColor.RGB = RGB(255, 255, 255)
                 .DashStyle = MsoLineDashStyle.msoLineSolid

@@ -177,7 +177,7 @@ Public Class AnalytischeGeometrieTests
                 Return True
             End Function)
         Dim doc = Listing()
-        Assert.Equal(3, Count(doc, "line RGB(255,0,0) 0.42pt msoLineSolid arrows msoArrowheadNone/msoArrowheadTriangle"))
+        Assert.Equal(3, Count(doc, "line RGB(255,0,0) 1.25pt msoLineSolid arrows msoArrowheadNone/msoArrowheadTriangle"))
         Assert.Equal(0, Count(doc, "RGB(192,192,192)"))
         Assert.Equal({"x", "y", "z"}, doc.Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.Contains("font " & fontName & " 1") AndAlso Not l.Contains("""1""")).Select(Function(l) l.Split(""""c)(1)).OrderBy(Function(t) t))
     End Sub
@@ -190,7 +190,7 @@ Public Class AnalytischeGeometrieTests
                  Dim range = Function() String.Join(" ", {"txtxMin", "txtxMax", "txtyMin", "txtyMax"}.Select(Function(n) Member(Of TextBox)(p, n).Text))
                  Click(p, "Button24")
                  Assert.NotNull(box.Image)
-                 Dim mouse = Sub(name As String, x As Integer, y As Integer) GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+                 Dim mouse = Sub(name As String, x As Integer, y As Integer) GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New MouseEventArgs(MouseButtons.Left, 1, x * box.Width \ 512, y * box.Height \ 512, 0)})
                  mouse("OnMouseDown", 114, 57) : mouse("OnMouseMove", 200, 150) : mouse("OnMouseUp", 228, 171)
                  Assert.Equal("-2,00 2,00 2,00 6,00", range())
                  Click(p, "Button26")
@@ -349,6 +349,63 @@ Public Class AnalytischeGeometrieTests
                       Click(f, "Button2")
                       Return True
                   End Function)
+    End Sub
+
+    <Fact>
+    Public Sub AutoscaledUnitsReachTheX2AndX3UnitBoxesAndTheDocument()
+        Dim p = Fresh()
+        OnUi(Sub()
+                 Member(Of CheckBox)(p, "chkautoscale").Checked = True
+                 Type(p, "txtxMin", "-10") : Type(p, "txtxMax", "30")
+                 Click(p, "Button24") : Click(p, "Button8")
+                 Member(Of CheckBox)(p, "chkautoscale").Checked = False
+                 Assert.Equal("1,0 5,000 1,000", String.Join(" ", {"txtx1Einheit", "txtx2Einheit", "txtx3Einheit"}.Select(Function(n) Member(Of TextBox)(p, n).Text)))
+             End Sub)
+        Assert.Equal(1, Count(Listing(), "size 198.43 x 0 2 nodes"))
+    End Sub
+
+    <Fact>
+    Public Sub DragZoomLandsOnTheRangeDraggedOverInTheStretchedPreview()
+        Dim p = Fresh()
+        OnUi(Sub()
+                 Dim box = Member(Of PictureBox)(p, "PictureBox5")
+                 Dim range = Function() String.Join(" ", {"txtxMin", "txtxMax", "txtyMin", "txtyMax"}.Select(Function(n) Member(Of TextBox)(p, n).Text))
+                 Type(p, "txtx1Einheit", "3") : Type(p, "txtx2Einheit", "2")
+                 ' The mouse at x2 | x3 (units 2 and 1 from -5 and 7, 28,35 bitmap pixels a cm) in the stretched box.
+                 Dim mouse = Sub(name As String, x2 As Double, x3 As Double) GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box,
+                                 {New MouseEventArgs(MouseButtons.Left, 1, CInt(28.35 * ((x2 + 5) / 2 + 1) * box.Width / 512), CInt(28.35 * (7 - x3 + 1) * box.Height / 512), 0)})
+                 mouse("OnMouseDown", 1, 5) : mouse("OnMouseUp", 5, 1)
+                 Assert.Equal("1,00 5,00 1,00 5,00", range())
+                 Click(p, "Button25")
+                 Member(Of CheckBox)(p, "chkautoscale").Checked = False
+                 Assert.Equal("0,00 7,00 0,00 6,00", range())
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NegativeAxisBoxesDrawTheirOwnExtensionsAndOnlyThoseGetAThirdOfTheAxisWidth()
+        Dim p = Fresh()
+        OnUi(Sub()
+                 Member(Of NumericUpDown)(p, "Achsenlinienbreite").Value = 1.5D
+                 Click(p, "Button8")
+                 Member(Of CheckBox)(p, "Chknx2Achse").Checked = True
+                 Click(p, "Button8")
+                 Member(Of CheckBox)(p, "Chknx2Achse").Checked = False
+             End Sub)
+        Dim doc = Listing()
+        Assert.Equal("6 1 1", Count(doc, " 1.5pt msoLineSolid arrows") & " " & Count(doc, " 0.5pt ") & " " & Count(doc, "x 0 2 nodes (85.04, 297.64) (467.72, 297.64) line RGB(0,0,0) 0.5pt"))
+    End Sub
+
+    <Fact>
+    Public Sub LabelBoxesAreFilledUnlessTextfelderTransparentIsTicked()
+        Dim p = Fresh()
+        OnUi(Sub()
+                 Click(p, "Button8")
+                 Member(Of CheckBox)(p, "chktransparent").Checked = True
+                 Click(p, "Button8")
+             End Sub)
+        Dim boxes = Listing().Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.Contains("TextBox at")).Select(Function(l) l.Contains("fill none"))
+        Assert.Equal(Enumerable.Repeat(False, 9).Concat(Enumerable.Repeat(True, 9)), boxes)
     End Sub
 
 End Class
