@@ -116,6 +116,7 @@ Partial Public Class GrafikObjekte
             ' rkst. For a cone hhkst equals hkst, tfaktor is 0 and the small base shrinks to a
             ' point.
             tfaktor = (hhkst - hkst) / hhkst  ' Tiefenfaktor
+            ypos = ypos - mm_to_pt(hilfs + rkst / 4 - rkst / 4 * tfaktor)  ' top of the small base (a cone's tip) at the cursor
             Gruppierung = False
             If (chkGruppierung.Checked) Then
                 Gruppierung = True

@@ -233,8 +233,8 @@ Partial Class TurboPlot
 
         wLinienart = CInt(GetSetting(Reg1, Reg6, "Linienart", "0"))
         wLinienart2 = CInt(GetSetting(Reg1, Reg6, "Linienart2", "0"))
-        wLinienbreite = CInt(GetSetting(Reg1, Reg6, "LinienBreite", "1"))
-        wLinienbreite2 = CInt(GetSetting(Reg1, Reg6, "LinienBreite2", "1"))
+        wLinienbreite = CSng(GetSetting(Reg1, Reg6, "LinienBreite", "1"))
+        wLinienbreite2 = CSng(GetSetting(Reg1, Reg6, "LinienBreite2", "1"))
         wTransparenz = CSng(GetSetting(Reg1, Reg6, "Transparenz", "80"))
         wTransparenz2 = CSng(GetSetting(Reg1, Reg6, "Transparenz2", "80"))
 

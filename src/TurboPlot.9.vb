@@ -13,6 +13,10 @@ Partial Public Class TurboPlot
         ' Listbox der Wertetabelle leeren
         If xWertetabelle.Items.Count > 0 Then xWertetabelle.Items.Clear()
         If yWertetabelle.Items.Count > 0 Then yWertetabelle.Items.Clear()
+        ListPunktfarbe.Items.Clear()
+        ListPunktArt.Items.Clear()
+        ListPunktBreite.Items.Clear()
+        ListPunktGroesse.Items.Clear()
 
         Pfeilart = 4
 
@@ -252,8 +256,8 @@ Partial Public Class TurboPlot
                 wfuellfarbe6 = CInt(sReader.ReadLine())
                 wLinienart = CInt(sReader.ReadLine())
                 wLinienart2 = CInt(sReader.ReadLine())
-                wLinienbreite = CInt(sReader.ReadLine())
-                wLinienbreite2 = CInt(sReader.ReadLine())
+                wLinienbreite = CSng(sReader.ReadLine())
+                wLinienbreite2 = CSng(sReader.ReadLine())
                 wTransparenz = CSng(sReader.ReadLine())
                 wTransparenz2 = CSng(sReader.ReadLine())
                 cmdfuellfarbe1.BackColor = FarbConverter.Farbe(wfuellfarbe1)
@@ -719,7 +723,7 @@ Partial Public Class TurboPlot
         Linie.Linienfarbe = wRandfarbe
         Linie.ShowDialog()
         wLinienart = Linie.Linienart
-        wLinienbreite = CInt(Linie.Linienbreite)
+        wLinienbreite = CSng(Linie.Linienbreite)
         wRandfarbe = Linie.Linienfarbe
         Vorschauzeichnen()
     End Sub
@@ -732,7 +736,7 @@ Partial Public Class TurboPlot
         Linie.Linienfarbe = wRandfarbe2
         Linie.ShowDialog()
         wLinienart2 = Linie.Linienart
-        wLinienbreite2 = CInt(Linie.Linienbreite)
+        wLinienbreite2 = CSng(Linie.Linienbreite)
         wRandfarbe2 = Linie.Linienfarbe
         Vorschauzeichnen()
     End Sub

@@ -60,8 +60,9 @@ Partial Public Class TurboPlot
     Dim TreffP, Mittelwert, sigma As Single
     Dim TreffP2, Mittelwert2, sigma2 As Single
     Dim kvon, kbis, deltak, k1, k2, wk1, wk2, wk3, wk4 As Integer
-    Dim wLinienart, wLinienbreite, wRandfarbe, wfuellfarbe, wfuellfarbe1, wfuellfarbe2, wfuellfarbe3 As Integer
-    Dim wLinienart2, wLinienbreite2, wRandfarbe2, wfuellfarbe4, wfuellfarbe5, wfuellfarbe6 As Integer
+    Dim wLinienart, wRandfarbe, wfuellfarbe, wfuellfarbe1, wfuellfarbe2, wfuellfarbe3 As Integer
+    Dim wLinienart2, wRandfarbe2, wfuellfarbe4, wfuellfarbe5, wfuellfarbe6 As Integer
+    Dim wLinienbreite, wLinienbreite2 As Single
     Dim w1fuellfarbe1, w2fuellfarbe2, w3fuellfarbe3, w4fuellfarbe4, w5fuellfarbe5, w6fuellfarbe6 As Integer
     'Transparenzen der Füllfarben
     Dim wTransparenz, walpha As Single

@@ -215,7 +215,7 @@ Public Class GrafikObjekteTests
         Assert.Equal(5 + 14 + 5, Kinds(Draw(p, "btnPyramide")).Split(","c).Length - 1)
     End Sub
 
-    ''' <summary>Cone and truncated cone stand where the cursor is, as the other solids do.</summary>
+    ''' <summary>Cone and truncated cone stand where the cursor is, their top at it, as the other solids do.</summary>
     <Fact>
     Public Sub ConeAndTruncatedConeFollowTheCursor()
         Dim p = Pane("TabPage2", grouping:=True)
@@ -227,8 +227,7 @@ Public Class GrafikObjekteTests
                     Return OnUi(Function() Host.Word.ActiveDocument.Shapes(1).Top) - top
                 End Function).ToArray()
             OnUi(Sub() Host.Word.ActiveDocument.InsertionTop = 72.0F * 2.5F / 2.54F)
-            Assert.InRange(tops(0), 0, 200)
-            Assert.Equal(tops(0), tops(1), 2)
+            Assert.Equal({0F, 0F}, tops.Select(Function(t) CSng(Math.Round(t, 2))))
         Next
     End Sub
 

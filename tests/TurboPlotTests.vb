@@ -299,6 +299,62 @@ Public Class TurboPlotTests
         Assert.Equal(11, Shapes(Draw(p), "Rectangle").Count)
     End Sub
 
+    <Fact>
+    Public Sub BarBorderWidthsAreDrawnKeptAndLoadedBackAsChosen()
+        Dim p = NewPane()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "turboplot-widths.txt")
+        IO.File.Delete(file)
+        OnUi(Sub()
+                 Fill(p, "txtnStichprobe", "4", "txtnStichprobe2", "4")
+                 Check(p, "ChkBnk", "ChkBnk2")
+             End Sub)
+        Answering(Sub() Click(p, "Button3"), Function(f) Pick(f, "Stil1", 0.5D))
+        Answering(Sub() Click(p, "Button15"), Function(f) Pick(f, "Stil1", 1.5D))
+        Dim doc = Draw(p)
+        Assert.Equal(Shapes(doc, "Rectangle").Count, Shapes(doc, "Rectangle", " 0.5pt ").Count + Shapes(doc, "Rectangle", " 1.5pt ").Count)
+        Assert.NotEmpty(Shapes(doc, "Rectangle", " 0.5pt "))
+        Answering(Sub() Click(p, "BtnSave"), Function(f) SaveAs(f, file))
+        ' The dialogs reopen with the widths: in a new pane from the kept settings, then here after loading the file.
+        Dim widths As New List(Of Decimal)
+        Dim read = Function(f As Form)
+                       widths.Add(Member(Of NumericUpDown)(f, "spnpt").Value)
+                       Return False
+                   End Function
+        Answering(Sub()
+                      Dim form As New Form
+                      Dim again As New MathGraphAddIn.TurboPlot
+                      form.Controls.Add(again)
+                      form.Show()
+                      Click(again, "Button3")
+                      Click(again, "Button15")
+                      form.Close()
+                  End Sub, read)
+        Answering(Sub() Click(p, "Button15"), Function(f) Pick(f, "Stil1", 3))
+        Answering(Sub() Click(p, "BtnLoad"), Function(f) SaveAs(f, file))
+        Answering(Sub()
+                      Click(p, "Button3")
+                      Click(p, "Button15")
+                  End Sub, read)
+        Assert.Equal({0.5D, 1.5D, 0.5D, 1.5D}, widths)
+    End Sub
+
+    <Fact>
+    Public Sub PointAddedAfterTheDefaultsHasTheKindChosen()
+        Dim p = NewPane()
+        Dim styles As New Queue(Of String)({"PunktStil3", "PunktStil2"})
+        Answering(Sub()
+                      For Each xy In {"1", "2"}
+                          Click(p, "cmdMesspunktfarbe")
+                          Fill(p, "xwertMess", xy, "ywertMess", xy)
+                          Click(p, "Button4")
+                          If xy = "1" Then Click(p, "cmdDefault")
+                      Next
+                  End Sub, Function(f) Pick(f, styles.Dequeue()))
+        Dim doc = Draw(p)
+        Assert.Empty(Shapes(doc, "Rectangle"))
+        Assert.Single(Shapes(doc, "Oval"))
+    End Sub
+
 #Region "Helpers"
 
     ''' <summary>The pane reset by its own "Standard" button, with no distribution or function shown.</summary>
