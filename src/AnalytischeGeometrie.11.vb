@@ -108,9 +108,13 @@ Partial Public Class AnalytischeGeometrie
 
         ' Outside the figure the image stays FloralWhite, which matches the PictureBox background
         ' set below.
-        g.FillRectangle(New SolidBrush(Color.FloralWhite), 0, 0, 512, 512)
+        Using br As New SolidBrush(Color.FloralWhite)
+            g.FillRectangle(br, 0, 0, 512, 512)
+        End Using
 
-        g.FillRectangle(New SolidBrush(Color.White), 0, 0, CInt((b - a) + mm_to_pt(10)), CInt((d - c) + mm_to_pt(10)))
+        Using br As New SolidBrush(Color.White)
+            g.FillRectangle(br, 0, 0, CInt((b - a) + mm_to_pt(10)), CInt((d - c) + mm_to_pt(10)))
+        End Using
 
         PictureBox5.BackColor = Color.FloralWhite
 
@@ -295,13 +299,13 @@ Partial Public Class AnalytischeGeometrie
                     x = -cm_to_pt(y / 2) - a + mm_to_pt(5)
                     ' Str puts a leading space before non-negative numbers, and Trim removes it.
                     q = Trim(Str(y * x1inverseEinheit))
-                    ' The decimals here follow y2invers. Below 1 a value gets one decimal, and
+                    ' The decimals here follow x1inverseEinheit. Below 1 a value gets one decimal, and
                     ' below 0.1 the next test replaces that with two.
-                    If y2invers < 1 Then
+                    If x1inverseEinheit < 1 Then
                         q = Trim(RundDbl(y * x1inverseEinheit, 1))
                     End If
 
-                    If y2invers < 0.1 Then
+                    If x1inverseEinheit < 0.1 Then
                         q = Trim(RundDbl(y * x1inverseEinheit, 2))
                     End If
 
@@ -577,7 +581,9 @@ Partial Public Class AnalytischeGeometrie
                     g.DrawRectangle(myPen, CInt(xx - mm_to_pt(0.5 * ListPunktGroesse.Items(j))), CInt(yy - mm_to_pt(0.5 * ListPunktGroesse.Items(j))), CInt(mm_to_pt(ListPunktGroesse.Items(j))), CInt(mm_to_pt(ListPunktGroesse.Items(j))))
 
                 Case 4
-                    g.FillEllipse(New SolidBrush(ColorTranslator.FromOle(ListPunktfarbe.Items(j))), CInt(xx - mm_to_pt(0.5 * ListPunktGroesse.Items(j))), CInt(yy - mm_to_pt(0.5 * ListPunktGroesse.Items(j))), CInt(mm_to_pt(ListPunktGroesse.Items(j))), mm_to_pt(ListPunktGroesse.Items(j)))
+                    Using br As New SolidBrush(ColorTranslator.FromOle(ListPunktfarbe.Items(j)))
+                        g.FillEllipse(br, CInt(xx - mm_to_pt(0.5 * ListPunktGroesse.Items(j))), CInt(yy - mm_to_pt(0.5 * ListPunktGroesse.Items(j))), CInt(mm_to_pt(ListPunktGroesse.Items(j))), mm_to_pt(ListPunktGroesse.Items(j)))
+                    End Using
 
                     'selber eingefügt 25.3.13
                 Case 5
@@ -627,12 +633,14 @@ Partial Public Class AnalytischeGeometrie
 
                 Next j
 
-                ' The fill is painted after the outline, so it covers the inner half of the
-                ' outline stroke.
-                g.DrawPolygon(myPen, Punkteart)
+                ' The fill is painted before the outline, so the whole outline stroke stays
+                ' visible.
                 ' Alpha is 255 − 255 · T / 100, so a transparency of 40 gives 153. Values above
                 ' 100 make the alpha negative, and FromArgb rejects that.
-                g.FillPolygon(New SolidBrush(Color.FromArgb(255 - (255 * ListTransparenz.Items(k) / 100), FarbConverter.ColorRed(ListFuellFarbe.Items(k)), FarbConverter.ColorGreen(ListFuellFarbe.Items(k)), FarbConverter.ColorBlue(ListFuellFarbe.Items(k)))), Punkteart)
+                Using br As New SolidBrush(Color.FromArgb(255 - (255 * ListTransparenz.Items(k) / 100), FarbConverter.ColorRed(ListFuellFarbe.Items(k)), FarbConverter.ColorGreen(ListFuellFarbe.Items(k)), FarbConverter.ColorBlue(ListFuellFarbe.Items(k))))
+                    g.FillPolygon(br, Punkteart)
+                End Using
+                g.DrawPolygon(myPen, Punkteart)
 
 
             Else
@@ -663,10 +671,11 @@ Partial Public Class AnalytischeGeometrie
                 If ListVektorPfeile.Items(k) = 2 Then
                     ' The cap size is 8 wide and 16 long, in multiples of the pen width, so wider
                     ' lines get larger heads.
-                    Dim pfeil As New System.Drawing.Drawing2D.AdjustableArrowCap(8, 16)
-                    myPen.CustomEndCap = pfeil
+                    Using pfeil As New System.Drawing.Drawing2D.AdjustableArrowCap(8, 16)
+                        myPen.CustomEndCap = pfeil
 
-                    g.DrawLine(myPen, Punkteart(0), Punkteart(1))
+                        g.DrawLine(myPen, Punkteart(0), Punkteart(1))
+                    End Using
                 Else
                     ' This resets the cap so an arrowhead set for an earlier vector does not carry
                     ' over to a plain segment.
