@@ -359,10 +359,11 @@ Partial Public Class AnalytischeGeometrie
     ''' gets the dialog's SelectionColor, whatever the dialog returns.
     ''' </summary>
     Private Sub cmdAchsenfarbe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdKaestchenfarbe.Click, cmdAchsenfarbe.Click
-        Dim frm As New Farbauswahl
-        frm.SelectionColor = sender.backcolor
-        frm.ShowDialog()
-        sender.BackColor = frm.SelectionColor
+        Using frm As New Farbauswahl
+            frm.SelectionColor = sender.backcolor
+            frm.ShowDialog()
+            sender.BackColor = frm.SelectionColor
+        End Using
     End Sub
 
 
