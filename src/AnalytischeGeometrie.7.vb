@@ -45,7 +45,7 @@ Partial Public Class AnalytischeGeometrie
         ' Triangle case: all four coefficients are nonzero, so each axis has one intercept. The
         ' limit of 30 is checked only here. The block then adds three points, so the list can grow
         ' past 30. For 2x + 3y + 6z = 6 the points are (3|0|0), (0|2|0) and (0|0|1).
-        If KoeffA <> 0 And KoeffB <> 0 And KoeffC <> 0 And KoeffD <> 0 And Punktliste.Items.Count < 30 Then
+        If KoeffA <> 0 And KoeffB <> 0 And KoeffC <> 0 And KoeffD <> 0 And Punktliste.Items.Count < 30 And FreieBuchstaben() >= 3 Then
             ' KoeffA is nonzero in this block, so the division is defined.
             Antwort = Str(KoeffD / KoeffA)
             x = CSng(CDbl(KommaPunkt(Antwort)))
@@ -166,7 +166,7 @@ Partial Public Class AnalytischeGeometrie
         ' Plane x = D/A, parallel to the y-z plane. It is drawn as a rectangle A, B, C, D. This
         ' block does not test KoeffD, so D = 0 gives a rectangle in the plane x = 0. For A = 2, D
         ' = 6, xMax = 5 and yMax = 4, the points are (3|0|0), (3|5|0), (3|5|4) and (3|0|4).
-        If KoeffA <> 0 And KoeffB = 0 And KoeffC = 0 And Punktliste.Items.Count < 30 Then
+        If KoeffA <> 0 And KoeffB = 0 And KoeffC = 0 And Punktliste.Items.Count < 30 And FreieBuchstaben() >= 4 Then
             Antwort = Str(KoeffD / KoeffA)
             x = CSng(CDbl(KommaPunkt(Antwort)))
             Antwort = Format(x, "0.00")
@@ -289,7 +289,7 @@ Partial Public Class AnalytischeGeometrie
         End If
         ' Plane y = D/B, parallel to the x-z plane. For B = 2, D = 4, XYeinsetzen = 8 and yMax =
         ' 4, the rectangle is (0|2|0), (8|2|0), (8|2|4) and (0|2|4).
-        If KoeffA = 0 And KoeffB <> 0 And KoeffC = 0 And KoeffD <> 0 And Punktliste.Items.Count < 30 Then
+        If KoeffA = 0 And KoeffB <> 0 And KoeffC = 0 And KoeffD <> 0 And Punktliste.Items.Count < 30 And FreieBuchstaben() >= 4 Then
             Antwort = Str(KoeffD / KoeffB)
             x = CSng(CDbl(KommaPunkt(Antwort)))
             Antwort = Format(x, "0.00")
@@ -411,7 +411,7 @@ Partial Public Class AnalytischeGeometrie
 
         ' Plane z = D/C, parallel to the x-y plane. For C = 2, D = 6, XYeinsetzen = 8 and xMax =
         ' 5, the rectangle is (0|0|3), (8|0|3), (8|5|3) and (0|5|3).
-        If KoeffA = 0 And KoeffB = 0 And KoeffC <> 0 And KoeffD <> 0 And Punktliste.Items.Count < 30 Then
+        If KoeffA = 0 And KoeffB = 0 And KoeffC <> 0 And KoeffD <> 0 And Punktliste.Items.Count < 30 And FreieBuchstaben() >= 4 Then
             Antwort = Str(KoeffD / KoeffC)
             x = CSng(CDbl(KommaPunkt(Antwort)))
             Antwort = Format(x, "0.00")
@@ -531,7 +531,7 @@ Partial Public Class AnalytischeGeometrie
         ' Plane parallel to the z axis. The rectangle stands on the line where the plane meets the
         ' x-y plane, up to height PunktYMax. For 2x + 3y = 6 and yMax = 4, the points are (3|0|0),
         ' (0|2|0), (0|2|4) and (3|0|4).
-        If KoeffA <> 0 And KoeffB <> 0 And KoeffC = 0 And KoeffD <> 0 And Punktliste.Items.Count < 30 Then
+        If KoeffA <> 0 And KoeffB <> 0 And KoeffC = 0 And KoeffD <> 0 And Punktliste.Items.Count < 30 And FreieBuchstaben() >= 4 Then
             Antwort = Str(KoeffD / KoeffA)
             x = CSng(CDbl(KommaPunkt(Antwort)))
             Antwort = Format(x, "0.00")
@@ -656,7 +656,7 @@ Partial Public Class AnalytischeGeometrie
         ' Plane parallel to the x axis. The rectangle runs from the y-z trace out to x =
         ' XYeinsetzen. For 3y + 6z = 6 and XYeinsetzen = 8, the points are (0|2|0), (0|0|1),
         ' (8|0|1) and (8|2|0).
-        If KoeffA = 0 And KoeffB <> 0 And KoeffC <> 0 And KoeffD <> 0 And Punktliste.Items.Count < 30 Then
+        If KoeffA = 0 And KoeffB <> 0 And KoeffC <> 0 And KoeffD <> 0 And Punktliste.Items.Count < 30 And FreieBuchstaben() >= 4 Then
             Antwort = Str(KoeffD / KoeffB)
             x = CSng(CDbl(KommaPunkt(Antwort)))
             Antwort = Format(x, "0.00")
@@ -784,7 +784,7 @@ Partial Public Class AnalytischeGeometrie
         ' Plane parallel to the y axis. The rectangle runs from the x-z trace along y up to
         ' PunktXMax. For 2x + 3z = 6 and xMax = 5, the points are (3|0|0), (3|5|0), (0|5|2) and
         ' (0|0|2).
-        If KoeffA <> 0 And KoeffB = 0 And KoeffC <> 0 And KoeffD <> 0 And Punktliste.Items.Count < 30 Then
+        If KoeffA <> 0 And KoeffB = 0 And KoeffC <> 0 And KoeffD <> 0 And Punktliste.Items.Count < 30 And FreieBuchstaben() >= 4 Then
             Antwort = Str(KoeffD / KoeffA)
             x = CSng(CDbl(KommaPunkt(Antwort)))
             Antwort = Format(x, "0.00")
@@ -909,5 +909,18 @@ Partial Public Class AnalytischeGeometrie
         ' with unchanged lists.
         zeichnenVorschau()
     End Sub
+
+    ' Counts the letters of Alphabet that no existing point uses as its label.
+    Private Function FreieBuchstaben() As Integer
+        Dim Belegt As String = ""
+        Dim Anzahl As Integer = 0
+        For i As Integer = 0 To Punktliste.Items.Count - 1
+            Belegt = Belegt + CStr(Punktliste.Items(i)).Substring(0, 1)
+        Next
+        For i As Integer = 0 To 25
+            If InStr(Belegt, Alphabet.Substring(i, 1)) = 0 Then Anzahl = Anzahl + 1
+        Next
+        Return Anzahl
+    End Function
 
 End Class
