@@ -89,7 +89,7 @@ Partial Public Class AnalytischeGeometrie
 
         'Punkte berechnen und eintragen
 
-        If Punktliste.Items.Count < 30 Then
+        If Punktliste.Items.Count < 30 AndAlso FreieBuchstaben() >= 9 Then
 
             'PunktNameO Für den Punkt O ------------------------------------------------------------------------------------- 
             x1Str = "   0,00"
