@@ -51,7 +51,7 @@ Partial Public Class AnalytischeGeometrie
     Friend WithEvents minx1lbl As System.Windows.Forms.Label
 
     ' Sichere globale Angaben
-    Const Alphabet As String = "ABCDEFGHIJKLMNOPQRSTUVWYXZ" 'Die gute alte Variante
+    Const Alphabet As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZ" 'Die gute alte Variante
     ''' <summary>
     ''' These are class fields, so every method reads and overwrites the same values. A method that
     ''' calls another can find them changed on return. Single keeps about seven significant digits,
