@@ -34,6 +34,7 @@ Partial Public Class GrafikObjekte
         If chkGruppierung.Checked Then Gruppierung = True
 
         WdApp.Application.ScreenUpdating = False
+        Try
 
         With WdApp.ActiveDocument.Shapes
             ' Index of the first shape added by this run. Grouping starts from it, so it must be
@@ -254,8 +255,10 @@ Partial Public Class GrafikObjekte
             End If
         End With
 
-        ' Screen updating is switched on again only when drawing reaches this point.
-        WdApp.Application.ScreenUpdating = True
+        Finally
+            ' Screen updating is switched on again however drawing ends.
+            WdApp.Application.ScreenUpdating = True
+        End Try
 
     End Sub
 
@@ -374,6 +377,7 @@ Partial Public Class GrafikObjekte
         Fuellfarbe = k.Fuellfarbe
         Randfarbe = k.Randfarbe
         Transparenz = k.Transparenz
+        k.Dispose()
 
     End Sub
 
