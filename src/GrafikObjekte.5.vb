@@ -169,6 +169,8 @@ Partial Public Class GrafikObjekte
         ListLinienBreite.Items.Add(Linienbreite) : ListLinienArt.Items.Add(Linienart) : ListTransparenz.Items.Add(Transparenz)
         Polygonliste.Items.Add("ABFE") : ListFuellFarbe.Items.Add(Fuellfarbe) : ListRandFarbe.Items.Add(Randfarbe)
         ListLinienBreite.Items.Add(Linienbreite) : ListLinienArt.Items.Add(Linienart) : ListTransparenz.Items.Add(Transparenz)
+        Polygonliste.Items.Add("EFGH") : ListFuellFarbe.Items.Add(Fuellfarbe) : ListRandFarbe.Items.Add(Randfarbe)
+        ListLinienBreite.Items.Add(Linienbreite) : ListLinienArt.Items.Add(Linienart) : ListTransparenz.Items.Add(Transparenz)
         Polygonliste.Items.Add("AB") : ListFuellFarbe.Items.Add(Fuellfarbe) : ListRandFarbe.Items.Add(Randfarbe)
         ListLinienBreite.Items.Add(Linienbreite) : ListLinienArt.Items.Add(Linienart) : ListTransparenz.Items.Add(Transparenz)
         Polygonliste.Items.Add("BF") : ListFuellFarbe.Items.Add(Fuellfarbe) : ListRandFarbe.Items.Add(Randfarbe)
