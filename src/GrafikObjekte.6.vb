@@ -525,6 +525,7 @@ Partial Public Class GrafikObjekte
         PunktBreite = Formatdialog.Punktbreite
         PunktFarbe = Formatdialog.Punktfarbe
         PunktGroesse = Formatdialog.Punktgroesse
+        Formatdialog.Dispose()
 
     End Sub
 
