@@ -106,12 +106,14 @@ Partial Public Class GrafikObjekte
         ListRandFarbe.Items.Add(Randfarbe2)
         ListLinienBreite.Items.Add(Linienbreite2)
         ListLinienArt.Items.Add(Linienart2)
+        ListTransparenz.Items.Add(Transparenz)
 
         Polygonliste.Items.Add("BD")
         ListFuellFarbe.Items.Add(Fuellfarbe)
         ListRandFarbe.Items.Add(Randfarbe2)
         ListLinienBreite.Items.Add(Linienbreite2)
         ListLinienArt.Items.Add(Linienart2)
+        ListTransparenz.Items.Add(Transparenz)
       End If
 
       flag2d = True
