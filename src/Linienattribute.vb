@@ -18,6 +18,7 @@ Public Class Linienattribute
         Farbe.SelectionColor = cmdFarbe1.BackColor
         Farbe.ShowDialog()
         cmdFarbe1.BackColor = Farbe.SelectionColor
+        Farbe.Dispose()
 
 
     End Sub
@@ -50,7 +51,9 @@ Public Class Linienattribute
         Dim Feld As New Rectangle(50, 25, 70, 90)
         Dim g As Graphics = GroupBox1.CreateGraphics
         ' Clearing first stops a thinner redraw leaving traces of a wider earlier line.
-        g.FillRectangle(New SolidBrush(GroupBox1.BackColor), Feld)
+        Using Pinsel As New SolidBrush(GroupBox1.BackColor)
+            g.FillRectangle(Pinsel, Feld)
+        End Using
         Stift.DashStyle = System.Drawing.Drawing2D.DashStyle.Solid
         ' The preview pen is twice the chosen width, so 1.5 draws a 3-pixel line.
         Stift.Width = spnpt.Value * 2
@@ -71,6 +74,8 @@ Public Class Linienattribute
         Stift.DashStyle = System.Drawing.Drawing2D.DashStyle.DashDotDot
         Stift.Width = spnpt.Value * 2
         g.DrawLine(Stift, 50, 110, 50 + 70, 110)
+        Stift.Dispose()
+        g.Dispose()
 
     End Sub
 
