@@ -23,6 +23,7 @@ Public Class Linienwahl
         frmFarbAuswahl.SelectionColor = sender.BackColor
         frmFarbAuswahl.ShowDialog()
         sender.BackColor = frmFarbAuswahl.SelectionColor
+        frmFarbAuswahl.Dispose()
         zeichnen()
     End Sub
 
@@ -69,7 +70,9 @@ Public Class Linienwahl
 
         mygs = GroupBox1.CreateGraphics
         ' Clearing first stops a thinner line from leaving earlier, wider strokes visible.
-        mygs.FillRectangle(New SolidBrush(GroupBox1.BackColor), rect)
+        Using br As New SolidBrush(GroupBox1.BackColor)
+            mygs.FillRectangle(br, rect)
+        End Using
         pn.DashStyle = Drawing2D.DashStyle.Solid
         ' The preview uses twice the width, e.g. 4 pt draws 8 pixels.
         pn.Width = spnpt.Value * 2
@@ -90,6 +93,8 @@ Public Class Linienwahl
         pn.DashStyle = Drawing2D.DashStyle.DashDotDot
         pn.Width = spnpt.Value * 2
         mygs.DrawLine(pn, 50, 110, 120, 110)
+        pn.Dispose()
+        mygs.Dispose()
 
         If tFarbeFlag Then
             cmdFarbe2.visible = True
