@@ -22,6 +22,7 @@ Public Class PolygonAttribute
         frmfarbe.SelectionColor = sender.BackColor
         frmfarbe.ShowDialog()
         sender.BackColor = frmfarbe.SelectionColor
+        frmfarbe.Dispose()
     End Sub
 
     Private Sub Linienwahl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -61,7 +62,9 @@ Public Class PolygonAttribute
         GrafikObjekt = Me.GroupBox1.CreateGraphics
         ' The preview area is cleared first because CreateGraphics draws straight on screen, so a
         ' thinner pen would leave wider old strokes behind.
-        GrafikObjekt.FillRectangle(New SolidBrush(Me.GroupBox1.BackColor), mySpot)
+        Dim Pinsel As New SolidBrush(Me.GroupBox1.BackColor)
+        GrafikObjekt.FillRectangle(Pinsel, mySpot)
+        Pinsel.Dispose()
         MyPen.DashStyle = Drawing2D.DashStyle.Solid
         ' The preview width is doubled, so 0.25 draws a 0.5-pixel line.
         MyPen.Width = spnpt.Value * 2
@@ -78,6 +81,8 @@ Public Class PolygonAttribute
         MyPen.DashStyle = Drawing2D.DashStyle.DashDotDot
         MyPen.Width = spnpt.Value * 2
         GrafikObjekt.DrawLine(MyPen, 50, 110, 120, 110)
+        MyPen.Dispose()
+        GrafikObjekt.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
