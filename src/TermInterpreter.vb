@@ -27,6 +27,7 @@ Friend Class TermInterpreter
     ''' Indices 1 to 5 are read when a term refers to y1 to y5.
     ''' </summary>
     Public fktTerm(8) As String 'Magnetspeicher für Selektor y1,y2,...
+    Private yTiefe As Integer 'Schachtelungstiefe der Verweise y1 bis y5
 
     ''' <summary>
     ''' Evaluates the term once at x = 0, t = 1, n = 0. Only syntax, overflow, unknown-function and
@@ -126,7 +127,8 @@ Friend Class TermInterpreter
     End Function
 
     ''' <summary>
-    ''' Returns the rightmost position of a character from Such outside all brackets, or 0. Scanning
+    ''' Returns the rightmost position of a character from Such outside all brackets, or 0. A sign
+    ''' directly after *, / or ^ belongs to its operand and is not taken, so "2^-3" splits at "^". Scanning
     ''' backwards, "(" raises and ")" lowers tiefe, so tiefe is 0 only at top level. Taking the
     ''' rightmost match makes chains left-associative: "8-3-2" splits into "8-3" and "2", giving 3.
     ''' </summary>
@@ -141,7 +143,7 @@ Friend Class TermInterpreter
             If zeichen = ")" Then
                 tiefe = tiefe - 1
             End If
-            If InStr(Such, zeichen) > 0 And tiefe = 0 Then
+            If InStr(Such, zeichen) > 0 And tiefe = 0 AndAlso (InStr("+-", zeichen) = 0 OrElse i = 1 OrElse InStr("*/^", Mid(Term, i - 1, 1)) = 0) Then
                 pos = i
             End If
             If pos > 0 Then Exit For
@@ -328,7 +330,13 @@ Friend Class TermInterpreter
                 Fehler = Fehlermeldung(5)
                 FehlerFlag = True
             End If
-            fWert = operation(op, Wert(links, x, t, n), Wert(rechts, x, t, n))
+            arg = Wert(links, x, t, n)
+            Dim fehlerLinks As String = Fehler
+            fWert = operation(op, arg, Wert(rechts, x, t, n))
+            If fehlerLinks <> "" And Fehler = "" Then
+                Fehler = fehlerLinks
+                FehlerFlag = True
+            End If
         Else
             ' With no top-level operator, the term is a function call or a single operand. The
             ' leading run of letters is the function name, so "sin(x)" gives "sin". The loop stops
@@ -358,7 +366,7 @@ Friend Class TermInterpreter
                     fWert = arg * arg
                 Case "exp"
                     arg = fWert(Mid(Term, 4), x, t, n)
-                    If arg < 700 Then
+                    If arg < Math.Log(Single.MaxValue) Then
                         fWert = Math.Exp(arg)
                     Else
                         fWert = 0
@@ -558,9 +566,9 @@ Friend Class TermInterpreter
                     fWert = Math.Floor(fWert(Mid(Term, Len(fkt) + 1), x, t, n))
                 Case "fak"
                     arg = fWert(Mid(Term, 4), x, t, n)
-                    ' Only whole numbers 0 to 139 are accepted; negative or fractional arguments
+                    ' Only whole numbers 0 to 34 are accepted; negative or fractional arguments
                     ' also report overflow. fak(0) = 1 because the loop does not run.
-                    If Int(arg) = arg And arg >= 0 And arg < 140 Then
+                    If Int(arg) = arg And arg >= 0 And arg < 35 Then
                         hilf = 1
                         For zaehler = 1 To arg
                             hilf = hilf * zaehler
@@ -715,12 +723,15 @@ Friend Class TermInterpreter
                     If Term = "x" Or Term = "a" Or Term = "b" Or Term = "c" Or Term = "d" Or Term = "t" Or Term = "n" Or Term = "pi" Or Term = "e" Or isNumber(Term) Then
                         fWert = Wert(Term, x, t, n)
                     Else
+                        ' Without a cycle, the five stored terms nest at most five deep.
+                        yTiefe = yTiefe + 1
+                        Try
                         Select Case Term
                             ' Evaluates the stored term of graph 1. A stored term that contains
                             ' "y1" itself is refused as recursion. A leading "y" is dropped and
                             ' the rest trimmed before evaluation.
                             Case "y1"
-                                If InStr(fktTerm(1), "y1") = 0 Then
+                                If InStr(fktTerm(1), "y1") = 0 And yTiefe <= 5 Then
                                     ytext = fktTerm(1)
                                     If Left(ytext & " ", 1) = "y" Then
                                         ytext = Trim(Mid(ytext & "  ", 2))
@@ -733,7 +744,7 @@ Friend Class TermInterpreter
                                 End If
                             ' Same rule as y1 for y2 to y5.
                             Case "y2"
-                                If InStr(fktTerm(2), "y2") = 0 Then
+                                If InStr(fktTerm(2), "y2") = 0 And yTiefe <= 5 Then
                                     ytext = fktTerm(2)
                                     If Left(ytext & " ", 1) = "y" Then
                                         ytext = Trim(Mid(ytext & "  ", 2))
@@ -745,7 +756,7 @@ Friend Class TermInterpreter
                                     FehlerFlag = True
                                 End If
                             Case "y3"
-                                If InStr(fktTerm(3), "y3") = 0 Then
+                                If InStr(fktTerm(3), "y3") = 0 And yTiefe <= 5 Then
                                     ytext = fktTerm(3)
                                     If Left(ytext & " ", 1) = "y" Then
                                         ytext = Trim(Mid(ytext & "  ", 2))
@@ -757,7 +768,7 @@ Friend Class TermInterpreter
                                     FehlerFlag = True
                                 End If
                             Case "y4"
-                                If InStr(fktTerm(4), "y4") = 0 Then
+                                If InStr(fktTerm(4), "y4") = 0 And yTiefe <= 5 Then
                                     ytext = fktTerm(4)
                                     If Left(ytext & " ", 1) = "y" Then
                                         ytext = Trim(Mid(ytext & "  ", 2))
@@ -769,7 +780,7 @@ Friend Class TermInterpreter
                                     FehlerFlag = True
                                 End If
                             Case "y5"
-                                If InStr(fktTerm(5), "y5") = 0 Then
+                                If InStr(fktTerm(5), "y5") = 0 And yTiefe <= 5 Then
                                     ytext = fktTerm(5)
                                     If Left(ytext & " ", 1) = "y" Then
                                         ytext = Trim(Mid(ytext & "  ", 2))
@@ -785,6 +796,9 @@ Friend Class TermInterpreter
                                 Fehler = Fehlermeldung(4)
                                 FehlerFlag = True
                         End Select
+                        Finally
+                            yTiefe = yTiefe - 1
+                        End Try
                     End If
             End Select
         End If
@@ -833,7 +847,7 @@ Friend Class TermInterpreter
     End Function
 
     Private Function arccosh(x As Single) As Single
-        If x > 1 Then
+        If x >= 1 Then
             arccosh = Math.Log(x + Math.Sqrt(x * x - 1))
         Else
             Fehler = Fehlermeldung(1)
@@ -1051,6 +1065,8 @@ Friend Class TermInterpreter
     Public Function DBinomial(k As Integer, n As Integer, p As Single) As Single
         If n > 100 Then
             DBinomial = DNormal(k, n * p, Math.Sqrt(n * p * (1 - p)))
+        ElseIf k > n Then
+            DBinomial = 0
         Else
             DBinomial = Comb(n, n - k) * p ^ k * (1 - p) ^ (n - k)
         End If
