@@ -37,6 +37,12 @@ Partial Public Class TurboPlot
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
+            If disposing Then
+                g.Dispose()
+                BitMap.Dispose()
+                myPen.Dispose()
+                RBPen.Dispose()
+            End If
         Finally
             MyBase.Dispose(disposing)
         End Try
