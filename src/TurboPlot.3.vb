@@ -61,8 +61,9 @@ Partial Public Class TurboPlot
         Dim y, Differenz As Single
 
         Differenz = Abs(MaxWert - Minwert)  ' Differenz Max - Min
-        ' Equal maximum and minimum make Log10 return negative infinity, and converting that to
-        ' Integer raises an OverflowException.
+        ' Equal maximum and minimum would make Log10 return negative infinity, so a zero span
+        ' is taken as 1 and yields the smallest step.
+        If Differenz = 0 Then Differenz = 1
         a = Truncate(Log10(Differenz))
         ' Truncate rounds toward zero, so a span below 1 needs one step down: 0.05 gives -1.3,
         ' truncated to -1, then -2.
