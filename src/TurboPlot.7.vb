@@ -111,6 +111,7 @@ Partial Public Class TurboPlot
         txtFkt2.Text = normstr(txtFkt2.Text)
         txtFkt3.Text = normstr(txtFkt3.Text)
         txtFkt4.Text = normstr(txtFkt4.Text)
+        txtFkt5.Text = normstr(txtFkt5.Text)
         txtpfkt1.Text = normstr(txtpfkt1.Text)
         txtpfkt2.Text = normstr(txtpfkt2.Text)
         txtSenkr1.Text = normstr(txtSenkr1.Text)
