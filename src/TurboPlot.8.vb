@@ -41,6 +41,7 @@ Partial Public Class TurboPlot
     Private Sub txtt1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtt2.Leave, txtt1.Leave, _
     ywertMess.Leave, xwertMess.Leave, txtyMax.Leave, txtyMin.Leave, txtxMax.Leave, _
     txtxMin.Leave
+        Interpreter.FehlerFlag = False
         sender.Text = normstr(sender.Text)
         If sender.Text <> "" Then
             x = Interpreter.fWert(sender.Text, x, 1, 0)
@@ -57,6 +58,7 @@ Partial Public Class TurboPlot
         aktualisieren()
     End Sub
     Private Sub Text_Leave3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtyEinheit.Leave, txtxEinheit.Leave
+        Interpreter.FehlerFlag = False
         sender.Text = normstr(sender.Text)
         If sender.Text <> "" Then
             x = Interpreter.fWert(sender.Text, x, 1, 0)
@@ -77,6 +79,7 @@ Partial Public Class TurboPlot
     ''' </summary>
     Private Sub Text_Leave4(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtptreffer.Leave, txtwalpha.Leave, _
     txtwalpha2.Leave, txtptreffer2.Leave
+        Interpreter.FehlerFlag = False
         sender.Text = normstr(sender.Text)
         If sender.Text <> "" Then
             x = Interpreter.fWert(sender.Text, x, 1, 0)
@@ -95,6 +98,7 @@ Partial Public Class TurboPlot
     End Sub
     Private Sub Text_Leave5(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtdt.Leave, txtdp.Leave, _
     txtp2.Leave, txtp1.Leave
+        Interpreter.FehlerFlag = False
         sender.Text = normstr(sender.Text)
         If sender.Text <> "" Then
             x = Interpreter.fWert(sender.Text, x, 1, 0)
@@ -117,6 +121,7 @@ Partial Public Class TurboPlot
                              txtnStichprobe.Leave, _
                              txtk2.Leave, txtk1.Leave, txtk3.Leave, _
                              txtk4.Leave, txtnStichprobe2.Leave
+        Interpreter.FehlerFlag = False
         sender.Text = normstr(sender.Text)
         If sender.Text <> "" Then
             x = Interpreter.fWert(sender.Text, x, 1, 0)
@@ -247,6 +252,9 @@ Partial Public Class TurboPlot
             derStift.Width = Linieneinstellungen(7) / 2
             e2.DrawLine(derStift, 25, 164, 70, 164)
         End If
+        derStift.Dispose()
+        br.Dispose()
+        e2.Dispose()
     End Sub
 
     ''' <summary>
@@ -264,6 +272,9 @@ Partial Public Class TurboPlot
         derStift.DashStyle = Linieneinstellungen(12)
         derStift.Width = Linieneinstellungen(5) / 2
         e1.DrawLine(derStift, 5, 12, 50, 12)
+        derStift.Dispose()
+        br.Dispose()
+        e1.Dispose()
     End Sub
 
     Private Sub init4()
@@ -302,6 +313,10 @@ Partial Public Class TurboPlot
                 e4.DrawLine(derStift, 11, 11, 15, 15)
                 e4.DrawLine(derStift, 11, 15, 15, 11)
         End Select
+        derStift.Dispose()
+        br.Dispose()
+        br1.Dispose()
+        e4.Dispose()
 
     End Sub
 
@@ -336,6 +351,9 @@ Partial Public Class TurboPlot
                 e5.DrawLine(derStift, 11, 11, 15, 15)
                 e5.DrawLine(derStift, 11, 15, 15, 11)
         End Select
+        derStift.Dispose()
+        br1.Dispose()
+        e5.Dispose()
 
     End Sub
 
@@ -353,6 +371,7 @@ Partial Public Class TurboPlot
         nPunktBreite = f.Punktbreite
         nPunktGroesse = f.Punktgroesse
         nPunktFarbe = f.Punktfarbe
+        f.Dispose()
         aktualisieren()
         Vorschauzeichnen()
 
@@ -385,9 +404,9 @@ Partial Public Class TurboPlot
         ' before it is removed, so it can be edited and added again.
         If xWertetabelle.Items.Count > -1 And xWertetabelle.SelectedIndex > -1 Then
             xwertMess.Text = xWertetabelle.Items(xWertetabelle.SelectedIndex).ToString
-            ' Reads y at yWertetabelle's own selection, which equals the x selection only because
-            ' the click handlers keep them in step.
-            ywertMess.Text = yWertetabelle.Items(yWertetabelle.SelectedIndex).ToString
+            ' Reads y at the x selection, since the lists are parallel and the y selection may not
+            ' be in step.
+            ywertMess.Text = yWertetabelle.Items(xWertetabelle.SelectedIndex).ToString
             PunktFarbe = ListPunktfarbe.Items(xWertetabelle.SelectedIndex)
             PunktArt = ListPunktArt.Items(xWertetabelle.SelectedIndex)
             PunktBreite = ListPunktBreite.Items(xWertetabelle.SelectedIndex)
@@ -465,6 +484,7 @@ Partial Public Class TurboPlot
             ListPunktArt.Items(index) = neuPunkt.Punktart
 
         End If
+        neuPunkt.Dispose()
 
 
     End Sub
