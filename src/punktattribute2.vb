@@ -39,5 +39,6 @@ Public Class PunktAttribute2
         farbwahl.ShowDialog()
         Me.cmdpunktfarbe.BackColor = farbwahl.SelectionColor
         Me.SelectionColor = farbwahl.SelectionColor
+        farbwahl.Dispose()
     End Sub
 End Class
