@@ -261,8 +261,8 @@ Partial Public Class AnalytischeGeometrie
                     xStrich0 = -cm_to_pt(yStrich0 / 2) - x1Einh + mm_to_pt(5)
 
                     zahlText = Trim(Str(yStrich0 * x1Einheit))
-                    If x3Einheit < 1 Then zahlText = Trim(RundDbl(yStrich0 * x1Einheit, 1))
-                    If x3Einheit < 0.1 Then zahlText = Trim(RundDbl(yStrich0 * x1Einheit, 2))
+                    If x1Einheit < 1 Then zahlText = Trim(RundDbl(yStrich0 * x1Einheit, 1))
+                    If x1Einheit < 0.1 Then zahlText = Trim(RundDbl(yStrich0 * x1Einheit, 2))
 
                     If (yStrich0 > 0 And chknx1Achse.Checked = False) Or chknx1Achse.Checked = True Then TextAusgabe(zahlText, _
                                     xStart + xStrich0 - mm_to_pt(4), _
