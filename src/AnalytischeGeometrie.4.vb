@@ -80,9 +80,10 @@ Partial Public Class AnalytischeGeometrie
         ' well. Otherwise only one piece of the drawing would go into the text box.
         If chkGruppierung.Checked = True Or chkskalierbar.Checked = True Then Gruppierung = True
 
-        ' Screen updating is switched back on at the end of this method. Keeping it off avoids
-        ' redrawing after every one of the many inserted shapes.
+        ' Screen updating is switched back on at the end of this method, also after an error.
+        ' Keeping it off avoids redrawing after every one of the many inserted shapes.
         WdApp.Application.ScreenUpdating = False
+        Try
         Dim ObjShapes = WdApp.ActiveDocument.Shapes
         ' Each drawing step records the next shape index, groups everything from there, and then
         ' formats ObjShapes.Range(ObjShapes.Count). That formatting reaches the whole step only
@@ -667,7 +668,9 @@ Partial Public Class AnalytischeGeometrie
         ObjShapes = Nothing
 
         ProgressBar1.Value = 0
-        WdApp.Application.ScreenUpdating = True
+        Finally
+            WdApp.Application.ScreenUpdating = True
+        End Try
 
     End Sub
 

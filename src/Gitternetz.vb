@@ -83,8 +83,9 @@ Public Class Gitternetz
 
         Call Registry_Schreiben()
         lstyle = ConvertDrawStyle(Linienstil)
-        ' Restored at the end of the method.
+        ' Restored at the end of the method, also after an error.
         WdApp.Application.ScreenUpdating = False
+        Try
         With WdApp.ActiveDocument.Shapes
             ' Index of the first shape this run adds; gruppieren groups everything from here to
             ' the last shape.
@@ -163,7 +164,9 @@ Public Class Gitternetz
                 WdApp.Selection.Paste()
             End If
         End With
-        WdApp.Application.ScreenUpdating = True
+        Finally
+            WdApp.Application.ScreenUpdating = True
+        End Try
         ProgressBar1.Value = 0
 
     End Sub
@@ -194,6 +197,7 @@ Public Class Gitternetz
 
         ProgressBar1.Value = 5
         WdApp.Application.ScreenUpdating = False
+        Try
         With WdApp.ActiveDocument.Shapes
             ShapesStart = .Count + 1
             ' ShapesStart moves on after each line family. ShapesStart0 keeps the first index so
@@ -378,7 +382,9 @@ Public Class Gitternetz
                 WdApp.Selection.Paste()
             End If
         End With
-        WdApp.Application.ScreenUpdating = True
+        Finally
+            WdApp.Application.ScreenUpdating = True
+        End Try
         ProgressBar1.Value = 0
     End Sub
 

@@ -171,9 +171,10 @@ Partial Public Class TurboPlot
         Call Registry_Schreiben()
 
         lblBreite.Font = cmdFont.Font
-        ' Stays off while the shapes are added and is switched back on only at the end of the
-        ' method.
+        ' Stays off while the shapes are added and is switched back on at the end of the method,
+        ' also after an error.
         WdApp.Application.ScreenUpdating = False
+        Try
 
         Dim ED As Word.Shapes
         ED = WdApp.ActiveDocument.Shapes
@@ -1128,7 +1129,9 @@ verzweigenXY:
         End If
         ED = Nothing
         ProgressBar1.Value = 0
-        WdApp.Application.ScreenUpdating = True
+        Finally
+            WdApp.Application.ScreenUpdating = True
+        End Try
     End Sub
 #End Region
 
