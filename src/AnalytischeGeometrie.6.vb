@@ -281,6 +281,7 @@ Partial Public Class AnalytischeGeometrie
         Randfarbe = aPolygonAttribute.Randfarbe
         Transparenz = aPolygonAttribute.Transparenz
         Vektorpfeilart = aPolygonAttribute.Vektorpfeilart
+        aPolygonAttribute.Dispose()
         aktualisieren()
         zeichnenVorschau()
     End Sub
@@ -318,6 +319,7 @@ Partial Public Class AnalytischeGeometrie
             ListFuellFarbe.Items.Item(Index) = PolygonAttribute.Fuellfarbe
             ListRandFarbe.Items.Item(Index) = PolygonAttribute.Randfarbe
             ListTransparenz.Items.Item(Index) = PolygonAttribute.Transparenz
+            PolygonAttribute.Dispose()
             zeichnenVorschau()
         End If
 
@@ -485,6 +487,7 @@ Partial Public Class AnalytischeGeometrie
         PunktBreite = aPunktattribute.Punktbreite               'linienbreite 1.25
         Punktgroesse = aPunktattribute.Punktgroesse             'wird als Umrechnungsfaktor in steuerelement verwendet.
         PunktFarbe = aPunktattribute.Punktfarbe
+        aPunktattribute.Dispose()
 
         zeichnenVorschau()
 
@@ -516,6 +519,7 @@ Partial Public Class AnalytischeGeometrie
             ListPunktBreite.Items.Item(Index) = PunktAttribute.Punktbreite
             ListPunktGroesse.Items.Item(Index) = PunktAttribute.Punktgroesse
             ListPunktArt.Items.Item(Index) = PunktAttribute.Punktart
+            PunktAttribute.Dispose()
         End If
 
     End Sub

@@ -461,6 +461,7 @@ L0:
         Linienstil = f.Linienart          ' Linieneigenschaften
         Linienbreite = f.Linienbreite
         Linienfarbe = f.Linienfarbe
+        f.Dispose()
     End Sub
 
     Private Sub cmdDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefault.Click

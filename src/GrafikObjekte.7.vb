@@ -438,6 +438,7 @@ Partial Public Class GrafikObjekte
         Linienart2 = Linienattributform.Linienart
         Linienbreite2 = System.Convert.ToSingle(Linienattributform.Linienbreite)
         Randfarbe2 = Linienattributform.Linienfarbe
+        Linienattributform.Dispose()
     End Sub
 
     Private Sub txta_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txthhkst.Leave, _

@@ -446,6 +446,7 @@ Partial Public Class GrafikObjekte
     PunktArt = Punktfrm.Punktart
     PunktBreite = Punktfrm.Punktbreite
     PunktFarbe = Punktfrm.Punktfarbe
+    Punktfrm.Dispose()
   End Sub
 
   ''' <summary>
@@ -459,6 +460,7 @@ Partial Public Class GrafikObjekte
     ' Read after the dialog closes, whatever result it returned.
     cmdHintergrundfarbe.BackColor = Farbfrm.SelectionColor
     txtTextfeld.BackColor = Farbfrm.SelectionColor
+    Farbfrm.Dispose()
   End Sub
   ''' <summary>
   ''' Places the text box at the selection's page position in points, using the preview box's text
@@ -494,6 +496,7 @@ Partial Public Class GrafikObjekte
     ' The button serves as a colour swatch; the text box previews the text colour.
     cmdTextFarbe.BackColor = Farbfrm.SelectionColor
     txtTextfeld.ForeColor = Farbfrm.SelectionColor
+    Farbfrm.Dispose()
   End Sub
 
   Private Sub Button5_Click_1(sender As Object, e As EventArgs) Handles Button5.Click
@@ -546,5 +549,6 @@ Partial Public Class GrafikObjekte
     PunktBreite = Punktfrm.Punktbreite
     PunktFarbe = Punktfrm.Punktfarbe
     PunktGroesse = Punktfrm.Punktgroesse
+    Punktfrm.Dispose()
   End Sub
 End Class

@@ -51,5 +51,6 @@ Public Class PunktAttribute
         f.ShowDialog()
         cmdpunktfarbe.BackColor = f.SelectionColor
         SelectionColor = f.SelectionColor
+        f.Dispose()
     End Sub
 End Class

@@ -311,6 +311,7 @@ Partial Public Class TurboPlot
         ' round-trip, and finer fractions are rounded.
         Linieneinstellungen(5) = CType(Linie.Linienbreite * 4, Byte)
         Farbeinstellungen(5) = Linie.Linienfarbe
+        Linie.Dispose()
         aktualisieren()
         Call Vorschauzeichnen()
     End Sub
@@ -333,6 +334,7 @@ Partial Public Class TurboPlot
         ' * Die Einstellungen wurden schon übernommen
         Linieneinstellungen = dialog.Linieneinstellungen
         Farbeinstellungen = dialog.Farbeinstellungen
+        dialog.Dispose()
         aktualisieren()
         Call Vorschauzeichnen()
     End Sub
@@ -385,6 +387,7 @@ Partial Public Class TurboPlot
         auswahl.SelectionColor = sender.backcolor
         auswahl.ShowDialog()
         sender.BackColor = auswahl.SelectionColor
+        auswahl.Dispose()
         Call Vorschauzeichnen()
     End Sub
 

@@ -451,6 +451,7 @@ Partial Public Class TurboPlot
         PunktBreite = f.Punktbreite
         PunktFarbe = f.Punktfarbe
         PunktGroesse = f.Punktgroesse
+        f.Dispose()
         aktualisieren()
         Vorschauzeichnen()
     End Sub

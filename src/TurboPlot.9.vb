@@ -603,6 +603,7 @@ Partial Public Class TurboPlot
     Private Sub HilfeBtn_Click(sender As Object, e As EventArgs) Handles HilfeBtn.Click
         Dim Hilfefenster As New Hilfe
         Hilfefenster.ShowDialog()
+        Hilfefenster.Dispose()
     End Sub
 
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click, Button19.Click
@@ -725,6 +726,7 @@ Partial Public Class TurboPlot
         wLinienart = Linie.Linienart
         wLinienbreite = CSng(Linie.Linienbreite)
         wRandfarbe = Linie.Linienfarbe
+        Linie.Dispose()
         Vorschauzeichnen()
     End Sub
 
@@ -738,6 +740,7 @@ Partial Public Class TurboPlot
         wLinienart2 = Linie.Linienart
         wLinienbreite2 = CSng(Linie.Linienbreite)
         wRandfarbe2 = Linie.Linienfarbe
+        Linie.Dispose()
         Vorschauzeichnen()
     End Sub
 
