@@ -331,6 +331,7 @@ Partial Public Class AnalytischeGeometrie
     ''' redrawn.
     ''' </summary>
     Private Sub txtxMin_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtx2Einheit.Leave, txtx1Einheit.Leave, txtx3Einheit.Leave, txtxMin.Leave, txtxMax.Leave, txtyMax.Leave, txtyMin.Leave
+        Interpreter.FehlerFlag = False
         sender.Text = normstr(sender.Text)
         Dim xp As Double
         If sender.Text <> "" Then
@@ -357,6 +358,7 @@ Partial Public Class AnalytischeGeometrie
     txtp1.Leave, txtp2.Leave, txtp3.Leave, txtq1.Leave, txtq2.Leave, txtq3.Leave, txtr1.Leave, txtr2.Leave, txts1.Leave, txts2.Leave,
     txtt1.Leave, txtt2.Leave, txtu1.Leave, txtu2.Leave, txtu3.Leave, txtv1.Leave, txtv2.Leave, txtv3.Leave,
     txtw1.Leave, txtw2.Leave, txtw3.Leave, x1str.Leave, x2str.Leave, x3str.Leave
+        Interpreter.FehlerFlag = False
         sender.Text = normstr(sender.Text)
         Dim xp As Double
         If sender.Text <> "" Then
