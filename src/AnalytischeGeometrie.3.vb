@@ -43,8 +43,9 @@ Partial Public Class AnalytischeGeometrie
     Private Function skalieren(ByVal MaxWert As Single, ByVal Minwert As Single) As Single
         Dim ex As Integer
         ' For a span below 1 the logarithm is negative and Truncate rounds toward zero, so the
-        ' next line lowers the exponent; equal max and min give negative infinity, which cannot
-        ' become an Integer and throws.
+        ' next line lowers the exponent. Equal max and min would give negative infinity, so a
+        ' zero span is taken as 1 and yields the smallest step.
+        If MaxWert = Minwert Then MaxWert = Minwert + 1
         ex = Math.Truncate(Math.Log10(Math.Abs(MaxWert - Minwert)))
         If Math.Abs(MaxWert - Minwert) < 1 Then ex = ex - 1
         ' The ratio lies above 1 and at most 10: span 25 gives ex 1, ratio 2.5, tick 2; span 0.5
