@@ -121,6 +121,15 @@ Public Class AnalytischeGeometrieTests
                  Type(p, "txtKoeffA", "0") : Type(p, "txtKoeffD", "6")
                  Click(p, "Button11")
                  Assert.Equal("A(0,00|2,00|0,00) B(0,00|0,00|1,00) C(10,00|0,00|1,00) D(10,00|2,00|0,00)|ABCD", Rows(p, "Punktliste") & "|" & Rows(p, "Polygonliste"))
+                 ' Points named by the pane follow the alphabet, and a plane needs a free letter for each
+                 ' of its points, or it adds none (they were added unnamed).
+                 Click(p, "Button6")
+                 For i = 1 To 24
+                     AddPoint(p, "", "1", "1", "1")
+                 Next
+                 Assert.EndsWith("W(1,00|1,00|1,00) X(1,00|1,00|1,00)", Rows(p, "Punktliste"))
+                 Click(p, "Button11")
+                 Assert.Equal(24, Member(Of ListBox)(p, "Punktliste").Items.Count)
              End Sub)
     End Sub
 
@@ -362,6 +371,14 @@ Public Class AnalytischeGeometrieTests
                  Assert.Equal("1,0 5,000 1,000", String.Join(" ", {"txtx1Einheit", "txtx2Einheit", "txtx3Einheit"}.Select(Function(n) Member(Of TextBox)(p, n).Text)))
              End Sub)
         Assert.Equal(1, Count(Listing(), "size 198.43 x 0 2 nodes"))
+        ' A range whose ends cut to the same whole number gets the smallest step (it threw).
+        OnUi(Sub()
+                 Member(Of CheckBox)(p, "chkautoscale").Checked = True
+                 Type(p, "txtxMin", "0,5") : Type(p, "txtxMax", "0,9")
+                 Click(p, "Button24")
+                 Assert.Equal("0,100", Member(Of TextBox)(p, "txtx2Einheit").Text)
+                 Member(Of CheckBox)(p, "chkautoscale").Checked = False
+             End Sub)
     End Sub
 
     <Fact>

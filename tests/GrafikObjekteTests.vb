@@ -213,6 +213,8 @@ Public Class GrafikObjekteTests
             Assert.Contains("msoLineDash", drawn)
         Next
         Assert.Equal(5 + 14 + 5, Kinds(Draw(p, "btnPyramide")).Split(","c).Length - 1)
+        ' The cuboid is closed: all six faces, the top one included.
+        Assert.Equal(6, Kinds(Draw(p, "btnQuader")).Split(","c).Count(Function(k) k = "Freeform"))
     End Sub
 
     ''' <summary>Cone and truncated cone stand where the cursor is, their top at it, as the other solids do.</summary>

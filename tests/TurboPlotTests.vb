@@ -66,6 +66,10 @@ Public Class TurboPlotTests
         Assert.Single(Shapes(doc, "Rectangle"))
         Assert.Single(Shapes(doc, "Oval"))
         OnUi(Sub()
+                 ' A row chosen with the keyboard, which raises no click, is taken out with its own y.
+                 Member(Of ListBox)(p, "xWertetabelle").SelectedIndex = 0
+                 Click(p, "cmdDel")
+                 Assert.Equal("2", Member(Of TextBox)(p, "ywertMess").Text)
                  Click(p, "Button6")
                  Assert.Equal(0, Member(Of ListBox)(p, "xWertetabelle").Items.Count + Member(Of ListBox)(p, "ListPunktArt").Items.Count)
              End Sub)
@@ -277,8 +281,35 @@ Public Class TurboPlotTests
             Assert.Empty(Shapes(Listing(), "Polyline"))
             Assert.NotEmpty(Shapes(Listing(), "Line"))
         Next
-        OnUi(Sub() Fill(p, "txtFkt1", "x"))
+        ' Two graphs that refer to each other are refused as recursion (it overflowed the stack).
+        Dim cycle = Answering(Sub()
+                                  Fill(p, "txtFkt2", "2*y1")
+                                  Dim box = Member(Of TextBox)(p, "txtFkt1")
+                                  box.Focus()
+                                  box.Text = "1+y2"
+                                  Member(Of TextBox)(p, "txtFkt3").Focus()
+                              End Sub)
+        Assert.Equal({"Rekursion ist nicht möglich!"}, cycle)
+        OnUi(Sub() Fill(p, "txtFkt1", "x", "txtFkt2", ""))
         Assert.Single(Shapes(Draw(p), "Polyline"))
+    End Sub
+
+    <Fact>
+    Public Sub SignedOperandsAndFunctionBoundsAreEvaluatedAsWritten()
+        Dim p = NewPane()
+        Dim shown As New List(Of String)
+        Dim messages = Answering(Sub()
+                                     Dim box = Member(Of TextBox)(p, "txtxMin")
+                                     Reveal(box)
+                                     For Each term In {"2^-3", "2*-3+1", "bnk(2;0,5;3)", "arcosh(1)", "fak(35)"}
+                                         box.Focus()
+                                         box.Text = term
+                                         Member(Of TextBox)(p, "txtxMax").Focus()
+                                         shown.Add(box.Text)
+                                     Next
+                                 End Sub)
+        Assert.Equal({"0,13", "-5,00", "0,00", "0,00", "fak(35)"}, shown)
+        Assert.Equal({"Überlauf!"}, messages)
     End Sub
 
     <Fact>
