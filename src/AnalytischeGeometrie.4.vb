@@ -80,9 +80,10 @@ Partial Public Class AnalytischeGeometrie
         ' well. Otherwise only one piece of the drawing would go into the text box.
         If chkGruppierung.Checked = True Or chkskalierbar.Checked = True Then Gruppierung = True
 
-        ' Screen updating is switched back on at the end of this method. Keeping it off avoids
-        ' redrawing after every one of the many inserted shapes.
+        ' Screen updating is switched back on at the end of this method, also after an error.
+        ' Keeping it off avoids redrawing after every one of the many inserted shapes.
         WdApp.Application.ScreenUpdating = False
+        Try
         Dim ObjShapes = WdApp.ActiveDocument.Shapes
         ' Each drawing step records the next shape index, groups everything from there, and then
         ' formats ObjShapes.Range(ObjShapes.Count). That formatting reaches the whole step only
@@ -261,8 +262,8 @@ Partial Public Class AnalytischeGeometrie
                     xStrich0 = -cm_to_pt(yStrich0 / 2) - x1Einh + mm_to_pt(5)
 
                     zahlText = Trim(Str(yStrich0 * x1Einheit))
-                    If x3Einheit < 1 Then zahlText = Trim(RundDbl(yStrich0 * x1Einheit, 1))
-                    If x3Einheit < 0.1 Then zahlText = Trim(RundDbl(yStrich0 * x1Einheit, 2))
+                    If x1Einheit < 1 Then zahlText = Trim(RundDbl(yStrich0 * x1Einheit, 1))
+                    If x1Einheit < 0.1 Then zahlText = Trim(RundDbl(yStrich0 * x1Einheit, 2))
 
                     If (yStrich0 > 0 And chknx1Achse.Checked = False) Or chknx1Achse.Checked = True Then TextAusgabe(zahlText, _
                                     xStart + xStrich0 - mm_to_pt(4), _
@@ -667,7 +668,9 @@ Partial Public Class AnalytischeGeometrie
         ObjShapes = Nothing
 
         ProgressBar1.Value = 0
-        WdApp.Application.ScreenUpdating = True
+        Finally
+            WdApp.Application.ScreenUpdating = True
+        End Try
 
     End Sub
 

@@ -111,6 +111,7 @@ Partial Public Class TurboPlot
         txtFkt2.Text = normstr(txtFkt2.Text)
         txtFkt3.Text = normstr(txtFkt3.Text)
         txtFkt4.Text = normstr(txtFkt4.Text)
+        txtFkt5.Text = normstr(txtFkt5.Text)
         txtpfkt1.Text = normstr(txtpfkt1.Text)
         txtpfkt2.Text = normstr(txtpfkt2.Text)
         txtSenkr1.Text = normstr(txtSenkr1.Text)
@@ -310,6 +311,7 @@ Partial Public Class TurboPlot
         ' round-trip, and finer fractions are rounded.
         Linieneinstellungen(5) = CType(Linie.Linienbreite * 4, Byte)
         Farbeinstellungen(5) = Linie.Linienfarbe
+        Linie.Dispose()
         aktualisieren()
         Call Vorschauzeichnen()
     End Sub
@@ -332,6 +334,7 @@ Partial Public Class TurboPlot
         ' * Die Einstellungen wurden schon übernommen
         Linieneinstellungen = dialog.Linieneinstellungen
         Farbeinstellungen = dialog.Farbeinstellungen
+        dialog.Dispose()
         aktualisieren()
         Call Vorschauzeichnen()
     End Sub
@@ -384,6 +387,7 @@ Partial Public Class TurboPlot
         auswahl.SelectionColor = sender.backcolor
         auswahl.ShowDialog()
         sender.BackColor = auswahl.SelectionColor
+        auswahl.Dispose()
         Call Vorschauzeichnen()
     End Sub
 
