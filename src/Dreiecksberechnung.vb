@@ -26,40 +26,38 @@ Friend Class Dreiecksberechnung
     Public Const nichts As Integer = 0
     Public Const fehler As Integer = -1
     Public Const ok As Integer = 1
-    Private hilf As Integer
+    Private Ergebnis As Integer
 
     Public Function berechne() As Integer
 
         'Sinussatz, wenn 1 Seite und 2.Winkel 180°(Winkelsumme)
         'x/y=sin(alpha)/sin(beta)
-        Dim winkelsumme, wissen As Integer
-        ' Winkelsumme = Anzahl der vorhandenen Winkel
-        ' wissen = Anzahl der gegeben Stücke
+        Dim AnzahlWinkel, AnzahlSeiten As Integer
 
-        hilf = 0
-        winkelsumme = h(3) + h(4) + h(5) '   Nr. 3,4,5 sind Bezeichner für die Winkel
-        wissen = h(0) + h(1) + h(2)     '  insgesamt ist max. oder min. bekannt
+        Ergebnis = nichts
+        AnzahlWinkel = h(3) + h(4) + h(5) '   Nr. 3,4,5 sind Bezeichner für die Winkel
+        AnzahlSeiten = h(0) + h(1) + h(2)     '  insgesamt ist max. oder min. bekannt
         '           =>     3 muss erreicht werden
 
-        If winkelsumme = 3 Then
+        If AnzahlWinkel = 3 Then
             'prüfen
             If Math.Abs(alpha + beta + gamma - 180) > 0.01 Then
-                If winkelsumme = 3 Then
+                If AnzahlWinkel = 3 Then
                     'Es muss auch erst einmal geprüft werden, ob die Winkelsumme > 180° ist
                     f = "Die Winkelweitensumme > 180°!"
-                    hilf = fehler
+                    Ergebnis = fehler
                 End If
             End If
             If (alpha <= 0) Or (beta <= 0) Or (gamma <= 0) Then
                 f = "Die Winkelweite ist falsch. ( Die Summe zweier Winkelweiten ist bereits größer als 180°!)"
-                hilf = fehler
+                Ergebnis = fehler
             End If
-            If hilf = fehler Then Return hilf
+            If Ergebnis = fehler Then Return Ergebnis
         End If
 
         ' Two given angles complete the third from the 180° sum. Example: beta 50 and gamma 60
-        ' give alpha 70. winkelsumme is then treated as 3 so the sine rule below runs.
-        If winkelsumme = 2 Then ' Wennn die Winkelsumme 2 entspricht, ist 180° als Winkelsumme "wissen"
+        ' give alpha 70. AnzahlWinkel is then treated as 3 so the sine rule below runs.
+        If AnzahlWinkel = 2 Then ' Wennn die Winkelsumme 2 entspricht, ist 180° als Winkelsumme "wissen"
             'die Winkelsumme kann eigentlich nicht als erfüllt vorausgesetzt werden
 
             If (h(3) = 0) Then          'alpha gesucht
@@ -74,50 +72,50 @@ Friend Class Dreiecksberechnung
             End If
             ' hier wurde berechnet
 
-            hilf = ok
-            winkelsumme = 3
+            Ergebnis = ok
+            AnzahlWinkel = 3
         End If
 
 
         ' Sine rule: each given side fills in only the sides still marked 0. Example: a 5, alpha
         ' 30 and beta 90 give b = 5 * 1 / 0.5 = 10.
-        If ((winkelsumme = 3) And (wissen > 0)) Then
+        If ((AnzahlWinkel = 3) And (AnzahlSeiten > 0)) Then
             'SINUSSATZ
             'x/y=sin(alpha)/sin(beta)
-            hilf = nichts
+            Ergebnis = nichts
             'Sinussatz
             'hier werden alle Winkelweiten bekannt sein
 
             If h(0) = 1 Then        'gegeben Länge der Seite a
                 If h(1) = 0 Then
                     b = a * sin(beta) / sin(alpha)
-                    hilf = ok
+                    Ergebnis = ok
                 End If
                 If h(2) = 0 Then
                     c = a * sin(gamma) / sin(alpha)
-                    hilf = ok
+                    Ergebnis = ok
                 End If
 
             End If
             If h(1) = 1 Then         'gegeben Länge der Seite b
                 If h(0) = 0 Then
                     a = sin(alpha) / sin(beta) * b
-                    hilf = ok
+                    Ergebnis = ok
                 End If
                 If h(2) = 0 Then
                     c = sin(gamma) / sin(beta) * b
-                    hilf = ok
+                    Ergebnis = ok
                 End If
             End If
 
             If h(2) = 1 Then         'gegeben Länge der Seite c
                 If h(0) = 0 Then
                     a = sin(alpha) / sin(gamma) * c
-                    hilf = ok
+                    Ergebnis = ok
                 End If
                 If h(1) = 0 Then
                     b = sin(beta) / sin(gamma) * c
-                    hilf = ok
+                    Ergebnis = ok
                 End If
             End If
             h(0) = 1     'jetzt sind alle Seiten bekannt
@@ -129,19 +127,19 @@ Friend Class Dreiecksberechnung
         'COSSATZ
         'a2=b2+c2-2*b*c*cos(alpha)
         ' Spezialfall   Winkel und zwei ungegenüberliegende Seiten
-        If (winkelsumme = 1) And (wissen = 2) Then
+        If (AnzahlWinkel = 1) And (AnzahlSeiten = 2) Then
             If h(0) + h(1) + h(5) = 3 Then  'Seite b und a sind gegeben gammagesucht
                 c = Math.Sqrt(a * a + b * b - 2 * a * b * cos(gamma))
                 h(2) = 1
-                hilf = ok
+                Ergebnis = ok
             ElseIf h(1) + h(2) + h(3) = 3 Then  'b,c und alpha bekannt
                 a = Math.Sqrt(b * b + c * c - 2 * b * c * cos(alpha))
                 h(0) = 1
-                hilf = ok
+                Ergebnis = ok
             ElseIf h(0) + h(2) + h(4) = 3 Then  'a,c und beta bekannt
                 b = Math.Sqrt(a * a + c * c - 2 * a * c * cos(beta))
                 h(1) = 1
-                hilf = ok
+                Ergebnis = ok
             End If
 
             ' If the angle is opposite one of the given sides, the other angle comes from the sine
@@ -150,67 +148,67 @@ Friend Class Dreiecksberechnung
             If h(0) + h(1) + h(3) = 3 And a >= b Then 'a,b und alpha bekannt
                 beta = asin(b * sin(alpha) / a)
                 h(4) = 1
-                hilf = ok
+                Ergebnis = ok
             ElseIf h(1) + h(2) + h(4) = 3 And b >= c Then 'b,c und beta bekannt
                 gamma = asin(c * sin(beta) / b)
                 h(5) = 1
-                hilf = ok
+                Ergebnis = ok
             ElseIf h(2) + h(0) + h(5) = 3 And c >= a Then 'c,a und gamma bekannt
                 alpha = asin(a * sin(gamma) / c)
                 h(3) = 1
-                hilf = ok
+                Ergebnis = ok
             ElseIf h(0) + h(1) + h(4) = 3 And a <= b Then 'a,b und beta bekannt
                 alpha = asin(a * sin(beta) / b)
                 h(3) = 1
-                hilf = ok
+                Ergebnis = ok
             ElseIf h(1) + h(2) + h(5) = 3 And b <= c Then 'b,c und gamma bekannt
                 beta = asin(b * sin(gamma) / c)
                 h(4) = 1
-                hilf = ok
+                Ergebnis = ok
             ElseIf h(2) + h(0) + h(3) = 3 And c <= a Then 'c,a und alpha bekannt
                 gamma = asin(c * sin(alpha) / a)
                 h(5) = 1
-                hilf = ok
+                Ergebnis = ok
             End If
         End If
 
         ' Three sides: the triangle inequality is checked, then each angle not yet marked comes
         ' from the law of cosines. Example: 3, 4 and 5 give gamma = acos(0) = 90.
-        If (wissen = 3) Then    ' alle drei Seiten bekannt
+        If (AnzahlSeiten = 3) Then    ' alle drei Seiten bekannt
             'Winkel also berechnen
             'Prüfen ob Dreiecksbedingung erfüllt
             If (a + b <= c) Then
                 f = "Die Dreiecksungleichung a + b > c ist nicht erfüllt!"
-                hilf = fehler
+                Ergebnis = fehler
             End If
             If (b + c <= a) Then
                 f = "Die Dreiecksungleichung b + c > a ist nicht erfüllt!"
-                hilf = fehler
+                Ergebnis = fehler
             End If
             If (c + a <= b) Then
                 f = "Die Dreiecksungleichung c + a > b ist nicht erfüllt!"
-                hilf = fehler
+                Ergebnis = fehler
             End If
-            If hilf = fehler Then Return hilf
+            If Ergebnis = fehler Then Return Ergebnis
             ' (ab)*cos(gamma)=(a^2+b^2-c^2)/-2
             If (h(3) = 0) Then
                 alpha = acos((a * a - b * b - c * c) / (-2 * b * c))
-                hilf = ok
+                Ergebnis = ok
             End If
             If (h(4) = 0) Then
                 beta = acos((b * b - c * c - a * a) / (-2 * c * a))
-                hilf = ok
+                Ergebnis = ok
             End If
             If (h(5) = 0) Then
                 gamma = acos((c * c - a * a - b * b) / (-2 * a * b))
-                hilf = ok
+                Ergebnis = ok
             End If
             'Winkelsumme also auf 3 setzen
             h(3) = 1
             h(4) = 1
             h(5) = 1
         End If
-        berechne = hilf
+        berechne = Ergebnis
 
     End Function
 

@@ -68,13 +68,13 @@ Partial Public Class GrafikObjekte
             If Dreieck.h(5) = 1 Then
                 txtdrgamma.Text = Format$(Dreieck.gamma, "0.0")
             End If
-            ' -1 shows the text in Dreieck.f, 0 ends the method.
-            If cont = -1 Then
+            ' fehler shows the text in Dreieck.f, nichts ends the method.
+            If cont = Dreiecksberechnung.fehler Then
                 MsgBox(Dreieck.f)
             End If
-            If cont = 0 Then Exit Sub
-            ' Another pass follows only when this pass returned 1.
-            If cont <> 1 Then Exit Do
+            If cont = Dreiecksberechnung.nichts Then Exit Sub
+            ' Another pass follows only when this pass returned ok.
+            If cont <> Dreiecksberechnung.ok Then Exit Do
         Loop
     End Sub
 
@@ -252,7 +252,7 @@ Partial Public Class GrafikObjekte
                 Next
                 If chkHilfslinien.Checked = True Then
                     ' Zeichne Hilfskreis
-                    .AddShape(9, px, py, mm_to_pt(2 * a), mm_to_pt(2 * a))
+                    .AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, px, py, mm_to_pt(2 * a), mm_to_pt(2 * a))
                     With .Range(.Count).Line
                         .ForeColor.RGB = Randfarbe2         ' Randfarbe
                         .Weight = Linienbreite2         ' Randstaerke
@@ -300,8 +300,8 @@ Partial Public Class GrafikObjekte
             With WdApp.ActiveDocument.Shapes
                 ShapesStart = .Count + 1
                 ShapesStart0 = ShapesStart
-                ' Shape type 1 is a rectangle with its top-left corner at the cursor.
-                .AddShape(1, px, py, mm_to_pt(a), mm_to_pt(b))
+                ' The rectangle has its top-left corner at the cursor.
+                .AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeRectangle, px, py, mm_to_pt(a), mm_to_pt(b))
                 With .Range(.Count)
                     .Line.ForeColor.RGB = Randfarbe
                     .Line.Weight = Linienbreite
