@@ -60,7 +60,7 @@ Public Class Gitternetz
         Dim lstyle As Microsoft.Office.Core.MsoLineDashStyle
         Dim lweight As Single
         Dim ix, iy, Nwf, Nsf As Integer
-        Dim weiss, Schwarz As Boolean
+        Dim SenkrechteHervorheben, WaagrechteHervorheben As Boolean
         ' The grid's origin is the insertion point, measured in points from the top-left corner of
         ' the page.
         Dim sx As Single = WdApp.Selection.Information(Word.WdInformation.wdHorizontalPositionRelativeToPage)    'Horizontale Startposition
@@ -76,10 +76,10 @@ Public Class Gitternetz
         dx = mm(Val((deltaXE.Text)))
         dy = mm(Val((deltaYE.Text)))
 
-        weiss = False
-        If ChkwMarkierung.Checked Then weiss = True
-        Schwarz = False
-        If ChksMarkierung.Checked Then Schwarz = True
+        SenkrechteHervorheben = False
+        If ChkwMarkierung.Checked Then SenkrechteHervorheben = True
+        WaagrechteHervorheben = False
+        If ChksMarkierung.Checked Then WaagrechteHervorheben = True
 
         Call Registry_Schreiben()
         lstyle = ConvertDrawStyle(Linienstil)
@@ -98,7 +98,7 @@ Public Class Gitternetz
             For tx = 0 To xdl * 1.0001 Step dx
                 ' And does not short-circuit, so ix Mod Nwf is evaluated even when highlighting is
                 ' off. txtnwFett must therefore hold a non-zero number, or the integer Mod throws.
-                If ix Mod Nwf = 0 And weiss = True Then
+                If ix Mod Nwf = 0 And SenkrechteHervorheben = True Then
                     lweight = 2 * Linienbreite
                 Else : lweight = Linienbreite
                 End If
@@ -115,7 +115,7 @@ Public Class Gitternetz
             For ty = 0 To ydl * 1.0001 Step dy
                 ' As with the vertical lines, Nsf must be non-zero even when ChksMarkierung is
                 ' unchecked.
-                If iy Mod Nsf = 0 And Schwarz = True Then
+                If iy Mod Nsf = 0 And WaagrechteHervorheben = True Then
                     lweight = 2 * Linienbreite
                 Else : lweight = Linienbreite
                 End If
@@ -172,8 +172,8 @@ Public Class Gitternetz
     End Sub
 
     Sub logzeichnen()
-        Dim XXL1 As Single = WdApp.Selection.Information(Word.WdInformation.wdHorizontalPositionRelativeToPage)    'Horizontale Startposition
-        Dim XXL2 As Single = WdApp.Selection.Information(Word.WdInformation.wdVerticalPositionRelativeToPage) 'Vertikale Startposition
+        Dim sx As Single = WdApp.Selection.Information(Word.WdInformation.wdHorizontalPositionRelativeToPage)    'Horizontale Startposition
+        Dim sy As Single = WdApp.Selection.Information(Word.WdInformation.wdVerticalPositionRelativeToPage) 'Vertikale Startposition
         Dim khx, khy, xdl, ydl, iy, ix, ldx, ldy, x, y, dx, dy, ix1, iy1, ix2, iy2, iz As Single
         Dim lstyle As Microsoft.Office.Core.MsoLineDashStyle
         ' Overwritten below once the shape count is known.
@@ -184,7 +184,7 @@ Public Class Gitternetz
         ' decades = 16 cm.
         If chkxlog.Checked Then xdl = Val(Replace(txtxdlaenge.Text, ",", ".")) * UpDowndx.Value
         If chkylog.Checked Then ydl = Val(Replace(txtydlaenge.Text, ",", ".")) * UpDowndy.Value
-        Dim LogX As Single = Math.Log(10)
+        Dim Ln10 As Single = Math.Log(10)
         ldx = cm(xdl)
         ldy = cm(ydl)
         khx = cm(Val(Replace(txtxdlaenge.Text, ",", ".")))
@@ -205,7 +205,7 @@ Public Class Gitternetz
             ShapesStart0 = ShapesStart
             If chkxlin.Checked Then
                 For ix = 0 To ldx * 1.0001 Step dx
-                    .AddLine(ix + XXL1, XXL2, ix + XXL1, ldy + XXL2)
+                    .AddLine(ix + sx, sy, ix + sx, ldy + sy)
                 Next
                 gruppieren(ShapesStart)
                 ' Line settings go on the group just formed, which applies them to every line in
@@ -220,7 +220,7 @@ Public Class Gitternetz
             End If
             If chkylin.Checked Then
                 For iy = 0 To ldy * 1.0001 Step dy
-                    .AddLine(XXL1, iy + XXL2, ldx + XXL1, iy + XXL2)
+                    .AddLine(sx, iy + sy, ldx + sx, iy + sy)
                 Next
                 gruppieren(ShapesStart)
                 With .Range(.Count).Line
@@ -246,8 +246,8 @@ Public Class Gitternetz
                         For iz = 1 To 10
                             ' The 10 pt wide label box starts 10 pt left of its line. iz = 10 is
                             ' labelled "1" because it marks the start of the next decade.
-                            ix1 = XXL1 + ix - 10 + khx * Math.Log(CDbl(iz)) / LogX
-                            iy1 = XXL2 + y - 2
+                            ix1 = sx + ix - 10 + khx * Math.Log(CDbl(iz)) / Ln10
+                            iy1 = sy + y - 2
                             With .AddTextbox(Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal, ix1, iy1, 10, 16)
                                 Dim myRange As Word.Range = .TextFrame.TextRange
                                 If iz = 10 Then
@@ -270,17 +270,17 @@ Public Class Gitternetz
                         ' Within a decade a line sits at khx·log10(iz), with ticks every 0.1 up to
                         ' 5 and every 0.2 from 5 to 10. Example with khx = cm(8) ≈ 226.8 pt: iz =
                         ' 2 sits 226.8 × 0.301 ≈ 68.3 pt from the start of the decade.
-                        ix1 = ix + XXL1 + khx * Math.Log(CDbl(iz)) / LogX
-                        iy1 = XXL2
-                        ix2 = ix + XXL1 + khx * Math.Log(CDbl(iz)) / LogX
-                        iy2 = y + XXL2
+                        ix1 = ix + sx + khx * Math.Log(CDbl(iz)) / Ln10
+                        iy1 = sy
+                        ix2 = ix + sx + khx * Math.Log(CDbl(iz)) / Ln10
+                        iy2 = y + sy
                         .AddLine(ix1, iy1, ix2, iy2)
                     Next iz
                     For iz = 5 To 10 Step 0.2
-                        ix1 = ix + XXL1 + khx * Math.Log(CDbl(iz)) / LogX
-                        iy1 = XXL2
-                        ix2 = ix + XXL1 + khx * Math.Log(CDbl(iz)) / LogX
-                        iy2 = y + XXL2
+                        ix1 = ix + sx + khx * Math.Log(CDbl(iz)) / Ln10
+                        iy1 = sy
+                        ix2 = ix + sx + khx * Math.Log(CDbl(iz)) / Ln10
+                        iy2 = y + sy
                         .AddLine(ix1, iy1, ix2, iy2)
                     Next iz
                 Next x
@@ -304,8 +304,8 @@ Public Class Gitternetz
                     'Beschriftung
                     If chkBeschr.Checked Then
                         For iz = 1 To 10
-                            ix1 = -20 + XXL1
-                            iy1 = XXL2 + iy - 7 + khy * (1 - Math.Log(CDbl(iz)) / LogX)
+                            ix1 = -20 + sx
+                            iy1 = sy + iy - 7 + khy * (1 - Math.Log(CDbl(iz)) / Ln10)
                             With .AddTextbox(Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal, ix1, iy1, 10, 20)
                                 Dim myRange As Word.Range = .TextFrame.TextRange
                                 If iz = 10 Then
@@ -326,20 +326,20 @@ Public Class Gitternetz
                     ' /Beschriftung
 
                     For iz = 1 To 5 Step 0.1
-                        ix1 = 0 + XXL1
+                        ix1 = 0 + sx
                         ' Page y grows downward, so 1 - log10(iz) puts iz = 1 at the bottom of a
                         ' decade and iz = 10 at its top. Example with khy = cm(9) ≈ 255.1 pt: iz =
                         ' 2 lies 255.1 × (1 − 0.301) ≈ 178.3 pt below the top of the decade.
-                        iy1 = iy + XXL2 + khy * (1 - Math.Log(CDbl(iz)) / LogX)
-                        ix2 = x + XXL1
-                        iy2 = iy + XXL2 + khy * (1 - Math.Log(CDbl(iz)) / LogX)
+                        iy1 = iy + sy + khy * (1 - Math.Log(CDbl(iz)) / Ln10)
+                        ix2 = x + sx
+                        iy2 = iy + sy + khy * (1 - Math.Log(CDbl(iz)) / Ln10)
                         .AddLine(ix1, iy1, ix2, iy2)
                     Next iz
                     For iz = 5 To 10 Step 0.2
-                        ix1 = 0 + XXL1
-                        iy1 = iy + XXL2 + khy * (1 - Math.Log(CDbl(iz)) / LogX)
-                        ix2 = x + XXL1
-                        iy2 = iy + XXL2 + khy * (1 - Math.Log(CDbl(iz)) / LogX)
+                        ix1 = 0 + sx
+                        iy1 = iy + sy + khy * (1 - Math.Log(CDbl(iz)) / Ln10)
+                        ix2 = x + sx
+                        iy2 = iy + sy + khy * (1 - Math.Log(CDbl(iz)) / Ln10)
                         .AddLine(ix1, iy1, ix2, iy2)
                     Next iz
                 Next y
@@ -363,7 +363,7 @@ Public Class Gitternetz
                 WdApp.Selection.Copy()
                 WdApp.Selection.Delete()
                 With WdApp.ActiveDocument.Shapes
-                    Dim dform As Word.Shape = .AddTextbox(Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal, XXL1, XXL2, ldx + XXL1, ldy + XXL2)
+                    Dim dform As Word.Shape = .AddTextbox(Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal, sx, sy, ldx + sx, ldy + sy)
                     dform.Line.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     With dform.TextFrame
                         .MarginLeft = 0
