@@ -83,7 +83,7 @@ Partial Public Class GrafikObjekte
     ''' padded left to five characters.
     ''' </summary>
     Private Sub Quader_zeichnen()
-        Dim y1p, x1p, Dum3, z As String
+        Dim xKor, yKor, zKor, z As String
         Dim laenge, breite, hoehe As Single
 
         ' All eleven lists are cleared together so the parallel lists restart at index 0.
@@ -99,10 +99,10 @@ Partial Public Class GrafikObjekte
         ' With a comma decimal separator, breite 3 gives "3,0", padded to "  3,0", so A becomes
         ' "A(  3,0|  0,0|  0,0)". Values longer than five characters are not cut, only left
         ' unpadded.
-        z = Format(x, "0.0") : y1p = z.PadLeft(5, " "c) : x1p = "  0,0" : Dum3 = "  0,0"
+        z = Format(x, "0.0") : xKor = z.PadLeft(5, " "c) : yKor = "  0,0" : zKor = "  0,0"
 
         'A ------------------------------------------------------
-        PunktStr = "A(" & y1p & "|" & x1p & "|" & Dum3 & ")"
+        PunktStr = "A(" & xKor & "|" & yKor & "|" & zKor & ")"
         ' The first slot holds breite, the second laenge and the third hoehe: A(b|0|0), B(b|l|0),
         ' C(0|l|0), D(0|0|0).
         Punktliste.Items.Add(PunktStr) : ListPunktfarbe.Items.Add(PunktFarbe) : ListPunktArt.Items.Add(PunktArt)
@@ -110,50 +110,50 @@ Partial Public Class GrafikObjekte
 
         'B ------------------------------------------------------
         z = Str(laenge) : x = CSng(CDbl(KommaPunkt(z)))
-        z = Format(x, "0.0") : x1p = z.PadLeft(5, " "c)
-        PunktStr = "B(" & y1p & "|" & x1p & "|" & Dum3 & ")"
+        z = Format(x, "0.0") : yKor = z.PadLeft(5, " "c)
+        PunktStr = "B(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr) : ListPunktfarbe.Items.Add(PunktFarbe) : ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite) : ListPunktGroesse.Items.Add(PunktGroesse)
 
         'C ------------------------------------------------------
-        y1p = "  0,0"
-        PunktStr = "C(" & y1p & "|" & x1p & "|" & Dum3 & ")"
+        xKor = "  0,0"
+        PunktStr = "C(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr) : ListPunktfarbe.Items.Add(PunktFarbe) : ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite) : ListPunktGroesse.Items.Add(PunktGroesse)
 
         'D ------------------------------------------------------
-        x1p = "  0,0"
-        PunktStr = "D(" & y1p & "|" & x1p & "|" & Dum3 & ")"
+        yKor = "  0,0"
+        PunktStr = "D(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr) : ListPunktfarbe.Items.Add(PunktFarbe) : ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite) : ListPunktGroesse.Items.Add(PunktGroesse)
 
         'E ------------------------------------------------------
         z = Str(breite) : x = CSng(CDbl(KommaPunkt(z)))
-        ' E to H repeat A to D with the third slot set to hoehe. y1p must be rebuilt from breite
+        ' E to H repeat A to D with the third slot set to hoehe. xKor must be rebuilt from breite
         ' here because C and D left it at 0.
-        z = Format(x, "0.0") : y1p = z.PadLeft(5, " "c) : x1p = "  0,0"
+        z = Format(x, "0.0") : xKor = z.PadLeft(5, " "c) : yKor = "  0,0"
         z = Str(hoehe) : x = CSng(CDbl(KommaPunkt(z)))
-        z = Format(x, "0.0") : Dum3 = z.PadLeft(5, " "c)
-        PunktStr = "E(" & y1p & "|" & x1p & "|" & Dum3 & ")"
+        z = Format(x, "0.0") : zKor = z.PadLeft(5, " "c)
+        PunktStr = "E(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr) : ListPunktfarbe.Items.Add(PunktFarbe) : ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite) : ListPunktGroesse.Items.Add(PunktGroesse)
 
         'F ------------------------------------------------------
         z = Str(laenge) : x = CSng(CDbl(KommaPunkt(z)))
-        z = Format(x, "0.0") : x1p = z.PadLeft(5, " "c)
-        PunktStr = "F(" & y1p & "|" & x1p & "|" & Dum3 & ")"
+        z = Format(x, "0.0") : yKor = z.PadLeft(5, " "c)
+        PunktStr = "F(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr) : ListPunktfarbe.Items.Add(PunktFarbe) : ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite) : ListPunktGroesse.Items.Add(PunktGroesse)
 
         'G ------------------------------------------------------
-        y1p = "  0,0"
-        PunktStr = "G(" & y1p & "|" & x1p & "|" & Dum3 & ")"
+        xKor = "  0,0"
+        PunktStr = "G(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr) : ListPunktfarbe.Items.Add(PunktFarbe) : ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite) : ListPunktGroesse.Items.Add(PunktGroesse)
 
         'H ------------------------------------------------------
-        x1p = "  0,0"
-        PunktStr = "H(" & y1p & "|" & x1p & "|" & Dum3 & ")"
+        yKor = "  0,0"
+        PunktStr = "H(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr) : ListPunktfarbe.Items.Add(PunktFarbe) : ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite) : ListPunktGroesse.Items.Add(PunktGroesse)
 
@@ -210,15 +210,15 @@ Partial Public Class GrafikObjekte
     ''' stored PunktArt is left unchanged.
     ''' </summary>
     Private Sub Punkt_zeichnen(ByVal art As Byte)
-        Dim x1 As String, y1p As String, Dum3 As String
+        Dim xKor As String, yKor As String, zKor As String
 
         Punktliste.Items.Clear() : ListPunktfarbe.Items.Clear() : ListPunktBreite.Items.Clear()
         ListPunktArt.Items.Clear() : ListPunktGroesse.Items.Clear()
         Polygonliste.Items.Clear() : ListFuellFarbe.Items.Clear() : ListRandFarbe.Items.Clear()
         ListLinienBreite.Items.Clear() : ListLinienArt.Items.Clear() : ListTransparenz.Items.Clear()
 
-        x1 = "  0,0" : y1p = "  0,0" : Dum3 = "  0,0"
-        PunktStr = "A(" & x1 & "|" & y1p & "|" & Dum3 & ")"
+        xKor = "  0,0" : yKor = "  0,0" : zKor = "  0,0"
+        PunktStr = "A(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr) : ListPunktfarbe.Items.Add(PunktFarbe) : ListPunktArt.Items.Add(art)
         ListPunktBreite.Items.Add(PunktBreite) : ListPunktGroesse.Items.Add(PunktGroesse)
         zeichnen(0, 0, 0, 0, 0, 0) 'Punkt zeichnen
@@ -229,7 +229,7 @@ Partial Public Class GrafikObjekte
     ''' measured from the second slot towards the third. The first slot stays 0.
     ''' </summary>
     Private Sub Strecke_zeichnen()
-        Dim x1, y1p, Dum3, z As String
+        Dim xKor, yKor, zKor, z As String
         Dim laenge, winkel, faktor As Single
 
         Punktliste.Items.Clear() : ListPunktfarbe.Items.Clear() : ListPunktBreite.Items.Clear()
@@ -239,18 +239,18 @@ Partial Public Class GrafikObjekte
 
         laenge = CSng(CDbl(KommaPunkt(txtLaenge.Text))) : winkel = CSng(CDbl(KommaPunkt(txtWinkel.Text))) : faktor = CSng(CDbl(KommaPunkt(txtStreckfaktor.Text)))
 
-        x1 = "  0,0" : y1p = "  0,0" : Dum3 = "  0,0"
-        PunktStr = "A(" & x1 & "|" & y1p & "|" & Dum3 & ")"
+        xKor = "  0,0" : yKor = "  0,0" : zKor = "  0,0"
+        PunktStr = "A(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr) : ListPunktfarbe.Items.Add(PunktFarbe) : ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite) : ListPunktGroesse.Items.Add(PunktGroesse)
 
         ' With laenge 4, faktor 1 and winkel 30, 4*cos 30° ≈ 3,46 is shown as "  3,5" and 4*sin
         ' 30° = 2 is shown as "  2,0".
         z = Str(laenge * faktor * Math.Cos(winkel * Math.PI / 180)) : x = CSng(CDbl(KommaPunkt(z)))
-        z = Format(x, "0.0") : y1p = z.PadLeft(5, " "c)
+        z = Format(x, "0.0") : yKor = z.PadLeft(5, " "c)
         z = Str(laenge * faktor * Math.Sin(winkel * Math.PI / 180)) : x = CSng(CDbl(KommaPunkt(z)))
-        z = Format(x, "0.0") : Dum3 = z.PadLeft(5, " "c)
-        PunktStr = "B(" & x1 & "|" & y1p & "|" & Dum3 & ")"
+        z = Format(x, "0.0") : zKor = z.PadLeft(5, " "c)
+        PunktStr = "B(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr) : ListPunktfarbe.Items.Add(PunktFarbe) : ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite) : ListPunktGroesse.Items.Add(PunktGroesse)
 

@@ -60,13 +60,12 @@ Partial Public Class GrafikObjekte
 
     Public Function RundDbl(ByVal zahl As Single, ByVal stellen As Integer) As Single
         ' rundet den Eingangswert zahl auf stellen Stellen nach dem Komma und gibt diesen zurück
-        Dim fakt, wert As Single
+        Dim fakt As Single
         fakt = 10 ^ stellen
         ' Adding 0.5 before Int rounds halves upward, including for negatives: -2.45 with one
         ' place gives -2.4. For example, 3.14159 with two places gives 314.659, then 314, then
         ' 3.14.
-        wert = Int(CSng(zahl * fakt + 0.5)) / fakt
-        Return wert
+        Return Int(CSng(zahl * fakt + 0.5)) / fakt
     End Function
 
 

@@ -37,7 +37,7 @@ Partial Public Class GrafikObjekte
                 ShapesStart = .Count + 1
                 ShapesStart0 = ShapesStart
                 '  Objekt zeichnen
-                .AddShape(9, xpos, ypos, mm_to_pt(2 * ael), mm_to_pt(2 * bel))
+                .AddShape(MsoAutoShapeType.msoShapeOval, xpos, ypos, mm_to_pt(2 * ael), mm_to_pt(2 * bel))
                 '  Linienfarbe bestimmen
                 With .Range(.Count).Line
                     ' .Range(.Count) relies on the shape just added being the last one in the
@@ -126,7 +126,7 @@ Partial Public Class GrafikObjekte
                 ShapesStart = .Count + 1
                 ShapesStart0 = ShapesStart
                 ' vordere obere Grundfläche zeichnen
-                .AddShape(25, xpos + mm_to_pt(hilfs - rkst), ypos + mm_to_pt(hkst + hilfs), mm_to_pt(rkst * 2), mm_to_pt(rkst / 2))
+                .AddShape(MsoAutoShapeType.msoShapeArc, xpos + mm_to_pt(hilfs - rkst), ypos + mm_to_pt(hkst + hilfs), mm_to_pt(rkst * 2), mm_to_pt(rkst / 2))
                 With .Range(.Count)
                     ' The front half takes the dash style Linienart2 with the main colour and
                     ' width. The rear half below takes Linienart.
@@ -140,7 +140,7 @@ Partial Public Class GrafikObjekte
                     .Fill.Solid() 'danach Legen der Ebene nach hinten ueberfluessig
                 End With
                 ' hintere obere Grundfläche zeichnen
-                .AddShape(25, xpos + mm_to_pt(hilfs - rkst), ypos + mm_to_pt(hkst + hilfs), mm_to_pt(rkst * 2), mm_to_pt(rkst / 2))
+                .AddShape(MsoAutoShapeType.msoShapeArc, xpos + mm_to_pt(hilfs - rkst), ypos + mm_to_pt(hkst + hilfs), mm_to_pt(rkst * 2), mm_to_pt(rkst / 2))
                 With .Range(.Count)
                     .Adjustments(1) = 180
                     .Flip(MsoFlipCmd.msoFlipVertical)
@@ -152,7 +152,7 @@ Partial Public Class GrafikObjekte
                     .Fill.Solid() 'danach Legen der Ebene nach hinten ueberfluessig
                 End With
                 ' untere Grundfläche zeichnen
-                .AddShape(9, xpos + mm_to_pt(hilfs - rkst * tfaktor), ypos + mm_to_pt(hilfs + rkst / 4 - rkst / 4 * tfaktor), mm_to_pt(2 * rkst * tfaktor), mm_to_pt(rkst / 2 * tfaktor))
+                .AddShape(MsoAutoShapeType.msoShapeOval, xpos + mm_to_pt(hilfs - rkst * tfaktor), ypos + mm_to_pt(hilfs + rkst / 4 - rkst / 4 * tfaktor), mm_to_pt(2 * rkst * tfaktor), mm_to_pt(rkst / 2 * tfaktor))
                 ' The oval above is centred at xpos + hilfs. Its top is raised by rkst / 4 *
                 ' tfaktor, so its centre line stays at hilfs + rkst / 4 for any tfaktor.
                 With .Range(.Count).Line
@@ -415,7 +415,7 @@ Partial Public Class GrafikObjekte
         txtTextfeld.ForeColor = Color.Black
         cmdHintergrundfarbe.BackColor = Color.White
         txtTextfeld.BackColor = Color.White
-        Schriftart = CStr("Arial")
+        Schriftart = "Arial"
         Schriftgroesse = 9
         Schriftstil = FontStyle.Regular
         ' The button shows the font name written in that font.

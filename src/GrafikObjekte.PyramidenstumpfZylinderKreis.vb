@@ -7,7 +7,7 @@ Partial Public Class GrafikObjekte
     ' Pyramidenstumpf ***********************************************************************
     Private Sub Pyramidenstumpf_zeichnen(ByVal pflag As Boolean)
 
-        Dim ap, bp, cp, d As String
+        Dim xKor, yKor, zKor, d As String
         Dim ap0, bp0, hp0 As Single, hp As Single
         ' All ten lists are cleared together. Each point entry matches its four style lists by
         ' index, and each polygon entry matches its fill, border, width and style lists.
@@ -46,15 +46,15 @@ Partial Public Class GrafikObjekte
         d = Format(x, "0.0")
         ' Coordinates are padded to five characters so the point strings line up. PadLeft never
         ' truncates, so values of 1000 or more make the field wider.
-        ap = d.PadLeft(5, " ")
+        xKor = d.PadLeft(5, " ")
 
         ' The literal has the same five-character padded form as the formatted coordinates.
-        bp = "  0,0"
-        cp = "  0,0"
-        ' Here ap, bp and cp hold the three coordinate strings of the current point, not side
+        yKor = "  0,0"
+        zKor = "  0,0"
+        ' Here xKor, yKor and zKor hold the three coordinate strings of the current point, not side
         ' lengths. The first coordinate runs along bp0 and the second along ap0: A = (bp0|0|0), B
         ' = (bp0|ap0|0), C = (0|ap0|0), and D is at the origin.
-        PunktStr = "A(" & ap & "|" & bp & "|" & cp & ")"
+        PunktStr = "A(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr)
         ' Each point stores the point style that is current at this moment.
         ListPunktfarbe.Items.Add(PunktFarbe)
@@ -64,22 +64,22 @@ Partial Public Class GrafikObjekte
         d = Str(ap0)
         x = KommaPunkt(d)
         d = Format(x, "0.0")
-        bp = d.PadLeft(5, " ")
-        PunktStr = "B(" & ap & "|" & bp & "|" & cp & ")"
+        yKor = d.PadLeft(5, " ")
+        PunktStr = "B(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr)
         ListPunktfarbe.Items.Add(PunktFarbe)
         ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite)
         ListPunktGroesse.Items.Add(PunktGroesse)
-        ap = "  0,0"
-        PunktStr = "C(" & ap & "|" & bp & "|" & cp & ")"
+        xKor = "  0,0"
+        PunktStr = "C(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr)
         ListPunktfarbe.Items.Add(PunktFarbe)
         ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite)
         ListPunktGroesse.Items.Add(PunktGroesse)
-        bp = "  0,0"
-        PunktStr = "D(" & ap & "|" & bp & "|" & cp & ")"
+        yKor = "  0,0"
+        PunktStr = "D(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr)
         ListPunktfarbe.Items.Add(PunktFarbe)
         ListPunktArt.Items.Add(PunktArt)
@@ -90,48 +90,48 @@ Partial Public Class GrafikObjekte
         ' gives E = (4,5|1,0|3,0), F = (4,5|3,0|3,0), G = (1,5|3,0|3,0) and H = (1,5|1,0|3,0). An
         ' hp of zero divides by zero and yields non-finite coordinates rather than an error.
         d = Format(bp0 - (bp0 / 2 * hp0) / hp, "0.0")
-        ap = d.PadLeft(5, " ")
+        xKor = d.PadLeft(5, " ")
         d = Format(ap0 / 2 * hp0 / hp, "0.0")
-        bp = d.PadLeft(5, " ")
+        yKor = d.PadLeft(5, " ")
         d = Format(hp0, "0.0")
-        cp = d.PadLeft(5, " ")
-        PunktStr = "E(" & ap & "|" & bp & "|" & cp & ")"
+        zKor = d.PadLeft(5, " ")
+        PunktStr = "E(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr)
         ListPunktfarbe.Items.Add(PunktFarbe)
         ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite)
         ListPunktGroesse.Items.Add(PunktGroesse)
         d = Format(bp0 - (bp0 / 2 * hp0) / hp, "0.0")
-        ap = d.PadLeft(5, " ")
+        xKor = d.PadLeft(5, " ")
         d = Format(ap0 - (ap0 / 2 * hp0) / hp, "0.0")
-        bp = d.PadLeft(5, " ")
+        yKor = d.PadLeft(5, " ")
         d = Format(hp0, "0.0")
-        cp = d.PadLeft(5, " ")
-        PunktStr = "F(" & ap & "|" & bp & "|" & cp & ")"
+        zKor = d.PadLeft(5, " ")
+        PunktStr = "F(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr)
         ListPunktfarbe.Items.Add(PunktFarbe)
         ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite)
         ListPunktGroesse.Items.Add(PunktGroesse)
         d = Format(bp0 / 2 * hp0 / hp, "0.0")
-        ap = d.PadLeft(5, " ")
+        xKor = d.PadLeft(5, " ")
         d = Format((ap0 - (ap0 / 2 * hp0) / hp), "0.0")
-        bp = d.PadLeft(5, " ")
+        yKor = d.PadLeft(5, " ")
         d = Format(hp0, "0.0")
-        cp = d.PadLeft(5, " ")
-        PunktStr = "G(" & ap & "|" & bp & "|" & cp & ")"
+        zKor = d.PadLeft(5, " ")
+        PunktStr = "G(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr)
         ListPunktfarbe.Items.Add(PunktFarbe)
         ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite)
         ListPunktGroesse.Items.Add(PunktGroesse)
         d = Format(bp0 / 2 * hp0 / hp, "0.0")
-        ap = d.PadLeft(5, " ")
+        xKor = d.PadLeft(5, " ")
         d = Format(ap0 / 2 * hp0 / hp, "0.0")
-        bp = d.PadLeft(5, " ")
+        yKor = d.PadLeft(5, " ")
         d = Format(hp0, "0.0")
-        cp = d.PadLeft(5, " ")
-        PunktStr = "H(" & ap & "|" & bp & "|" & cp & ")"
+        zKor = d.PadLeft(5, " ")
+        PunktStr = "H(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr)
         ListPunktfarbe.Items.Add(PunktFarbe)
         ListPunktArt.Items.Add(PunktArt)
@@ -142,23 +142,23 @@ Partial Public Class GrafikObjekte
         d = Str(hp0)
         x = KommaPunkt(d)
         d = Format(x, "0.0")
-        cp = d.PadLeft(5, " ")
+        zKor = d.PadLeft(5, " ")
         d = Str(ap0 / 2)
         x = KommaPunkt(d)
         d = Format(x, "0.0")
-        bp = d.PadLeft(5, " ")
+        yKor = d.PadLeft(5, " ")
         d = Str(bp0 / 2)
         x = KommaPunkt(d)
         d = Format(x, "0.0")
-        ap = d.PadLeft(5, " ")
-        PunktStr = "S(" & ap & "|" & bp & "|" & cp & ")"
+        xKor = d.PadLeft(5, " ")
+        PunktStr = "S(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr)
         ListPunktfarbe.Items.Add(PunktFarbe)
         ListPunktArt.Items.Add(PunktArt)
         ListPunktBreite.Items.Add(PunktBreite)
         ListPunktGroesse.Items.Add(PunktGroesse)
-        cp = "  0,0"
-        PunktStr = "M(" & ap & "|" & bp & "|" & cp & ")"
+        zKor = "  0,0"
+        PunktStr = "M(" & xKor & "|" & yKor & "|" & zKor & ")"
         Punktliste.Items.Add(PunktStr)
         ListPunktfarbe.Items.Add(PunktFarbe)
         ListPunktArt.Items.Add(PunktArt)
@@ -369,7 +369,7 @@ Partial Public Class GrafikObjekte
                 .AddShape(Office.MsoAutoShapeType.msoShapeArc, Stp_x, Stp_y + mm_to_pt(KM_h), mm_to_pt(KM_r * 2), mm_to_pt(KM_r / 2))
                 ' The shape just added is taken as the one at index Count, so no other shape may
                 ' be added between the Add call and this lookup.
-                With .Range(CInt(.Count))
+                With .Range(.Count)
                     .Adjustments.Item(1) = 180
                     .Flip(Office.MsoFlipCmd.msoFlipHorizontal)
                     .Line.ForeColor.RGB = Randfarbe
@@ -383,7 +383,7 @@ Partial Public Class GrafikObjekte
                 End With
 
                 .AddShape(Office.MsoAutoShapeType.msoShapeArc, Stp_x, Stp_y, mm_to_pt(KM_r * 2), mm_to_pt(KM_r / 2))
-                With .Range(CInt(.Count))
+                With .Range(.Count)
                     .Adjustments.Item(1) = 180
                     .Flip(Office.MsoFlipCmd.msoFlipVertical)
                     .Line.ForeColor.RGB = Randfarbe
@@ -395,12 +395,12 @@ Partial Public Class GrafikObjekte
                 End With
 
                 .AddShape(Office.MsoAutoShapeType.msoShapeOval, Stp_x, Stp_y, mm_to_pt(2 * KM_r), mm_to_pt(KM_r / 2))
-                With .Range(CInt(.Count))
+                With .Range(.Count)
                     .Line.ForeColor.RGB = Randfarbe
                     .Line.Weight = Linienbreite
                     .Line.DashStyle = ConvertDrawStyle(Linienart)
                 End With
-                With .Range(CInt(.Count))
+                With .Range(.Count)
                     .Fill.ForeColor.RGB = Fuellfarbe
                     .Fill.Transparency = Transparenz / 100
                 End With
@@ -409,14 +409,14 @@ Partial Public Class GrafikObjekte
                 ' of the ellipses, because those are r/2 high. With r = 20 mm, the ellipses are 40
                 ' mm by 10 mm and the sides start 5 mm down.
                 .AddLine(Stp_x, Stp_y + mm_to_pt(KM_r / 4), Stp_x, Stp_y + mm_to_pt(KM_h + KM_r / 4))
-                With .Range(CInt(.Count))
+                With .Range(.Count)
                     .Line.ForeColor.RGB = Randfarbe
                     .Line.Weight = Linienbreite
                     .Line.DashStyle = ConvertDrawStyle(Linienart)
                 End With
 
                 .AddLine(Stp_x + mm_to_pt(KM_r * 2), Stp_y + mm_to_pt(KM_r / 4), Stp_x + mm_to_pt(KM_r * 2), Stp_y + mm_to_pt(KM_h + KM_r / 4))
-                With .Range(CInt(.Count))
+                With .Range(.Count)
                     .Line.ForeColor.RGB = Randfarbe
                     .Line.Weight = Linienbreite
                     .Line.DashStyle = ConvertDrawStyle(Linienart)
@@ -426,19 +426,19 @@ Partial Public Class GrafikObjekte
                 ' style.
                 If chkHilfslinien.Checked = True Then
                     .AddLine(Stp_x, Stp_y + mm_to_pt(KM_h + KM_r / 4), Stp_x + mm_to_pt(KM_r * 2), Stp_y + mm_to_pt(KM_h + KM_r / 4))
-                    With .Range(CInt(.Count))
+                    With .Range(.Count)
                         .Line.ForeColor.RGB = Randfarbe
                         .Line.Weight = Linienbreite
                         .Line.DashStyle = ConvertDrawStyle(Linienart2)
                     End With
                     .AddLine(Stp_x, Stp_y + mm_to_pt(KM_r / 4), Stp_x + mm_to_pt(KM_r * 2), Stp_y + mm_to_pt(KM_r / 4))
-                    With .Range(CInt(.Count))
+                    With .Range(.Count)
                         .Line.ForeColor.RGB = Randfarbe
                         .Line.Weight = Linienbreite
                         .Line.DashStyle = ConvertDrawStyle(Linienart2)
                     End With
                     .AddLine(Stp_x + mm_to_pt(KM_r), Stp_y + mm_to_pt(KM_r / 4 + KM_h), Stp_x + mm_to_pt(KM_r), Stp_y + mm_to_pt(KM_r / 4))
-                    With .Range(CInt(.Count))
+                    With .Range(.Count)
                         .Line.ForeColor.RGB = Randfarbe
                         .Line.Weight = Linienbreite
                         .Line.DashStyle = ConvertDrawStyle(Linienart2)
@@ -449,7 +449,7 @@ Partial Public Class GrafikObjekte
                     Call gruppiereObjekte(ShapesStart)
                     ' After grouping, wrapping is set on whatever shape is now last in the
                     ' collection.
-                    .Range(CInt(.Count)).WrapFormat.Type = Word.WdWrapType.wdWrapNone
+                    .Range(.Count).WrapFormat.Type = Word.WdWrapType.wdWrapNone
                 End If
             End With
         End If
@@ -479,19 +479,19 @@ Partial Public Class GrafikObjekte
                 ' right of it and r below it. The outline uses the second border colour with the
                 ' first width and style.
                 .AddShape(Office.MsoAutoShapeType.msoShapeOval, Stp_x, Stp_y, mm_to_pt(2 * K_r), mm_to_pt(2 * K_r))
-                With .Range(CInt(.Count))
+                With .Range(.Count)
                     .Line.ForeColor.RGB = Randfarbe2
                     .Line.Weight = Linienbreite
                     .Line.DashStyle = ConvertDrawStyle(Linienart)
                 End With
-                With .Range(CInt(.Count))
+                With .Range(.Count)
                     .Fill.ForeColor.RGB = Fuellfarbe
                     .Fill.Transparency = Transparenz / 100
                 End With
                 If chkHilfslinien.Checked = True Then
                     ' The helper line is the radius from the centre to the rightmost point.
                     .AddLine(mm_to_pt(K_r) + Stp_x, mm_to_pt(K_r) + Stp_y, mm_to_pt(2 * K_r) + Stp_x, mm_to_pt(K_r) + Stp_y)
-                    With .Range(CInt(.Count))
+                    With .Range(.Count)
                         .Line.ForeColor.RGB = Randfarbe2
                         .Line.Weight = Linienbreite2
                         .Line.DashStyle = ConvertDrawStyle(Linienart2)
@@ -500,7 +500,7 @@ Partial Public Class GrafikObjekte
 
                 If Gruppierung = True Then
                     Call gruppiereObjekte(ShapesStart)
-                    .Range(CInt(.Count)).WrapFormat.Type = Word.WdWrapType.wdWrapNone
+                    .Range(.Count).WrapFormat.Type = Word.WdWrapType.wdWrapNone
                 End If
 
             End With

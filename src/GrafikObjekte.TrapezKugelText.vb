@@ -14,7 +14,7 @@ Partial Public Class GrafikObjekte
   ''' the base and the third as height, then draws it from the point and polygon lists.
   ''' </summary>
   Private Sub btnTrapezzeichnen_Click(sender As Object, e As EventArgs) Handles btnTrapezzeichnen.Click
-    Dim a As String, b As String, c As String, d As String
+    Dim xKor As String, yKor As String, zKor As String, d As String
     Dim s As Single
     Dim alpha, h, c1 As Single
 
@@ -43,11 +43,11 @@ Partial Public Class GrafikObjekte
     ' coincide.
     If (alpha > 5 And alpha < 170 And h > 0 And s > 0 And c1 >= 0) Then
 
-      a = "  0,0" : b = "  0,0" : c = "  0,0"
+      xKor = "  0,0" : yKor = "  0,0" : zKor = "  0,0"
 
       ' Each point appends one entry to each of the five point lists; index i in all of them
       ' describes the same point, so the order must stay the same.
-      PunktStr = "A(" + a + "|" + b + "|" + c + ")"
+      PunktStr = "A(" + xKor + "|" + yKor + "|" + zKor + ")"
       Punktliste.Items.Add(PunktStr)
       ListPunktfarbe.Items.Add(PunktFarbe)
       ListPunktArt.Items.Add(PunktArt)
@@ -58,8 +58,8 @@ Partial Public Class GrafikObjekte
       ' characters like the literal "  0,0".
       d = Str(s)
       x = KommaPunkt(d)
-      d = Format(x, "0.0") : b = d.PadLeft(5, Chr(32))
-      PunktStr = "B(" + a + "|" + b + "|" + c + ")"
+      d = Format(x, "0.0") : yKor = d.PadLeft(5, Chr(32))
+      PunktStr = "B(" + xKor + "|" + yKor + "|" + zKor + ")"
       Punktliste.Items.Add(PunktStr)
       ListPunktfarbe.Items.Add(PunktFarbe)
       ListPunktArt.Items.Add(PunktArt)
@@ -69,11 +69,11 @@ Partial Public Class GrafikObjekte
       ' Example: s = 6, c1 = 3, h = 4, alpha = 45 puts D at 4.0 and C at 7.0 along the base, both
       ' at height 4.0, so DC has length c1 and AD rises at 45 degrees.
       d = Str(h / Tan(alpha * PI / 180) + c1) : x = KommaPunkt(d)
-      d = Format(x, "0.0") : b = d.PadLeft(5, Chr(32))
-      ' c is set here and kept for D, which shares the height of C.
+      d = Format(x, "0.0") : yKor = d.PadLeft(5, Chr(32))
+      ' zKor is set here and kept for D, which shares the height of C.
       d = Str(h) : x = KommaPunkt(d)
-      d = Format(x, "0.0") : c = d.PadLeft(5, Chr(32))
-      PunktStr = "C(" + a + "|" + b + "|" + c + ")"
+      d = Format(x, "0.0") : zKor = d.PadLeft(5, Chr(32))
+      PunktStr = "C(" + xKor + "|" + yKor + "|" + zKor + ")"
       Punktliste.Items.Add(PunktStr)
       ListPunktfarbe.Items.Add(PunktFarbe)
       ListPunktArt.Items.Add(PunktArt)
@@ -81,8 +81,8 @@ Partial Public Class GrafikObjekte
       ListPunktGroesse.Items.Add(PunktGroesse)
 
       d = Str(h / Tan(alpha * PI / 180)) : x = KommaPunkt(d)
-      d = Format(x, "0.0") : b = d.PadLeft(5, Chr(32))
-      PunktStr = "D(" + a + "|" + b + "|" + c + ")"
+      d = Format(x, "0.0") : yKor = d.PadLeft(5, Chr(32))
+      PunktStr = "D(" + xKor + "|" + yKor + "|" + zKor + ")"
       Punktliste.Items.Add(PunktStr)
       ListPunktfarbe.Items.Add(PunktFarbe)
       ListPunktArt.Items.Add(PunktArt)
@@ -131,13 +131,13 @@ Partial Public Class GrafikObjekte
   ''' </summary>
   Private Sub btnKugelzeichnen_Click(sender As Object, e As EventArgs) Handles btnKugelzeichnen.Click
     Dim r As Single
-    Dim x1, x2 As Double
+    Dim xpos, ypos As Double
     Dim ShapeT As Word.Shapes
     Dim shapes As Word.ShapeRange
 
     ' Selection position on the page in points; the figure's bounding box starts there.
-    x1 = WdApp.Selection.Information(WdInformation.wdHorizontalPositionRelativeToPage)
-    x2 = WdApp.Selection.Information(WdInformation.wdVerticalPositionRelativeToPage)
+    xpos = WdApp.Selection.Information(WdInformation.wdHorizontalPositionRelativeToPage)
+    ypos = WdApp.Selection.Information(WdInformation.wdVerticalPositionRelativeToPage)
 
     ' Radius der Ellipse
     r = 10 * KommaPunkt(txtrku.Text)
@@ -157,7 +157,7 @@ Partial Public Class GrafikObjekte
 
     '===================================================================
     ' Kreis zeichnen
-    ShapeT.AddShape(MsoAutoShapeType.msoShapeOval, x1, x2, mm_to_pt(2 * r), mm_to_pt(2 * r))
+    ShapeT.AddShape(MsoAutoShapeType.msoShapeOval, xpos, ypos, mm_to_pt(2 * r), mm_to_pt(2 * r))
 
     ' Farben und Linienarten einstellen
     With ShapeT.Range(ShapeT.Count).Line
@@ -175,7 +175,7 @@ Partial Public Class GrafikObjekte
 
     '===================================================================
     ' Unteres Halbkreisbogen
-    ShapeT.AddShape(MsoAutoShapeType.msoShapeArc, x1, x2 + mm_to_pt(0.75 * r), mm_to_pt(2 * r), mm_to_pt(r / 2))
+    ShapeT.AddShape(MsoAutoShapeType.msoShapeArc, xpos, ypos + mm_to_pt(0.75 * r), mm_to_pt(2 * r), mm_to_pt(r / 2))
     ' The box runs from 0.75r to 1.25r below the top, so the equator has semi-axes r and r/4 and
     ' is centred on the circle. Example: r = 20 gives a box 40 by 10 mm starting 15 mm down.
     With ShapeT.Range(ShapeT.Count)
@@ -197,7 +197,7 @@ Partial Public Class GrafikObjekte
 
     '===================================================================
     ' Oberes Halbkreisbogen
-    ShapeT.AddShape(MsoAutoShapeType.msoShapeArc, x1, x2 + mm_to_pt(0.75 * r), mm_to_pt(2 * r), mm_to_pt(r / 2))
+    ShapeT.AddShape(MsoAutoShapeType.msoShapeArc, xpos, ypos + mm_to_pt(0.75 * r), mm_to_pt(2 * r), mm_to_pt(r / 2))
     ' Same box as the lower arc; only the flip and the dash style differ.
     With ShapeT.Range(ShapeT.Count)
       .Adjustments.Item(1) = 180
@@ -218,7 +218,7 @@ Partial Public Class GrafikObjekte
 
     '===================================================================
     ' Rechter Halbkreisbogen
-    ShapeT.AddShape(MsoAutoShapeType.msoShapeArc, x1 + mm_to_pt(0.75 * r), x2, mm_to_pt(r / 2), mm_to_pt(2 * r))
+    ShapeT.AddShape(MsoAutoShapeType.msoShapeArc, xpos + mm_to_pt(0.75 * r), ypos, mm_to_pt(r / 2), mm_to_pt(2 * r))
 
     ' The meridian box is the equator box turned by 90 degrees: r/2 wide, 2r high, from 0.75r to
     ' 1.25r across.
@@ -243,7 +243,7 @@ Partial Public Class GrafikObjekte
 
     '===================================================================
     ' Linker Halbkreisbogen
-    ShapeT.AddShape(MsoAutoShapeType.msoShapeArc, x1 + mm_to_pt(r * 3 / 4), x2, mm_to_pt(r / 2), mm_to_pt(2 * r))
+    ShapeT.AddShape(MsoAutoShapeType.msoShapeArc, xpos + mm_to_pt(r * 3 / 4), ypos, mm_to_pt(r / 2), mm_to_pt(2 * r))
     ' Same box as the right arc; the angles 270 and 90 swap those of the right arc and the dash
     ' style is Linienart2.
     With ShapeT.Range(ShapeT.Count)
@@ -267,9 +267,9 @@ Partial Public Class GrafikObjekte
     '===================================================================
     'Senkrechte Linie
     If chkHilfslinien.Checked Then
-      ' The line runs horizontally from the centre (x1 + r, x2 + r) to the right edge of the
+      ' The line runs horizontally from the centre (xpos + r, ypos + r) to the right edge of the
       ' circle.
-      ShapeT.AddLine(x1 + mm_to_pt(r), x2 + mm_to_pt(r), x1 + mm_to_pt(2 * r), x2 + mm_to_pt(r))
+      ShapeT.AddLine(xpos + mm_to_pt(r), ypos + mm_to_pt(r), xpos + mm_to_pt(2 * r), ypos + mm_to_pt(r))
 
       ' Farben und Linienarten einstellen
       With ShapeT.Range(ShapeT.Count).Line
@@ -296,11 +296,11 @@ Partial Public Class GrafikObjekte
   ''' </summary>
   Private Sub btnKugel2Zeichnen_Click(sender As Object, e As EventArgs) Handles btnKugel2Zeichnen.Click
     Dim r As Single, i As Integer
-    Dim x1, x2 As Double
+    Dim xpos, ypos As Double
     Dim ShapeT As Word.Shapes
 
-    x1 = WdApp.Selection.Information(WdInformation.wdHorizontalPositionRelativeToPage)
-    x2 = WdApp.Selection.Information(WdInformation.wdVerticalPositionRelativeToPage)
+    xpos = WdApp.Selection.Information(WdInformation.wdHorizontalPositionRelativeToPage)
+    ypos = WdApp.Selection.Information(WdInformation.wdVerticalPositionRelativeToPage)
 
     ' Radius der Ellipse
     r = 10 * KommaPunkt(txtrku.Text)
@@ -315,7 +315,7 @@ Partial Public Class GrafikObjekte
     ShapesStart0 = ShapesStart
     '===================================================================
     ' Kreis zeichnen
-    ShapeT.AddShape(MsoAutoShapeType.msoShapeOval, x1, x2, mm_to_pt(2 * r), mm_to_pt(2 * r))
+    ShapeT.AddShape(MsoAutoShapeType.msoShapeOval, xpos, ypos, mm_to_pt(2 * r), mm_to_pt(2 * r))
 
     ' Farben und Linienarten einstellen
     With ShapeT.Range(ShapeT.Count).Line
@@ -331,7 +331,7 @@ Partial Public Class GrafikObjekte
 
     '===================================================================
     ' Unteres Halbkreisbogen
-    ShapeT.AddShape(MsoAutoShapeType.msoShapeArc, x1, x2 + mm_to_pt(r - r / 4), mm_to_pt(2 * r), mm_to_pt(r / 2))
+    ShapeT.AddShape(MsoAutoShapeType.msoShapeArc, xpos, ypos + mm_to_pt(r - r / 4), mm_to_pt(2 * r), mm_to_pt(r / 2))
     ' r - r / 4 equals 0.75r, the same equator box as in the first sketch.
     With ShapeT.Range(ShapeT.Count)
       .Adjustments.Item(1) = 180
@@ -355,7 +355,7 @@ Partial Public Class GrafikObjekte
     '===================================================================
     'Senkrechte Linie
     If chkHilfslinien.Checked Then
-      ShapeT.AddLine(x1 + mm_to_pt(r), x2 + mm_to_pt(r), x1 + mm_to_pt(2 * r), x2 + mm_to_pt(r))
+      ShapeT.AddLine(xpos + mm_to_pt(r), ypos + mm_to_pt(r), xpos + mm_to_pt(2 * r), ypos + mm_to_pt(r))
 
       ' Farben und Linienarten einstellen
       With ShapeT.Range(ShapeT.Count).Line
@@ -369,9 +369,9 @@ Partial Public Class GrafikObjekte
     'Kreissegmente
 
     For i = 1 To 3
-      ' Each oval stays centred on x1 + r: it starts i * r / 4 in and is r / 2 narrower per step.
+      ' Each oval stays centred on xpos + r: it starts i * r / 4 in and is r / 2 narrower per step.
       ' Example: r = 20 gives widths 30, 20 and 10 mm.
-      ShapeT.AddShape(MsoAutoShapeType.msoShapeOval, x1 + mm_to_pt(i * r / 4), x2, mm_to_pt(2 * r - i * r / 2), mm_to_pt(2 * r))
+      ShapeT.AddShape(MsoAutoShapeType.msoShapeOval, xpos + mm_to_pt(i * r / 4), ypos, mm_to_pt(2 * r - i * r / 2), mm_to_pt(2 * r))
       ' Farben und Linienarten einstellen
       With ShapeT.Range(ShapeT.Count).Line
         .ForeColor.RGB = Randfarbe
@@ -388,7 +388,7 @@ Partial Public Class GrafikObjekte
 
     '===================================================================
     ' Oberes Halbkreisbogen
-    ShapeT.AddShape(MsoAutoShapeType.msoShapeArc, x1, x2 + mm_to_pt(3 * r / 4), mm_to_pt(2 * r), mm_to_pt(r / 2))
+    ShapeT.AddShape(MsoAutoShapeType.msoShapeArc, xpos, ypos + mm_to_pt(3 * r / 4), mm_to_pt(2 * r), mm_to_pt(r / 2))
     ' The upper arc is added after the ovals, so it lies above them in the drawing order.
     With ShapeT.Range(ShapeT.Count)
       .Adjustments.Item(1) = 180

@@ -362,22 +362,22 @@ Partial Public Class GrafikObjekte
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         ' Zeichnet - Attribut - Polygon
 
-        Dim k As PolygonAttribute = New PolygonAttribute
-        k.Linienart = Linienart
-        k.Linienbreite = Linienbreite
-        k.Fuellfarbe = Fuellfarbe
-        k.Randfarbe = Randfarbe
-        k.Transparenz = Transparenz
-        k.VektorpfeilFlag = False
+        Dim Formatdialog As PolygonAttribute = New PolygonAttribute
+        Formatdialog.Linienart = Linienart
+        Formatdialog.Linienbreite = Linienbreite
+        Formatdialog.Fuellfarbe = Fuellfarbe
+        Formatdialog.Randfarbe = Randfarbe
+        Formatdialog.Transparenz = Transparenz
+        Formatdialog.VektorpfeilFlag = False
 
-        k.ShowDialog()
+        Formatdialog.ShowDialog()
 
-        Linienart = k.Linienart
-        Linienbreite = k.Linienbreite
-        Fuellfarbe = k.Fuellfarbe
-        Randfarbe = k.Randfarbe
-        Transparenz = k.Transparenz
-        k.Dispose()
+        Linienart = Formatdialog.Linienart
+        Linienbreite = Formatdialog.Linienbreite
+        Fuellfarbe = Formatdialog.Fuellfarbe
+        Randfarbe = Formatdialog.Randfarbe
+        Transparenz = Formatdialog.Transparenz
+        Formatdialog.Dispose()
 
     End Sub
 
