@@ -33,7 +33,7 @@ Public Class Linienattribute
         If Linienart = 3 Then : Stil4.Checked = True : End If
         If Linienart = 4 Then : Stil5.Checked = True : End If
         ' Linienbreite must lie between 0.25 and 4, or setting Value throws.
-        spnpt.Value = CDec(Linienbreite)
+        spnpt.Value = Linienbreite
 
     End Sub
 
