@@ -13,11 +13,11 @@ Partial Public Class AnalytischeGeometrie
         Dim BenennungPunktB As String = ""
         Dim BenennungPunktC As String = ""
         Dim BenennungPunktD As String = ""
-        Dim SHohlpunktString As String
+        Dim Buchstabe As String
         Dim SKoordinateX, SKoordinateY, SKoordinateZ As String
-        Dim SKoordinatenXyz As String
-        Dim Hohlpunkt As Integer
-        Dim Hohlpunkt2 As Byte
+        Dim Vorhanden As String
+        Dim i As Integer
+        Dim Fundstelle As Byte
 
         ' Fix cuts toward zero, so 4.7 becomes 4 and -4.7 becomes -4. Only the whole-number part
         ' of each bound reaches the corner points.
@@ -57,25 +57,25 @@ Partial Public Class AnalytischeGeometrie
             SKoordinateX = Antwort.PadLeft(7, " "c)
             SKoordinateY = "   0,00"
             SKoordinateZ = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
+            Vorhanden = ""
+            i = 0
             ' Builds a string from the first character of every existing entry. That character is
             ' the point's label.
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
+            i = 0
+            Fundstelle = 1
             ' Scans Alphabet from the start and stops at the first letter that no existing label
             ' uses. InStr gives at most the number of entries, about 33 here, so it fits in the
             ' Byte.
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
                 ' If all 26 letters are taken, the label keeps its earlier value, which is the
                 ' empty string on the first point of a click.
-                If Hohlpunkt2 = 0 Then BenennungPunktA = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+                If Fundstelle = 0 Then BenennungPunktA = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             ' The entry has the form label(x|y|z), with each coordinate seven characters wide. Its
             ' first character is what the label search reads.
@@ -96,20 +96,20 @@ Partial Public Class AnalytischeGeometrie
             SKoordinateX = "   0,00"
             SKoordinateY = Antwort.PadLeft(7, " "c)
             SKoordinateZ = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
+            Vorhanden = ""
+            i = 0
             ' The labels are collected again because the point just added now holds its letter.
             ' Without this, the next point would get the same label.
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktB = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktB = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktB + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -126,18 +126,18 @@ Partial Public Class AnalytischeGeometrie
             SKoordinateX = "   0,00"
             SKoordinateY = "   0,00"
             SKoordinateZ = Antwort.PadLeft(7, " "c)
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktC = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktC = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktC + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -174,18 +174,18 @@ Partial Public Class AnalytischeGeometrie
             SKoordinateX = Antwort.PadLeft(7, " "c)
             SKoordinateY = "   0,00"
             SKoordinateZ = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktA = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktA = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktA + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -204,18 +204,18 @@ Partial Public Class AnalytischeGeometrie
             ' The y coordinate takes the x-range bound PunktXMax.
             SKoordinateY = Antwort.PadLeft(7, " "c)
             SKoordinateZ = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktB = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktB = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktB + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -232,18 +232,18 @@ Partial Public Class AnalytischeGeometrie
 
             ' The z coordinate takes the y-range bound PunktYMax.
             SKoordinateZ = Antwort.PadLeft(7, " "c)
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktC = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktC = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktC + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -256,18 +256,18 @@ Partial Public Class AnalytischeGeometrie
             ' Resetting y to zero while x = D/A and z = PunktYMax stay in place closes the
             ' rectangle above point A.
             SKoordinateY = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktD = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktD = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktD + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -297,18 +297,18 @@ Partial Public Class AnalytischeGeometrie
             SKoordinateX = "   0,00"
             SKoordinateY = Antwort.PadLeft(7, " "c)
             SKoordinateZ = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktA = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktA = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktA + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -326,18 +326,18 @@ Partial Public Class AnalytischeGeometrie
             SKoordinateX = Antwort.PadLeft(7, " "c)
             SKoordinateZ = "   0,00"
 
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktB = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktB = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktB + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -353,18 +353,18 @@ Partial Public Class AnalytischeGeometrie
 
             SKoordinateZ = Antwort.PadLeft(7, " "c)
 
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktC = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktC = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktC + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -377,18 +377,18 @@ Partial Public Class AnalytischeGeometrie
             ' Resetting x to zero returns to the z-axis side above point A.
             SKoordinateX = "   0,00"
 
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktD = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktD = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktD + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -419,18 +419,18 @@ Partial Public Class AnalytischeGeometrie
             SKoordinateX = "   0,00"
             SKoordinateY = "   0,00"
             SKoordinateZ = Antwort.PadLeft(7, " "c)
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktA = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktA = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktA + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -446,18 +446,18 @@ Partial Public Class AnalytischeGeometrie
             ' z keeps D/C from point A. x and y are set here.
             SKoordinateX = Antwort.PadLeft(7, " "c)
             SKoordinateY = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktB = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktB = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktB + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -473,18 +473,18 @@ Partial Public Class AnalytischeGeometrie
             Antwort = Format(x, "0.00")
 
             SKoordinateY = Antwort.PadLeft(7, " "c)
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktC = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktC = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktC + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -497,18 +497,18 @@ Partial Public Class AnalytischeGeometrie
             ' Resetting x to zero gives (0|PunktXMax|D/C), which closes the rectangle back to
             ' point A.
             SKoordinateX = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktD = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktD = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktD + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -539,18 +539,18 @@ Partial Public Class AnalytischeGeometrie
             SKoordinateX = Antwort.PadLeft(7, " "c)
             SKoordinateY = "   0,00"
             SKoordinateZ = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktA = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktA = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktA + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -567,18 +567,18 @@ Partial Public Class AnalytischeGeometrie
             SKoordinateX = "   0,00"
             SKoordinateY = Antwort.PadLeft(7, " "c)
             SKoordinateZ = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktB = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktB = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktB + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -593,18 +593,18 @@ Partial Public Class AnalytischeGeometrie
             Antwort = Format(x, "0.00")
 
             SKoordinateZ = Antwort.PadLeft(7, " "c)
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktC = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktC = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktC + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -622,18 +622,18 @@ Partial Public Class AnalytischeGeometrie
 
             SKoordinateX = Antwort.PadLeft(7, " "c)
             SKoordinateY = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktD = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktD = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktD + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -664,18 +664,18 @@ Partial Public Class AnalytischeGeometrie
             SKoordinateX = "   0,00"
             SKoordinateY = Antwort.PadLeft(7, " "c)
             SKoordinateZ = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktA = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktA = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktA + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -692,18 +692,18 @@ Partial Public Class AnalytischeGeometrie
             SKoordinateX = "   0,00"
             SKoordinateY = "   0,00"
             SKoordinateZ = Antwort.PadLeft(7, " "c)
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktB = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktB = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktB + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -719,18 +719,18 @@ Partial Public Class AnalytischeGeometrie
             ' Only x changes. y = 0 and z = D/C stay from point B.
             SKoordinateX = Antwort.PadLeft(7, " "c)
 
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktC = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktC = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktC + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -748,18 +748,18 @@ Partial Public Class AnalytischeGeometrie
             ' (XYeinsetzen|D/B|0).
             SKoordinateZ = "   0,00"
             SKoordinateY = Antwort.PadLeft(7, " "c)
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktD = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktD = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktD + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -792,18 +792,18 @@ Partial Public Class AnalytischeGeometrie
             SKoordinateX = Antwort.PadLeft(7, " "c)
             SKoordinateY = "   0,00"
             SKoordinateZ = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktA = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktA = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktA + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -820,18 +820,18 @@ Partial Public Class AnalytischeGeometrie
             ' Only y and z are set. x keeps D/A from point A.
             SKoordinateY = Antwort.PadLeft(7, " "c)
             SKoordinateZ = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktB = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktB = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktB + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -848,18 +848,18 @@ Partial Public Class AnalytischeGeometrie
             ' y keeps PunktXMax from point B. Both x and z change here.
             SKoordinateZ = Antwort.PadLeft(7, " "c)
             SKoordinateX = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktC = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktC = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktC + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 
@@ -872,18 +872,18 @@ Partial Public Class AnalytischeGeometrie
             ' z keeps D/C from point C, so point D lies on the z axis.
             SKoordinateX = "   0,00"
             SKoordinateY = "   0,00"
-            SKoordinatenXyz = ""
-            Hohlpunkt = 0
-            For Hohlpunkt = 0 To Punktliste.Items.Count - 1
-                SKoordinatenXyz = SKoordinatenXyz + Punktliste.Items(Hohlpunkt).substring(0, 1)
+            Vorhanden = ""
+            i = 0
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
-            Hohlpunkt = 0
-            Hohlpunkt2 = 1
-            While Hohlpunkt < 26 And Hohlpunkt2 > 0
-                SHohlpunktString = Alphabet.Substring(Hohlpunkt, 1)
-                Hohlpunkt2 = InStr(SKoordinatenXyz, SHohlpunktString)
-                If Hohlpunkt2 = 0 Then BenennungPunktD = Mid(Alphabet, Hohlpunkt + 1, 1)
-                Hohlpunkt = Hohlpunkt + 1
+            i = 0
+            Fundstelle = 1
+            While i < 26 And Fundstelle > 0
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
+                If Fundstelle = 0 Then BenennungPunktD = Mid(Alphabet, i + 1, 1)
+                i = i + 1
             End While
             PunktStr = BenennungPunktD + "(" + SKoordinateX + "|" + SKoordinateY + "|" + SKoordinateZ + ")"
 

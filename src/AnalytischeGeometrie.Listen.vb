@@ -369,23 +369,23 @@ Partial Public Class AnalytischeGeometrie
     ''' Checks that the polygon string uses only letters of defined points.
     ''' </summary>
     Private Sub TextAusgabe4_Leave(sender As Object, e As EventArgs) Handles txtPolygonStr.Leave
-        Dim Flag As Boolean = False, Index As Integer, i As Integer
-        Dim Str As String = ""
-        Dim Punkt As String
+        Dim PunktFehlt As Boolean = False, Index As Integer, i As Integer
+        Dim Vorhanden As String = ""
+        Dim Buchstabe As String
 
         ' Uppercased first, so typed lowercase letters match the uppercase point names.
         sender.text = UCase(sender.Text)
 
         For i = 0 To Punktliste.Items.Count - 1
-            Str += Punktliste.Items.Item(i).substring(0, 1)
+            Vorhanden += Punktliste.Items.Item(i).substring(0, 1)
         Next
         ' Every character must be a defined point letter. An empty string has no characters and
         ' passes.
         For Index = 0 To sender.text.length - 1                                      'xx31 Strings
-            Punkt = sender.Text.chars(Index)
-            If InStr(Str, Punkt) = 0 Then Flag = True
+            Buchstabe = sender.Text.chars(Index)
+            If InStr(Vorhanden, Buchstabe) = 0 Then PunktFehlt = True
         Next
-        If Flag = True Then                                                         'Standard Liste (PunktName)
+        If PunktFehlt = True Then                                                         'Standard Liste (PunktName)
             Eingabefehler.Melden(sender, "Eingabefehler: Punkt nicht definiert!")
             Exit Sub
         End If

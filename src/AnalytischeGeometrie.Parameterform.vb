@@ -11,10 +11,10 @@ Partial Public Class AnalytischeGeometrie
     ''' p+a*u+b*v.
     ''' </summary>
     Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
-        Dim PunktNameAB As String = ""
-        Dim PunktNameAD As String = ""
+        Dim PunktNameA As String = ""
         Dim PunktNameD As String = ""
-        Dim PunktNameQP As String = ""
+        Dim PunktNameO As String = ""
+        Dim PunktNameQ As String = ""
         Dim PunktNameS As String = ""
         Dim PunktNameR As String = ""
         Dim PunktNameT As String = ""
@@ -24,9 +24,9 @@ Partial Public Class AnalytischeGeometrie
         Dim x1Str As String
         Dim y1Str As String
         Dim z1Str As String
-        Dim WerteZe As String
-        Dim WerteSp As Integer
-        Dim _strVal As Byte
+        Dim Vorhanden As String
+        Dim i As Integer
+        Dim Fundstelle As Byte
         Dim xMin As Single  'X-Minimumwert
         Dim xMax As Single
         Dim yMin As Single
@@ -99,38 +99,38 @@ Partial Public Class AnalytischeGeometrie
             z1Str = "   0,00"
 
             'Punkt  auf Datenauflisten eintragen
-            WerteZe = ""
-            WerteSp = 0
+            Vorhanden = ""
+            i = 0
 
 
             ' This collects the first character of every existing entry. Each entry must have at
             ' least one character, or Substring throws.
-            For WerteSp = 0 To Punktliste.Items.Count - 1
-                WerteZe = WerteZe + Punktliste.Items(WerteSp).substring(0, 1)
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
 
-            WerteSp = 0
-            _strVal = 1
+            i = 0
+            Fundstelle = 1
 
             ' The loop stops at the first letter that InStr cannot find (result 0). If all 26
             ' letters are taken, no name is set and it stays "".
-            Do While WerteSp < Len(Alphabet) And _strVal > 0
+            Do While i < Len(Alphabet) And Fundstelle > 0
                 'Abfragen ob Buchstabe unter Alphabet schon vergeben ist oder nicht
-                Dim cmp As String
-                cmp = Alphabet.Substring(WerteSp, 1)
-                _strVal = InStr(WerteZe, cmp)
+                Dim Buchstabe As String
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
                 'Erste Instent suchen und eintragen subtrahiert Index An
-                If _strVal = 0 Then
-                    ' InStr and Mid count from 1 and Substring from 0, hence WerteSp + 1.
-                    PunktNameD = Mid(Alphabet, WerteSp + 1, 1)
+                If Fundstelle = 0 Then
+                    ' InStr and Mid count from 1 and Substring from 0, hence i + 1.
+                    PunktNameO = Mid(Alphabet, i + 1, 1)
                 End If
-                WerteSp += 1
+                i += 1
             Loop
 
             '----- eintragen
 
 
-            PunktStr = PunktNameD & "(" & x1Str & "|" & y1Str & "|" & z1Str & ")"
+            PunktStr = PunktNameO & "(" & x1Str & "|" & y1Str & "|" & z1Str & ")"
 
 
             ' The five Add calls must stay together and in step, because style entry i belongs to
@@ -150,35 +150,35 @@ Partial Public Class AnalytischeGeometrie
 
 
             'Punkt  auf Datenauflisten eintragen
-            WerteZe = ""
-            WerteSp = 0
+            Vorhanden = ""
+            i = 0
 
 
             ' The letters are gathered again only after the previous point was added. Otherwise
             ' two points would get the same name.
-            For WerteSp = 0 To Punktliste.Items.Count - 1
-                WerteZe = WerteZe + Punktliste.Items(WerteSp).substring(0, 1)
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
 
-            WerteSp = 0
-            _strVal = 1
+            i = 0
+            Fundstelle = 1
 
 
 
-            Do While WerteSp < Len(Alphabet) And _strVal > 0
+            Do While i < Len(Alphabet) And Fundstelle > 0
                 'Abfragen ob Buchstabe unter Alphabet schon vergeben ist oder nicht
-                Dim cmp As String
-                cmp = Alphabet.Substring(WerteSp, 1)
-                _strVal = InStr(WerteZe, cmp)
+                Dim Buchstabe As String
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
                 'Erste Instent suchen und eintragen subtrahiert Index An
-                If _strVal = 0 Then
-                    PunktNameAB = Mid(Alphabet, WerteSp + 1, 1)
+                If Fundstelle = 0 Then
+                    PunktNameA = Mid(Alphabet, i + 1, 1)
                 End If
-                WerteSp += 1
+                i += 1
             Loop
 
             ' The name must come first, because later searches read only the first character.
-            PunktStr = PunktNameAB & "(" & x1Str & "|" & y1Str & "|" & z1Str & ")"
+            PunktStr = PunktNameA & "(" & x1Str & "|" & y1Str & "|" & z1Str & ")"
 
             Punktliste.Items.Add(PunktStr)
             ListPunktfarbe.Items.Add(PunktFarbe)
@@ -192,28 +192,28 @@ Partial Public Class AnalytischeGeometrie
             z1Str = Format(C3, "0.00").PadLeft(7, " ")
 
             'Punkt  auf Datenauflisten eintragen
-            WerteZe = ""
-            WerteSp = 0
+            Vorhanden = ""
+            i = 0
 
 
-            For WerteSp = 0 To Punktliste.Items.Count - 1
-                WerteZe = WerteZe + Punktliste.Items(WerteSp).substring(0, 1)
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
 
-            WerteSp = 0
-            _strVal = 1
+            i = 0
+            Fundstelle = 1
 
 
-            Do While WerteSp < Len(Alphabet) And _strVal > 0
+            Do While i < Len(Alphabet) And Fundstelle > 0
                 'Abfragen ob Buchstabe unter Alphabet schon vergeben ist oder nicht
-                Dim cmp As String
-                cmp = Alphabet.Substring(WerteSp, 1)
-                _strVal = InStr(WerteZe, cmp)
+                Dim Buchstabe As String
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
                 'Erste Instent suchen und eintragen subtrahiert Index An
-                If _strVal = 0 Then
-                    PunktNameC = Mid(Alphabet, WerteSp + 1, 1)
+                If Fundstelle = 0 Then
+                    PunktNameC = Mid(Alphabet, i + 1, 1)
                 End If
-                WerteSp += 1
+                i += 1
             Loop
 
 
@@ -233,34 +233,34 @@ Partial Public Class AnalytischeGeometrie
 
 
             'Punkt  auf Datenauflisten eintragen
-            WerteZe = ""
-            WerteZe = ""
-            WerteSp = 0
+            Vorhanden = ""
+            Vorhanden = ""
+            i = 0
 
 
-            For WerteSp = 0 To Punktliste.Items.Count - 1
-                WerteZe = WerteZe + Punktliste.Items(WerteSp).substring(0, 1)
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
 
-            WerteSp = 0
-            _strVal = 1
+            i = 0
+            Fundstelle = 1
 
 
 
-            Do While WerteSp < Len(Alphabet) And _strVal > 0
+            Do While i < Len(Alphabet) And Fundstelle > 0
                 'Abfragen ob Buchstabe unter Alphabet schon vergeben ist oder nicht
-                Dim cmp As String
-                cmp = Alphabet.Substring(WerteSp, 1)
-                _strVal = InStr(WerteZe, cmp)
+                Dim Buchstabe As String
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
                 'Erste Instent suchen und eintragen subtrahiert Index An
-                If _strVal = 0 Then
-                    PunktNameAD = Mid(Alphabet, WerteSp + 1, 1)
+                If Fundstelle = 0 Then
+                    PunktNameD = Mid(Alphabet, i + 1, 1)
                 End If
-                WerteSp += 1
+                i += 1
             Loop
 
 
-            PunktStr = PunktNameAD & "(" & x1Str & "|" & y1Str & "|" & z1Str & ")"
+            PunktStr = PunktNameD & "(" & x1Str & "|" & y1Str & "|" & z1Str & ")"
 
 
             Punktliste.Items.Add(PunktStr)
@@ -276,31 +276,31 @@ Partial Public Class AnalytischeGeometrie
             z1Str = Format(D3 + uz, "0.00").PadLeft(7, " ")
 
             'Punkt  auf Datenauflisten eintragen
-            WerteZe = ""
-            WerteSp = 0
+            Vorhanden = ""
+            i = 0
 
 
-            For WerteSp = 0 To Punktliste.Items.Count - 1
-                WerteZe = WerteZe + Punktliste.Items(WerteSp).substring(0, 1)
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
 
-            WerteSp = 0
-            _strVal = 1
+            i = 0
+            Fundstelle = 1
 
 
-            Do While WerteSp < Len(Alphabet) And _strVal > 0
+            Do While i < Len(Alphabet) And Fundstelle > 0
                 'Abfragen ob Buchstabe unter Alphabet schon vergeben ist oder nicht
-                Dim cmp As String
-                cmp = Alphabet.Substring(WerteSp, 1)
-                _strVal = InStr(WerteZe, cmp)
+                Dim Buchstabe As String
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
                 'Erste Instent suchen und eintragen subtrahiert Index An
-                If _strVal = 0 Then
-                    PunktNameQP = Mid(Alphabet, WerteSp + 1, 1)
+                If Fundstelle = 0 Then
+                    PunktNameQ = Mid(Alphabet, i + 1, 1)
                 End If
-                WerteSp += 1
+                i += 1
             Loop
 
-            PunktStr = PunktNameQP & "(" & x1Str & "|" & y1Str & "|" & z1Str & ")"
+            PunktStr = PunktNameQ & "(" & x1Str & "|" & y1Str & "|" & z1Str & ")"
 
 
             Punktliste.Items.Add(PunktStr)
@@ -319,27 +319,27 @@ Partial Public Class AnalytischeGeometrie
             z1Str = Format(pz + s * uz + t * vz, "0.00").PadLeft(7, " ")
 
             'Punkt  auf Datenauflisten eintragen
-            WerteZe = ""
-            WerteSp = 0
+            Vorhanden = ""
+            i = 0
 
 
-            For WerteSp = 0 To Punktliste.Items.Count - 1
-                WerteZe = WerteZe + Punktliste.Items(WerteSp).substring(0, 1)
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
 
-            WerteSp = 0
-            _strVal = 1
+            i = 0
+            Fundstelle = 1
 
-            Do While WerteSp < Len(Alphabet) And _strVal > 0
+            Do While i < Len(Alphabet) And Fundstelle > 0
                 'Abfragen ob Buchstabe unter Alphabet schon vergeben ist oder nicht
-                Dim cmp As String
-                cmp = Alphabet.Substring(WerteSp, 1)
-                _strVal = InStr(WerteZe, cmp)
+                Dim Buchstabe As String
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
                 'Erste Instent suchen und eintragen subtrahiert Index An
-                If _strVal = 0 Then
-                    PunktNameS = Mid(Alphabet, WerteSp + 1, 1)
+                If Fundstelle = 0 Then
+                    PunktNameS = Mid(Alphabet, i + 1, 1)
                 End If
-                WerteSp += 1
+                i += 1
             Loop
 
 
@@ -358,27 +358,27 @@ Partial Public Class AnalytischeGeometrie
             z1Str = Format(pz + s * uz + tt * vz, "0.00").PadLeft(7, " ")
 
             'Punkt  auf Datenauflisten eintragen
-            WerteZe = ""
-            WerteSp = 0
+            Vorhanden = ""
+            i = 0
 
 
-            For WerteSp = 0 To Punktliste.Items.Count - 1
-                WerteZe = WerteZe + Punktliste.Items(WerteSp).substring(0, 1)
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
 
-            WerteSp = 0
-            _strVal = 1
+            i = 0
+            Fundstelle = 1
 
-            Do While WerteSp < Len(Alphabet) And _strVal > 0
+            Do While i < Len(Alphabet) And Fundstelle > 0
                 'Abfragen ob Buchstabe unter Alphabet schon vergeben ist oder nicht
-                Dim cmp As String
-                cmp = Alphabet.Substring(WerteSp, 1)
-                _strVal = InStr(WerteZe, cmp)
+                Dim Buchstabe As String
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
                 'Erste Instent suchen und eintragen subtrahiert Index An
-                If _strVal = 0 Then
-                    PunktNameR = Mid(Alphabet, WerteSp + 1, 1)
+                If Fundstelle = 0 Then
+                    PunktNameR = Mid(Alphabet, i + 1, 1)
                 End If
-                WerteSp += 1
+                i += 1
             Loop
 
 
@@ -397,28 +397,28 @@ Partial Public Class AnalytischeGeometrie
             z1Str = Format(pz + ss * uz + tt * vz, "0.00").PadLeft(7, " ")
 
             'Punkt  auf Datenauflisten eintragen
-            WerteZe = ""
-            WerteZe = ""
-            WerteSp = 0
+            Vorhanden = ""
+            Vorhanden = ""
+            i = 0
 
 
-            For WerteSp = 0 To Punktliste.Items.Count - 1
-                WerteZe = WerteZe + Punktliste.Items(WerteSp).substring(0, 1)
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
 
-            WerteSp = 0
-            _strVal = 1
+            i = 0
+            Fundstelle = 1
 
-            Do While WerteSp < Len(Alphabet) And _strVal > 0
+            Do While i < Len(Alphabet) And Fundstelle > 0
                 'Abfragen ob Buchstabe unter Alphabet schon vergeben ist oder nicht
-                Dim cmp As String
-                cmp = Alphabet.Substring(WerteSp, 1)
-                _strVal = InStr(WerteZe, cmp)
+                Dim Buchstabe As String
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
                 'Erste Instent suchen und eintragen subtrahiert Index An
-                If _strVal = 0 Then
-                    PunktNameT = Mid(Alphabet, WerteSp + 1, 1)
+                If Fundstelle = 0 Then
+                    PunktNameT = Mid(Alphabet, i + 1, 1)
                 End If
-                WerteSp += 1
+                i += 1
             Loop
 
             PunktStr = PunktNameT & "(" & x1Str & "|" & y1Str & "|" & z1Str & ")"
@@ -436,27 +436,27 @@ Partial Public Class AnalytischeGeometrie
             z1Str = Format(pz + ss * uz + t * vz, "0.00").PadLeft(7, " ")
 
             'Punkt  auf Datenauflisten eintragen
-            WerteZe = ""
-            WerteSp = 0
+            Vorhanden = ""
+            i = 0
 
 
-            For WerteSp = 0 To Punktliste.Items.Count - 1
-                WerteZe = WerteZe + Punktliste.Items(WerteSp).substring(0, 1)
+            For i = 0 To Punktliste.Items.Count - 1
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
 
-            WerteSp = 0
-            _strVal = 1
+            i = 0
+            Fundstelle = 1
 
-            Do While WerteSp < Len(Alphabet) And _strVal > 0
+            Do While i < Len(Alphabet) And Fundstelle > 0
                 'Abfragen ob Buchstabe unter Alphabet schon vergeben ist oder nicht
-                Dim cmp As String
-                cmp = Alphabet.Substring(WerteSp, 1)
-                _strVal = InStr(WerteZe, cmp)
+                Dim Buchstabe As String
+                Buchstabe = Alphabet.Substring(i, 1)
+                Fundstelle = InStr(Vorhanden, Buchstabe)
                 'Erste Instent suchen und eintragen subtrahiert Index An
-                If _strVal = 0 Then
-                    PunktNameU = Mid(Alphabet, WerteSp + 1, 1)
+                If Fundstelle = 0 Then
+                    PunktNameU = Mid(Alphabet, i + 1, 1)
                 End If
-                WerteSp += 1
+                i += 1
             Loop
 
 
@@ -487,7 +487,7 @@ Partial Public Class AnalytischeGeometrie
 
 
                 ' The order A, D, Q, C runs around the parallelogram p, p+v, p+u+v, p+u.
-                Polygonliste.Items.Add(PunktNameAB & PunktNameAD & PunktNameQP & PunktNameC)
+                Polygonliste.Items.Add(PunktNameA & PunktNameD & PunktNameQ & PunktNameC)
                 ListFuellFarbe.Items.Add(Fuellfarbe)
                 ListRandFarbe.Items.Add(Randfarbe)
                 ListLinienBreite.Items.Add(Linienbreite)
@@ -496,7 +496,7 @@ Partial Public Class AnalytischeGeometrie
                 ListVektorPfeile.Items.Add(1)
 
                 'und Linien ab Punkt A
-                Polygonliste.Items.Add(PunktNameD & PunktNameAB)
+                Polygonliste.Items.Add(PunktNameO & PunktNameA)
                 ListFuellFarbe.Items.Add(Fuellfarbe)
                 ListRandFarbe.Items.Add(Randfarbe)
                 ListLinienBreite.Items.Add(Linienbreite)
@@ -505,7 +505,7 @@ Partial Public Class AnalytischeGeometrie
                 ListVektorPfeile.Items.Add(2)
 
                 ' This segment joins A to C, that is, u laid off from p.
-                Polygonliste.Items.Add(PunktNameAB & PunktNameC)
+                Polygonliste.Items.Add(PunktNameA & PunktNameC)
                 ListFuellFarbe.Items.Add(Fuellfarbe)
                 ListRandFarbe.Items.Add(Randfarbe)
                 ListLinienBreite.Items.Add(Linienbreite)
@@ -514,7 +514,7 @@ Partial Public Class AnalytischeGeometrie
                 ListVektorPfeile.Items.Add(2)
 
                 ' This segment joins A to D, that is, v laid off from p.
-                Polygonliste.Items.Add(PunktNameAB & PunktNameAD)
+                Polygonliste.Items.Add(PunktNameA & PunktNameD)
                 ListFuellFarbe.Items.Add(Fuellfarbe)
                 ListRandFarbe.Items.Add(Randfarbe)
                 ListLinienBreite.Items.Add(Linienbreite)
