@@ -26,8 +26,8 @@ Partial Public Class AnalytischeGeometrie
         Dim yMin As Single
         Dim yMax As Single
         Dim Ax_, Ay_, Az_, Bx_, By_, Bz_, w1_, w2_, w3_ As Single
-        Dim AlphP As String            'Punktname alphabetisch
-        Dim AlphPfuell As String       'Verschachtelung erkennen
+        Dim Vorhanden As String            'Punktname alphabetisch
+        Dim Buchstabe As String       'Verschachtelung erkennen
         Dim i As Integer
         Dim j As Byte
 
@@ -77,24 +77,24 @@ Partial Public Class AnalytischeGeometrie
             Ay = "   0,00"       ' Achsenbeschriftung, 
             Az = "   0,00"       ' Achsenbeschriftung, 
 
-            AlphP = ""
+            Vorhanden = ""
             i = 0
             ' Collect the first character of every listed point. The name search relies on each
             ' entry starting with its letter.
             For i = 0 To Punktliste.Items.Count - 1
-                AlphP = AlphP + Punktliste.Items(i).substring(0, 1)
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
             i = 0
             j = 1
             ' j starts at 1 only so the loop is entered. The loop stops at the first letter that
-            ' is not in AlphP, and that letter becomes the name. If all 26 letters are taken,
+            ' is not in Vorhanden, and that letter becomes the name. If all 26 letters are taken,
             ' NameO stays "" and the entry starts with "(".
             Do While i < 26 And j > 0
-                AlphPfuell = Alphabet.Substring(i, 1)
-                ' AlphP holds at most 25 characters here (fewer than 22 entries plus the four
+                Buchstabe = Alphabet.Substring(i, 1)
+                ' Vorhanden holds at most 25 characters here (fewer than 22 entries plus the four
                 ' points added earlier in this handler), so the position InStr returns fits in the
                 ' Byte j.
-                j = InStr(AlphP, AlphPfuell)
+                j = InStr(Vorhanden, Buchstabe)
                 If j = 0 Then
                     NameO = Mid$(Alphabet, i + 1, 1)
                 End If
@@ -116,18 +116,18 @@ Partial Public Class AnalytischeGeometrie
             Ay = Format(Ay_, "0.00").PadLeft(7, " ")
             Az = Format(Az_, "0.00").PadLeft(7, " ")
 
-            ' AlphP is rebuilt after every addition so the letter just taken is not handed out
+            ' Vorhanden is rebuilt after every addition so the letter just taken is not handed out
             ' again. This step must come after the Items.Add above.
-            AlphP = ""
+            Vorhanden = ""
             i = 0
             For i = 0 To Punktliste.Items.Count - 1
-                AlphP = AlphP + Punktliste.Items(i).substring(0, 1)
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
             i = 0
             j = 1
             Do While i < 26 And j > 0
-                AlphPfuell = Alphabet.Substring(i, 1)
-                j = InStr(AlphP, AlphPfuell)
+                Buchstabe = Alphabet.Substring(i, 1)
+                j = InStr(Vorhanden, Buchstabe)
                 If j = 0 Then
                     NameA = Mid$(Alphabet, i + 1, 1)
                 End If
@@ -144,16 +144,16 @@ Partial Public Class AnalytischeGeometrie
             Ay = Format(By_, "0.00").PadLeft(7, " ")
             Az = Format(Bz_, "0.00").PadLeft(7, " ")
 
-            AlphP = ""
+            Vorhanden = ""
             i = 0
             For i = 0 To Punktliste.Items.Count - 1
-                AlphP = AlphP + Punktliste.Items(i).substring(0, 1)
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
             i = 0
             j = 1
             Do While i < 26 And j > 0
-                AlphPfuell = Alphabet.Substring(i, 1)
-                j = InStr(AlphP, AlphPfuell)
+                Buchstabe = Alphabet.Substring(i, 1)
+                j = InStr(Vorhanden, Buchstabe)
                 If j = 0 Then
                     NameB = Mid$(Alphabet, i + 1, 1)
                 End If
@@ -171,17 +171,17 @@ Partial Public Class AnalytischeGeometrie
             Ay = Format(W3y_, "0.00").PadLeft(7, " ")
             Az = Format(W3z_, "0.00").PadLeft(7, " ")
 
-            AlphP = ""
-            AlphP = ""
+            Vorhanden = ""
+            Vorhanden = ""
             i = 0
             For i = 0 To Punktliste.Items.Count - 1
-                AlphP = AlphP + Punktliste.Items(i).substring(0, 1)
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
             i = 0
             j = 1
             Do While i < 26 And j > 0
-                AlphPfuell = Alphabet.Substring(i, 1)
-                j = InStr(AlphP, AlphPfuell)
+                Buchstabe = Alphabet.Substring(i, 1)
+                j = InStr(Vorhanden, Buchstabe)
                 If j = 0 Then
                     NameW3 = Mid$(Alphabet, i + 1, 1)
                 End If
@@ -198,16 +198,16 @@ Partial Public Class AnalytischeGeometrie
             Ay = Format(W2y_, "0.00").PadLeft(7, " ")
             Az = Format(W2z_, "0.00").PadLeft(7, " ")
 
-            AlphP = ""
+            Vorhanden = ""
             i = 0
             For i = 0 To Punktliste.Items.Count - 1
-                AlphP = AlphP + Punktliste.Items(i).substring(0, 1)
+                Vorhanden = Vorhanden + Punktliste.Items(i).substring(0, 1)
             Next
             i = 0
             j = 1
             Do While i < 26 And j > 0
-                AlphPfuell = Alphabet.Substring(i, 1)
-                j = InStr(AlphP, AlphPfuell)
+                Buchstabe = Alphabet.Substring(i, 1)
+                j = InStr(Vorhanden, Buchstabe)
 
                 If j = 0 Then
                     NameW2 = Mid$(Alphabet, i + 1, 1)
@@ -272,38 +272,38 @@ Partial Public Class AnalytischeGeometrie
     Private Sub Button23_Click(sender As Object, e As EventArgs) _
         Handles Button23.Click 'Vektorprodukt 2er Vektoren
         Dim Koeffizient As String
-        Dim x1, y1, z1 As Single
-        Dim x2, y2, z2 As Single
-        Dim x_, y_, z_ As Single
-        Dim x__, y__, z__ As Single
+        Dim px, py, pz As Single
+        Dim ux, uy, uz As Single
+        Dim vx, vy, vz As Single
+        Dim nx, ny, nz As Single
 
-        x1 = KommaPunkt(txtp1.Text)
-        y1 = KommaPunkt(txtp2.Text)
-        z1 = KommaPunkt(txtp3.Text)
+        px = KommaPunkt(txtp1.Text)
+        py = KommaPunkt(txtp2.Text)
+        pz = KommaPunkt(txtp3.Text)
 
-        x2 = KommaPunkt(txtu1.Text)
-        y2 = KommaPunkt(txtu2.Text)
-        z2 = KommaPunkt(txtu3.Text)
-        x_ = KommaPunkt(txtv1.Text)
-        y_ = KommaPunkt(txtv2.Text)
-        z_ = KommaPunkt(txtv3.Text)
+        ux = KommaPunkt(txtu1.Text)
+        uy = KommaPunkt(txtu2.Text)
+        uz = KommaPunkt(txtu3.Text)
+        vx = KommaPunkt(txtv1.Text)
+        vy = KommaPunkt(txtv2.Text)
+        vz = KommaPunkt(txtv3.Text)
 
         ' Cross product u x v. For u = (1|0|0) and v = (0|1|0) the result is (0|0|1). Parallel or
         ' zero vectors give (0|0|0), so every coefficient shows "0.00".
-        x__ = y2 * z_ - z2 * y_
-        y__ = z2 * x_ - x2 * z_
-        z__ = x2 * y_ - y2 * x_
+        nx = uy * vz - uz * vy
+        ny = uz * vx - ux * vz
+        nz = ux * vy - uy * vx
 
         Dim RS As Single
         ' D = n · p, so that p satisfies the equation. With n = (0|0|1) and p = (2|3|4), D = 4,
         ' which is the plane z = 4.
-        RS = x__ * x1 + y__ * y1 + z__ * z1
+        RS = nx * px + ny * py + nz * pz
 
-        Koeffizient = Format(x__, "0.00")
+        Koeffizient = Format(nx, "0.00")
         txtKoeffA.Text = Koeffizient.PadLeft(7, " ")
-        Koeffizient = Format(y__, "0.00")
+        Koeffizient = Format(ny, "0.00")
         txtKoeffB.Text = Koeffizient.PadLeft(7, " ")
-        Koeffizient = Format(z__, "0.00")
+        Koeffizient = Format(nz, "0.00")
         txtKoeffC.Text = Koeffizient.PadLeft(7, " ")
         Koeffizient = Format(RS, "0.00")
         txtKoeffD.Text = Koeffizient.PadLeft(7, " ")
