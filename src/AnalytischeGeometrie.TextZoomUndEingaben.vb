@@ -184,8 +184,8 @@ Partial Public Class AnalytischeGeometrie
     Private Sub PictureBox5_MouseUp_1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseUp
         If bRB = True Then  'Ende des Rubberbandes
             bRB = False
-            xz2 = (e.X)
-            yz2 = (e.Y)
+            Xziel = (e.X)
+            Yziel = (e.Y)
 
             Zoomwerteberechnen()
             zeichnenVorschau()
@@ -222,30 +222,30 @@ Partial Public Class AnalytischeGeometrie
         End If
     End Function
     Private Sub Zoomwerteberechnen()
-        Dim x1, x2, y1, y2, fMIN, fMAX As Double
+        Dim x1, x2, y1, y2, xMin, yMax As Double
         Dim PosX, PosY As Double
         Dim Ausr As Boolean
         Dim maxX, maxY As Double
         Dim einheitW, einheitH As Double
         ' Drags of 20 pixels or less in either direction are ignored, so a plain click does not
         ' zoom.
-        If Math.Abs(Xstart - xz2) > 20 And Math.Abs(Ystart - yz2) > 20 Then
-            fMIN = Interpreter.fWert(normstr(txtxMin.Text), 0, 0, 0)
-            fMAX = Interpreter.fWert(normstr(txtyMax.Text), 0, 0, 0)
+        If Math.Abs(Xstart - Xziel) > 20 And Math.Abs(Ystart - Yziel) > 20 Then
+            xMin = Interpreter.fWert(normstr(txtxMin.Text), 0, 0, 0)
+            yMax = Interpreter.fWert(normstr(txtyMax.Text), 0, 0, 0)
             einheitW = Interpreter.fWert(normstr(txtx2Einheit.Text), 0, 0, 0)
             einheitH = Interpreter.fWert(normstr(txtx3Einheit.Text), 0, 0, 0)
-            maxX = cm_to_pt(fMIN / einheitW - 0.5)
-            maxY = cm_to_pt(fMAX / einheitH + 0.5)
+            maxX = cm_to_pt(xMin / einheitW - 0.5)
+            maxY = cm_to_pt(yMax / einheitH + 0.5)
             ' The box stretches myBitMap to its own size, so the mouse pixels are scaled back to
             ' bitmap pixels first. Example for the pixel-to-value mapping: bitmap pixel 85.5,
-            ' einheitW 1 and fMIN -5 give (85.5 - 28.5) / 28.5 - 5 = -3. Y grows downward in
-            ' pixels, so the vertical formula subtracts from fMAX.
+            ' einheitW 1 and xMin -5 give (85.5 - 28.5) / 28.5 - 5 = -3. Y grows downward in
+            ' pixels, so the vertical formula subtracts from yMax.
             Dim sx As Double = myBitMap.Width / PictureBox5.Width, sy As Double = myBitMap.Height / PictureBox5.Height
-            PosX = (Xstart * sx - 28.5) / 28.5 * einheitW + fMIN
-            x1 = (xz2 * sx - 28.5) / 28.5 * einheitW + fMIN
-            x2 = (yz2 - 28.5) / 28.5 * einheitW + fMIN
-            PosY = (28.5 - Ystart * sy) / 28.5 * einheitH + fMAX
-            y1 = (28.5 - (yz2 * sy)) / 28.5 * einheitH + fMAX
+            PosX = (Xstart * sx - 28.5) / 28.5 * einheitW + xMin
+            x1 = (Xziel * sx - 28.5) / 28.5 * einheitW + xMin
+            x2 = (Yziel - 28.5) / 28.5 * einheitW + xMin
+            PosY = (28.5 - Ystart * sy) / 28.5 * einheitH + yMax
+            y1 = (28.5 - (Yziel * sy)) / 28.5 * einheitH + yMax
 
             PosX = WerteRunden(PosX, einheitW)
             x1 = WerteRunden(x1, einheitW)

@@ -60,7 +60,7 @@ Partial Public Class AnalytischeGeometrie
     Private x, y, z, i, j, k, l As Single
     Private xx, yy As Single
     Private x0, x1, y0, y1 As Single
-    Private xz1, xz2, yz1, yz2 As Single 'Tangentenkoeffizienten
+    Private xz1, Xziel, yz1, Yziel As Single 'Endpunkt des Zoomrahmens
     Private KoeffA, KoeffB, KoeffC, KoeffD As Single
     Private BoxHoehe, Boxbreite As Single
     Private xyzAchsenflag As Boolean

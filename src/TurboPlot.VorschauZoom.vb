@@ -88,8 +88,8 @@ Partial Public Class TurboPlot
     Private Sub PictureBox5_MouseUp_1(sender As Object, e As MouseEventArgs) Handles PictureBox5.MouseUp
         If bRB Then
             bRB = False
-            xz2 = e.X
-            yz2 = e.Y
+            Xziel = e.X
+            Yziel = e.Y
 
             ' This must run before the redraw so the new ranges are already in the text boxes.
             Zoomwerteberechnen()
@@ -131,7 +131,7 @@ Partial Public Class TurboPlot
 
         ' Both drag extents must exceed 20 pixels, so a click or thin drag leaves the ranges
         ' unchanged.
-        If Math.Abs(Xstart - xz2) > 20 And Math.Abs(Ystart - yz2) > 20 Then
+        If Math.Abs(Xstart - Xziel) > 20 And Math.Abs(Ystart - Yziel) > 20 Then
             z1 = Interpreter.fWert(normstr(txtxMin.Text), 0, 0, 0)
             z2 = Interpreter.fWert(normstr(txtyMax.Text), 0, 0, 0)
             Einheit = Interpreter.fWert(normstr(txtxEinheit.Text), 0, 0, 0) 'in cm
@@ -144,12 +144,12 @@ Partial Public Class TurboPlot
             ' Pixel n maps to xMin and every n pixels is one x unit step. With xMin -7 and unit 1,
             ' Xstart 85.47 gives (85.47 - 28.49) / 28.49 - 7 = -5.
             x1 = (Xstart - n) / n * Einheit + z1
-            x2 = (xz2 - n) / n * Einheit + z1
+            x2 = (Xziel - n) / n * Einheit + z1
 
             ' Screen y grows downward, so the offset is reversed and measured from yMax at pixel
             ' n.
             y1 = (n - Ystart) / n * DyyEinheit + z2
-            y2 = (n - yz2) / n * DyyEinheit + z2
+            y2 = (n - Yziel) / n * DyyEinheit + z2
 
             x1 = WerteRunden(x1, Einheit)
             x2 = WerteRunden(x2, Einheit)

@@ -51,10 +51,10 @@ Partial Public Class TurboPlot
     Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
     Dim ShapesStart0 As Integer
     ''' <summary>
-    ''' Every name from x to yz2 takes the As Single, including i, j and l, so any loop counted with
+    ''' Every name from x to Yziel takes the As Single, including i, j and l, so any loop counted with
     ''' them steps in floating point. Only n1, n2 and dn are Integer.
     ''' </summary>
-    Dim x, y, z, i, j, l, xx, yy, x0, x1, y0, y1, xz1, xz2, yz1, yz2 As Single, n1, n2, dn As Integer
+    Dim x, y, z, i, j, l, xx, yy, x0, x1, y0, y1, xz1, Xziel, yz1, Yziel As Single, n1, n2, dn As Integer
     'Wertetabelle
     Dim nvon, nbis, AnzN, AnzN2 As Integer
     Dim TreffP, Mittelwert, sigma As Single
