@@ -12,7 +12,7 @@ Partial Public Class AnalytischeGeometrie
     Public Sub zeichnenVorschau()
 
 
-        Dim a As Single, b As Single, c As Single, d As Single, e As Single, f As Single, h As Single, n As Single, o As Single, p As Single, q As String
+        Dim xAnfang As Single, xEnde As Single, yAnfang As Single, yEnde As Single, xMin As Single, xMax As Single, yMin As Single, yMax As Single, x1Min As Single, x1Max As Single, zahlText As String
         Dim xa As Single, xe As Single, ya As Single, ye As Single, x2invers As Single, y2invers As Single, x1inverseEinheit As Single
         Dim x As Single, y As Single, xxx As Single, Xa1 As Single, Xe1 As Single, i As Integer, j As Integer, k As Integer, Style As Byte
         'Zeichnet die Vorschau des Koordinatensystems mit Punkten und Polygonen in die Zeichenflaeche
@@ -24,14 +24,14 @@ Partial Public Class AnalytischeGeometrie
         deltaX = 0
         deltaY = 0
         ' Fix truncates toward zero, so 3.9 becomes 3 and −2.7 becomes −2.
-        e = Fix(CDbl(KommaPunkt(txtxMin.Text)))
-        f = Fix(CDbl(KommaPunkt(txtxMax.Text)))
-        h = Fix(CDbl(KommaPunkt(txtyMin.Text)))
-        n = Fix(CDbl(KommaPunkt(txtyMax.Text)))
+        xMin = Fix(CDbl(KommaPunkt(txtxMin.Text)))
+        xMax = Fix(CDbl(KommaPunkt(txtxMax.Text)))
+        yMin = Fix(CDbl(KommaPunkt(txtyMin.Text)))
+        yMax = Fix(CDbl(KommaPunkt(txtyMax.Text)))
 
         If chkautoscale.Checked Then 'Autoscale ist aktiv
-            x2invers = skalieren(f, e)
-            y2invers = skalieren(n, h)
+            x2invers = skalieren(xMax, xMin)
+            y2invers = skalieren(yMax, yMin)
             txtx2Einheit.Text = Format(x2invers, "0.000")
             txtx3Einheit.Text = Format(y2invers, "0.000")
         Else 'x2Einheit und y2Einheit manuell einstellen
@@ -40,17 +40,17 @@ Partial Public Class AnalytischeGeometrie
         End If
 
         'Hinzugefügt 10.5.12
-        If n > f Then
+        If yMax > xMax Then
             ' o and p set the x1 range from the other two ranges: o = −2 · min(f, n) and p = −2 ·
             ' max(e, h). For example, e = −3, f = 5, h = −2, n = 4 gives x1 from −8 to 4.
-            o = 2 * -f
+            x1Min = 2 * -xMax
         Else
-            o = 2 * -n
+            x1Min = 2 * -yMax
         End If
-        If h < e Then
-            p = 2 * -e
+        If yMin < xMin Then
+            x1Max = 2 * -xMin
         Else
-            p = 2 * -h
+            x1Max = 2 * -yMin
         End If
 
         'hinzugefügt 15.5.12
@@ -62,8 +62,8 @@ Partial Public Class AnalytischeGeometrie
         'hinzugefügt 25.5.2014 automatische Ermittlung von x2Einheit, falls checkautoscale aktiv
         If chkautoscale.Checked Then 'checkautoscale ist aktiv
 
-            x2invers = skalieren(f, e)
-            y2invers = skalieren(n, h)
+            x2invers = skalieren(xMax, xMin)
+            y2invers = skalieren(yMax, yMin)
             txtx2Einheit.Text = Format(x2invers, "0.000")
             txtx3Einheit.Text = Format(y2invers, "0.000")
 
@@ -74,21 +74,21 @@ Partial Public Class AnalytischeGeometrie
 
         'Damit die eingelesenen Werte bei der Funktion die gleiche Genauigkeit wie xMin, xMax, yMin und yMax aufweisen
 
-        txtxMin.Text = Format(e, "0.00")
-        txtxMax.Text = Format(f, "0.00")
-        txtyMin.Text = Format(h, "0.00")
-        txtyMax.Text = Format(n, "0.00")
-        minx1lbl.Text = Format(o, "0.00")
-        maxx1lbl.Text = Format(p, "0.00")
+        txtxMin.Text = Format(xMin, "0.00")
+        txtxMax.Text = Format(xMax, "0.00")
+        txtyMin.Text = Format(yMin, "0.00")
+        txtyMax.Text = Format(yMax, "0.00")
+        minx1lbl.Text = Format(x1Min, "0.00")
+        maxx1lbl.Text = Format(x1Max, "0.00")
         '
         'Zeichenbereich (Pixel) berechnen
         '
-        a = cm_to_pt(e / x2invers - 0.5F)
-        b = cm_to_pt(f / x2invers + 0.5F)
-        c = cm_to_pt(h / y2invers - 0.5F)
-        d = cm_to_pt(n / y2invers + 0.5F)
-        Xa1 = cm_to_pt(o / x1inverseEinheit - 0.5F)
-        Xe1 = cm_to_pt(p / x1inverseEinheit + 0.5F)
+        xAnfang = cm_to_pt(xMin / x2invers - 0.5F)
+        xEnde = cm_to_pt(xMax / x2invers + 0.5F)
+        yAnfang = cm_to_pt(yMin / y2invers - 0.5F)
+        yEnde = cm_to_pt(yMax / y2invers + 0.5F)
+        Xa1 = cm_to_pt(x1Min / x1inverseEinheit - 0.5F)
+        Xe1 = cm_to_pt(x1Max / x1inverseEinheit + 0.5F)
         '
         'Parameter in Registry speichern
         '
@@ -96,10 +96,10 @@ Partial Public Class AnalytischeGeometrie
         '
         'Einstellungen für die Zeichenfläche
         '
-        xMaxPixel = (b - a) + mm_to_pt(10)
+        xMaxPixel = (xEnde - xAnfang) + mm_to_pt(10)
         ' The extra 10 mm is the 5 mm margin on each side. Every position below adds mm_to_pt(5)
         ' to stay inside it.
-        yMaxPixel = (d - c) + mm_to_pt(10)
+        yMaxPixel = (yEnde - yAnfang) + mm_to_pt(10)
         g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
         g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
         'geändert am 24.2.2022
@@ -113,7 +113,7 @@ Partial Public Class AnalytischeGeometrie
         End Using
 
         Using br As New SolidBrush(Color.White)
-            g.FillRectangle(br, 0, 0, CInt((b - a) + mm_to_pt(10)), CInt((d - c) + mm_to_pt(10)))
+            g.FillRectangle(br, 0, 0, CInt((xEnde - xAnfang) + mm_to_pt(10)), CInt((yEnde - yAnfang) + mm_to_pt(10)))
         End Using
 
         PictureBox5.BackColor = Color.FloralWhite
@@ -132,16 +132,16 @@ Partial Public Class AnalytischeGeometrie
             ' independent of where the axes are.
             If Heftdarstellung.Checked Then
                 xa = 0
-                ya = d - c + mm_to_pt(10)
-                For x = 0 To b - a + mm_to_pt(10) Step mm_to_pt(5)
+                ya = yEnde - yAnfang + mm_to_pt(10)
+                For x = 0 To xEnde - xAnfang + mm_to_pt(10) Step mm_to_pt(5)
                     g.DrawLine(myPen, x + deltaX, xa + deltaY, x + deltaX, ya + deltaY)
                 Next x
                 '
                 'Kästchen parallel zur x-Achse zeichnen
                 '
                 xa = 0
-                ya = b - a + mm_to_pt(10)
-                For y = 0 To d - c + mm_to_pt(10) Step mm_to_pt(5)
+                ya = xEnde - xAnfang + mm_to_pt(10)
+                For y = 0 To yEnde - yAnfang + mm_to_pt(10) Step mm_to_pt(5)
                     g.DrawLine(myPen, xa + deltaX, y + deltaY, ya + deltaX, y + deltaY)
                 Next y
 
@@ -150,52 +150,52 @@ Partial Public Class AnalytischeGeometrie
                 'Kästchen parallel zur y-Achse zeichnen
                 '
                 xa = 0
-                ya = d + mm_to_pt(5)
+                ya = yEnde + mm_to_pt(5)
                 ' The grid starts at the x3 axis (−a + 5 mm), which is where the origin lies, and
                 ' reaches down to the origin level d + 5 mm.
-                For x = -a + mm_to_pt(5) To b - a + mm_to_pt(10) Step mm_to_pt(5)
+                For x = -xAnfang + mm_to_pt(5) To xEnde - xAnfang + mm_to_pt(10) Step mm_to_pt(5)
                     g.DrawLine(myPen, x + deltaX, xa + deltaY, x + deltaX, ya + deltaY)
                 Next x
                 '
                 'Kästchen parallel zur x-Achse zeichnen
                 '
-                xa = -a + mm_to_pt(5)
-                xe = b - a + mm_to_pt(10)
+                xa = -xAnfang + mm_to_pt(5)
+                xe = xEnde - xAnfang + mm_to_pt(10)
                 ' The extra 1 pt keeps the row at the origin level inside the loop when the
                 ' accumulated Single steps overshoot slightly.
-                For y = 0 To d + mm_to_pt(5) + 1 Step mm_to_pt(5)
+                For y = 0 To yEnde + mm_to_pt(5) + 1 Step mm_to_pt(5)
                     g.DrawLine(myPen, xa + deltaX, y + deltaY, xe + deltaX, y + deltaY)
                 Next y
                 '
                 'Schräge Kästchenlinien in Richtung der x1-Achse
                 '
-                ya = d + mm_to_pt(5)
+                ya = yEnde + mm_to_pt(5)
                 'am 20.4.20 durch xxx ersetzt
-                xxx = mm_to_pt(5) * (p / x1inverseEinheit + 1)
+                xxx = mm_to_pt(5) * (x1Max / x1inverseEinheit + 1)
                 xe = ya + xxx
                 ' Each x2 unit is 1 cm, which is two 5 mm squares, hence 2 · f / x2invers lines
                 ' plus two for the margin.
-                For x = 1 To 2 * f / x2invers + 2
-                    g.DrawLine(myPen, -a + mm_to_pt(5) + x * mm_to_pt(5) + deltaX, ya + deltaY, -a + mm_to_pt(5) + x * mm_to_pt(5) - xxx + deltaX, xe + deltaY)
+                For x = 1 To 2 * xMax / x2invers + 2
+                    g.DrawLine(myPen, -xAnfang + mm_to_pt(5) + x * mm_to_pt(5) + deltaX, ya + deltaY, -xAnfang + mm_to_pt(5) + x * mm_to_pt(5) - xxx + deltaX, xe + deltaY)
                 Next x
 
                 '16.4.20 neu einzeichnen
-                xa = -a + mm_to_pt(5)
-                xe = b - a + mm_to_pt(10)
+                xa = -xAnfang + mm_to_pt(5)
+                xe = xEnde - xAnfang + mm_to_pt(10)
                 xxx = mm_to_pt(5)
                 ' The Single bound is converted to the Integer counter's type before the loop
                 ' starts.
-                For i = 1 To p / x1inverseEinheit + 1
-                    g.DrawLine(myPen, xa + deltaX - (i * xxx), deltaY + (i * xxx) + xxx + d, deltaX + xe - (i * xxx), deltaY + (i * xxx) + xxx + d)
+                For i = 1 To x1Max / x1inverseEinheit + 1
+                    g.DrawLine(myPen, xa + deltaX - (i * xxx), deltaY + (i * xxx) + xxx + yEnde, deltaX + xe - (i * xxx), deltaY + (i * xxx) + xxx + yEnde)
                 Next i
                 '
                 'Senkrechte Kästchenlinien im Bereich der x1-Achse
                 '
                 ya = 0
-                ye = d + mm_to_pt(5)
+                ye = yEnde + mm_to_pt(5)
                 xxx = mm_to_pt(5)
-                xa = -a + mm_to_pt(5)
-                For i = 1 To p / x1inverseEinheit + 1
+                xa = -xAnfang + mm_to_pt(5)
+                For i = 1 To x1Max / x1inverseEinheit + 1
                     g.DrawLine(myPen, deltaX + xa - (i * xxx), deltaY + ya + (i * xxx), deltaX + xa - (i * xxx), deltaY + ye + xxx * i)
                     'doppelte Zeilen für Kästchenanzahl 22.11.11
                     g.DrawLine(myPen, deltaX + xa - (2 * i - 1) * xxx / 2, deltaY + ya + (2 * i - 1) * xxx / 2, deltaX + xa - (2 * i - 1) * xxx / 2, deltaY + ye + xxx * (2 * i - 1) / 2)
@@ -203,10 +203,10 @@ Partial Public Class AnalytischeGeometrie
                 '
                 'Schräge Linien im linken Rand der Grafik
                 '
-                xa = -a + mm_to_pt(5)
-                xe = a + mm_to_pt(10)
-                xxx = mm_to_pt(5) * (p / x1inverseEinheit + 1)
-                For y = 0 To d + mm_to_pt(5) + 1 Step mm_to_pt(5)
+                xa = -xAnfang + mm_to_pt(5)
+                xe = xAnfang + mm_to_pt(10)
+                xxx = mm_to_pt(5) * (x1Max / x1inverseEinheit + 1)
+                For y = 0 To yEnde + mm_to_pt(5) + 1 Step mm_to_pt(5)
                     '4.4.23 Balkenmaterial eliminieren
                     g.DrawLine(myPen, deltaX + xa, deltaY + y, deltaX + xa - xxx, deltaY + y + xxx)
                 Next y
@@ -215,8 +215,8 @@ Partial Public Class AnalytischeGeometrie
         '
         'Mittelpunkt auf halbe cm runden
         '
-        a = cm_to_pt(Int(2 * (0 + pt_to_cm(a))) / 2)
-        d = cm_to_pt(Int(2 * (0 + pt_to_cm(d))) / 2)
+        xAnfang = cm_to_pt(Int(2 * (0 + pt_to_cm(xAnfang))) / 2)
+        yEnde = cm_to_pt(Int(2 * (0 + pt_to_cm(yEnde))) / 2)
         '
         'Markierungsstriche und Zahlen zeichnen
 
@@ -231,13 +231,13 @@ Partial Public Class AnalytischeGeometrie
             '
             'Markierungsstriche der x1-Achse
             '
-            For y = o / x1inverseEinheit + 1 To p / x1inverseEinheit Step 1
+            For y = x1Min / x1inverseEinheit + 1 To x1Max / x1inverseEinheit Step 1
                 ' And binds tighter than Or, so this reads (Chksx1 And y = 1) Or Chksxall. The
                 ' result is either only the tick at 1 or every tick. Neither And nor Or
                 ' short-circuits here.
                 If y <> 0 And (Chksx1.Checked And y = 1 Or Chksxall.Checked) Then
-                    yy = d + cm_to_pt(y / 2) + mm_to_pt(5)
-                    x = -cm_to_pt(y / 2) - a + mm_to_pt(5)
+                    yy = yEnde + cm_to_pt(y / 2) + mm_to_pt(5)
+                    x = -cm_to_pt(y / 2) - xAnfang + mm_to_pt(5)
                     ' This reads (y > 0 And Not box) Or box, so negative ticks appear only when
                     ' the negative-axis box is checked.
                     If y > 0 And Not chknx1Achse.Checked Or chknx1Achse.Checked Then
@@ -251,18 +251,18 @@ Partial Public Class AnalytischeGeometrie
             '
             'Markierungsstriche der x2-Achse
             '
-            y = d + mm_to_pt(5)
+            y = yEnde + mm_to_pt(5)
             ' When yMin is positive, the origin lies below the drawn area. The x2 ticks then move
             ' to the lower edge, at d − c rounded down to half a cm.
-            If h > 0 Then
-                y = cm_to_pt(Int(2 * (0 + pt_to_cm(d - c))) / 2)
+            If yMin > 0 Then
+                y = cm_to_pt(Int(2 * (0 + pt_to_cm(yEnde - yAnfang))) / 2)
             End If
 
-            For x = Int(e / x2invers) To Int(f / x2invers) Step 1
+            For x = Int(xMin / x2invers) To Int(xMax / x2invers) Step 1
                 If x <> 0 And (Chksx1.Checked And x = 1 Or Chksxall.Checked) Then
                     ' Ticks are placed 1 cm apart by index, not by value. With x2invers = 0.5,
                     ' tick 3 sits at 3 cm and is labelled 1.5.
-                    xx = cm_to_pt(x) - a + mm_to_pt(5)
+                    xx = cm_to_pt(x) - xAnfang + mm_to_pt(5)
                     If x > 0 And Not Chknx2Achse.Checked Or Chknx2Achse.Checked Then
                         g.DrawLine(myPen, deltaX + xx, deltaY + y + Marklaenge, deltaX + xx, deltaY + y - Marklaenge)
                     Else
@@ -274,11 +274,11 @@ Partial Public Class AnalytischeGeometrie
             '
             'Markierungsstriche der x3-Achse
             '
-            x = -a + mm_to_pt(5)
-            For y = Int(h / y2invers) To Int(n / y2invers) Step 1
+            x = -xAnfang + mm_to_pt(5)
+            For y = Int(yMin / y2invers) To Int(yMax / y2invers) Step 1
 
                 If y <> 0 And (Chksx1.Checked And y = 1 Or Chksxall.Checked) Then
-                    yy = d - cm_to_pt(y) + mm_to_pt(5)
+                    yy = yEnde - cm_to_pt(y) + mm_to_pt(5)
                     If y > 0 And Not Chknx3Achse.Checked Or Chknx3Achse.Checked Then
                         g.DrawLine(myPen, deltaX + x - Marklaenge, deltaY + yy, deltaX + x + Marklaenge, deltaY + yy)
                     Else
@@ -290,28 +290,28 @@ Partial Public Class AnalytischeGeometrie
             '
             'Zahlen an der x1-Achse
             '
-            x = -a + mm_to_pt(5)
+            x = -xAnfang + mm_to_pt(5)
             ' This stops one step before the x1 tick loop, so the outermost x1 tick gets no
             ' number.
-            For y = o / x1inverseEinheit + 1 To p / x1inverseEinheit - 1 Step 1
+            For y = x1Min / x1inverseEinheit + 1 To x1Max / x1inverseEinheit - 1 Step 1
                 If y <> 0 And (Chkx1.Checked And y = 1 Or Chkxall.Checked) Then
-                    yy = d + cm_to_pt(y / 2) + mm_to_pt(5)
-                    x = -cm_to_pt(y / 2) - a + mm_to_pt(5)
+                    yy = yEnde + cm_to_pt(y / 2) + mm_to_pt(5)
+                    x = -cm_to_pt(y / 2) - xAnfang + mm_to_pt(5)
                     ' Str puts a leading space before non-negative numbers, and Trim removes it.
-                    q = Trim(Str(y * x1inverseEinheit))
+                    zahlText = Trim(Str(y * x1inverseEinheit))
                     ' The decimals here follow x1inverseEinheit. Below 1 a value gets one decimal, and
                     ' below 0.1 the next test replaces that with two.
                     If x1inverseEinheit < 1 Then
-                        q = Trim(RundDbl(y * x1inverseEinheit, 1))
+                        zahlText = Trim(RundDbl(y * x1inverseEinheit, 1))
                     End If
 
                     If x1inverseEinheit < 0.1 Then
-                        q = Trim(RundDbl(y * x1inverseEinheit, 2))
+                        zahlText = Trim(RundDbl(y * x1inverseEinheit, 2))
                     End If
 
                     ' Code neu geschrieben am 19.11.11
                     If y > 0 And Not chknx1Achse.Checked Or chknx1Achse.Checked Then
-                        TextAusgabeVorschau(g, q, deltaX + x - mm_to_pt(5), deltaY + yy - mm_to_pt(3), 2, True)
+                        TextAusgabeVorschau(g, zahlText, deltaX + x - mm_to_pt(5), deltaY + yy - mm_to_pt(3), 2, True)
                     Else
                         'keine Ausgabe der 0
                     End If
@@ -321,31 +321,31 @@ Partial Public Class AnalytischeGeometrie
             '
             'Zahlen an der x2-Achse
             '
-            y = d + mm_to_pt(5.5) + 1
+            y = yEnde + mm_to_pt(5.5) + 1
 
-            If h > 0 Then
+            If yMin > 0 Then
                 '30.9.2015 gültig
-                y = cm_to_pt(Int(2 * pt_to_cm(d - c)) / 2) + mm_to_pt(0.5) + 1
+                y = cm_to_pt(Int(2 * pt_to_cm(yEnde - yAnfang)) / 2) + mm_to_pt(0.5) + 1
             End If
 
-            For x = Int(e / x2invers) To Int(f / x2invers) Step 1
+            For x = Int(xMin / x2invers) To Int(xMax / x2invers) Step 1
 
                 If x <> 0 And (Chkx1.Checked And x = 1 Or Chkxall.Checked) Then
                     'geändert am 10.5.12
-                    xx = cm_to_pt(x) - a + mm_to_pt(5)
-                    q = Trim(Str(x * x2invers))
+                    xx = cm_to_pt(x) - xAnfang + mm_to_pt(5)
+                    zahlText = Trim(Str(x * x2invers))
                     ' Below 1 a value gets one decimal. Below 0.1 the following test overrides
                     ' this with two.
                     If x2invers < 1 Then
-                        q = Trim(RundDbl(x * x2invers, 1))
+                        zahlText = Trim(RundDbl(x * x2invers, 1))
 
                     End If
                     If x2invers < 0.1 Then
-                        q = Trim(RundDbl(x * x2invers, 2))
+                        zahlText = Trim(RundDbl(x * x2invers, 2))
                     End If
 
                     If x > 0 And Not Chknx2Achse.Checked Or Chknx2Achse.Checked Then
-                        TextAusgabeVorschau(g, q, deltaX + xx, deltaY + y, 2, True)
+                        TextAusgabeVorschau(g, zahlText, deltaX + xx, deltaY + y, 2, True)
                     Else
                         'keine Ausgabe der 0
                     End If
@@ -355,27 +355,27 @@ Partial Public Class AnalytischeGeometrie
             '
             'Zahlen an der x3-Achse
             '
-            y1 = Int(h / y2invers)
+            y1 = Int(yMin / y2invers)
 
             ' With a positive yMin, the lowest value is skipped because it lies on the lower edge
             ' where the x2 numbers are printed.
-            If h > 0 Then
+            If yMin > 0 Then
                 y1 = y1 + 1
             End If
 
-            For y = y1 To Int(n / y2invers) Step 1
+            For y = y1 To Int(yMax / y2invers) Step 1
                 If y <> 0 And (Chkx1.Checked And y = 1 Or Chkxall.Checked) Then
-                    q = Trim(Str(y * y2invers))
-                    x = -a + mm_to_pt(4)
-                    yy = d - cm_to_pt(y) + mm_to_pt(5)
+                    zahlText = Trim(Str(y * y2invers))
+                    x = -xAnfang + mm_to_pt(4)
+                    yy = yEnde - cm_to_pt(y) + mm_to_pt(5)
                     If y2invers < 1 Then
-                        q = Trim(RundDbl(y * y2invers, 1))
+                        zahlText = Trim(RundDbl(y * y2invers, 1))
                     End If
                     If y2invers < 0.1 Then
-                        q = Trim(RundDbl(y * y2invers, 2))
+                        zahlText = Trim(RundDbl(y * y2invers, 2))
                     End If
                     If y > 0 And Not Chknx3Achse.Checked Or Chknx3Achse.Checked Then
-                        TextAusgabeVorschau(g, Trim(q), x + deltaX, yy + deltaY, 6, True)
+                        TextAusgabeVorschau(g, Trim(zahlText), x + deltaX, yy + deltaY, 6, True)
                     Else
                         'keine Ausgabe der 0
                     End If
@@ -391,8 +391,8 @@ Partial Public Class AnalytischeGeometrie
             myPen.DashStyle = DashStyle.Solid
             myPen.Width = Achsenlinienbreite.Value
 
-            xa = mm_to_pt(5) - a
-            ya = d + mm_to_pt(5)
+            xa = mm_to_pt(5) - xAnfang
+            ya = yEnde + mm_to_pt(5)
 
             g.DrawLine(myPen, xa + deltaX, ya + deltaY, xa + deltaX, deltaY)
 
@@ -400,7 +400,7 @@ Partial Public Class AnalytischeGeometrie
             ' Pfeilspitze nach oben
             '
             xa = 0
-            xe = mm_to_pt(5) - a
+            xe = mm_to_pt(5) - xAnfang
 
             ' Case 3 draws an open head from two strokes. Case 2 fills the head with stroke pairs
             ' of equal length, at half-widths of 1 to 0.25 mm. Case 4 shortens each inner pair as
@@ -438,9 +438,9 @@ Partial Public Class AnalytischeGeometrie
             End Select
 
             'hinzugefügt geändert 29.12.11
-            xa = -a
-            xe = b - a + mm_to_pt(10)
-            ya = d + mm_to_pt(5)
+            xa = -xAnfang
+            xe = xEnde - xAnfang + mm_to_pt(10)
+            ya = yEnde + mm_to_pt(5)
             '
             'Waagerechte Achse nach rechts
             g.DrawLine(myPen, xa + mm_to_pt(5) + deltaX, ya + deltaY, xe + deltaX, ya + deltaY)
@@ -480,11 +480,11 @@ Partial Public Class AnalytischeGeometrie
             '
             'Schräge x1-Achse
             '
-            xx = -a + mm_to_pt(5) - cm_to_pt((p / x1inverseEinheit / 2) + 0.5)
-            yy = d + mm_to_pt(5) + cm_to_pt((p / x1inverseEinheit / 2) + 0.5)
+            xx = -xAnfang + mm_to_pt(5) - cm_to_pt((x1Max / x1inverseEinheit / 2) + 0.5)
+            yy = yEnde + mm_to_pt(5) + cm_to_pt((x1Max / x1inverseEinheit / 2) + 0.5)
 
-            xa = cm_to_pt(0 / x2invers) - a + mm_to_pt(5)
-            ya = d - cm_to_pt(0 / y2invers) + mm_to_pt(5)
+            xa = cm_to_pt(0 / x2invers) - xAnfang + mm_to_pt(5)
+            ya = yEnde - cm_to_pt(0 / y2invers) + mm_to_pt(5)
 
 
             g.DrawLine(myPen, deltaX + xa, deltaY + ya, deltaX + xx, deltaY + yy)
@@ -521,26 +521,26 @@ Partial Public Class AnalytischeGeometrie
 
             If Chknx3Achse.Checked Then
 
-                xa = mm_to_pt(5) - a
-                ya = d - c + mm_to_pt(5)
+                xa = mm_to_pt(5) - xAnfang
+                ya = yEnde - yAnfang + mm_to_pt(5)
                 g.DrawLine(myPen, xa + deltaX, ya + deltaY, xa + deltaX, deltaY)
             End If
 
             If Chknx2Achse.Checked Then
                 xa = 0 + mm_to_pt(5)
-                xe = b - a + mm_to_pt(10)
-                y = d + mm_to_pt(5)
+                xe = xEnde - xAnfang + mm_to_pt(10)
+                y = yEnde + mm_to_pt(5)
                 g.DrawLine(myPen, xa + deltaX, y + deltaY, xe + deltaX, y + deltaY)
             End If
 
             If chknx1Achse.Checked Then
 
-                xx = -a + mm_to_pt(5) - cm_to_pt((p / x1inverseEinheit / 2) + 0.5)
-                yy = d + mm_to_pt(5) + cm_to_pt((p / x1inverseEinheit / 2) + 0.5)
+                xx = -xAnfang + mm_to_pt(5) - cm_to_pt((x1Max / x1inverseEinheit / 2) + 0.5)
+                yy = yEnde + mm_to_pt(5) + cm_to_pt((x1Max / x1inverseEinheit / 2) + 0.5)
 
                 ' This runs from the o end to the p end of the x1 axis, through the origin.
-                xa = -a + mm_to_pt(5) - cm_to_pt((o / x1inverseEinheit / 2) + 0.5)
-                ya = d + mm_to_pt(5) + cm_to_pt((o / x1inverseEinheit / 2) + 0.5)
+                xa = -xAnfang + mm_to_pt(5) - cm_to_pt((x1Min / x1inverseEinheit / 2) + 0.5)
+                ya = yEnde + mm_to_pt(5) + cm_to_pt((x1Min / x1inverseEinheit / 2) + 0.5)
                 g.DrawLine(myPen, deltaX + xa, deltaY + ya, deltaX + xx, deltaY + yy)
 
             End If
@@ -556,8 +556,8 @@ Partial Public Class AnalytischeGeometrie
 
             ' Each x1 unit shifts a point half a cm left and half a cm down. For example, z = 2
             ' with unit 1 moves it 1 cm left and 1 cm down, which gives the 45° oblique axis.
-            xx = cm_to_pt(x / x2invers) - a + mm_to_pt(5) - cm_to_pt(z / x1inverseEinheit / 2)
-            yy = d - cm_to_pt(y / y2invers) + mm_to_pt(5) + cm_to_pt(z / x1inverseEinheit / 2)
+            xx = cm_to_pt(x / x2invers) - xAnfang + mm_to_pt(5) - cm_to_pt(z / x1inverseEinheit / 2)
+            yy = yEnde - cm_to_pt(y / y2invers) + mm_to_pt(5) + cm_to_pt(z / x1inverseEinheit / 2)
 
             'aktuellen Punktarten setzen
             Style = ListPunktArt.Items(j)
@@ -604,7 +604,7 @@ Partial Public Class AnalytischeGeometrie
             '
             If Polygonliste.Items(k).Length > 2 Then
                 'Es sind mehr als zwei Punkte vorhanden
-                Dim Punkteart(Polygonliste.Items(k).Length - 1) As Point
+                Dim Eckpunkte(Polygonliste.Items(k).Length - 1) As Point
                 'Loop über alle Punkte des aktuellen Polygons
                 For j = 0 To Polygonliste.Items(k).Length - 1
                     'Loop über alle Werte der Punktliste
@@ -616,16 +616,16 @@ Partial Public Class AnalytischeGeometrie
                             y = x3Wert(Punktliste.Items(i))
                             z = x1Wert(Punktliste.Items(i))
 
-                            xx = cm_to_pt(x / x2invers) - a + mm_to_pt(5) - cm_to_pt(z / x1inverseEinheit / 2)
+                            xx = cm_to_pt(x / x2invers) - xAnfang + mm_to_pt(5) - cm_to_pt(z / x1inverseEinheit / 2)
 
 
-                            yy = d - cm_to_pt(y / y2invers) + mm_to_pt(5) + cm_to_pt(z / x1inverseEinheit / 2)
+                            yy = yEnde - cm_to_pt(y / y2invers) + mm_to_pt(5) + cm_to_pt(z / x1inverseEinheit / 2)
 
 
                         End If
                     Next i
 
-                    Punkteart(j) = New Point(xx + deltaX, yy + deltaY)
+                    Eckpunkte(j) = New Point(xx + deltaX, yy + deltaY)
 
                     myPen.Color = ColorTranslator.FromOle(ListRandFarbe.Items(k))
                     myPen.Width = ListLinienBreite.Items(k)
@@ -638,14 +638,14 @@ Partial Public Class AnalytischeGeometrie
                 ' Alpha is 255 − 255 · T / 100, so a transparency of 40 gives 153. Values above
                 ' 100 make the alpha negative, and FromArgb rejects that.
                 Using br As New SolidBrush(Color.FromArgb(255 - (255 * ListTransparenz.Items(k) / 100), FarbConverter.ColorRed(ListFuellFarbe.Items(k)), FarbConverter.ColorGreen(ListFuellFarbe.Items(k)), FarbConverter.ColorBlue(ListFuellFarbe.Items(k))))
-                    g.FillPolygon(br, Punkteart)
+                    g.FillPolygon(br, Eckpunkte)
                 End Using
-                g.DrawPolygon(myPen, Punkteart)
+                g.DrawPolygon(myPen, Eckpunkte)
 
 
             Else
 
-                Dim Punkteart(Polygonliste.Items(k).Length - 1) As Point
+                Dim Eckpunkte(Polygonliste.Items(k).Length - 1) As Point
                 'Loop über alle Punkte des aktuellen Ausdrucks
                 For j = 0 To Polygonliste.Items(k).Length - 1
                     'Loop über alle Werte der Punktliste
@@ -656,13 +656,13 @@ Partial Public Class AnalytischeGeometrie
                             y = x3Wert(Punktliste.Items(i))
                             z = x1Wert(Punktliste.Items(i))
 
-                            xx = cm_to_pt(x / x2invers) - a + mm_to_pt(5) - cm_to_pt(z / x1inverseEinheit / 2)
+                            xx = cm_to_pt(x / x2invers) - xAnfang + mm_to_pt(5) - cm_to_pt(z / x1inverseEinheit / 2)
 
 
-                            yy = d - cm_to_pt(y / y2invers) + mm_to_pt(5) + cm_to_pt(z / x1inverseEinheit / 2)
+                            yy = yEnde - cm_to_pt(y / y2invers) + mm_to_pt(5) + cm_to_pt(z / x1inverseEinheit / 2)
                         End If
                     Next i
-                    Punkteart(j) = New Point(xx + deltaX, yy + deltaY)
+                    Eckpunkte(j) = New Point(xx + deltaX, yy + deltaY)
                 Next j
                 myPen.DashStyle = ConvertDrawStyle(ListLinienArt.Items(k)) - 1
                 myPen.Color = ColorTranslator.FromOle(ListRandFarbe.Items(k))
@@ -674,13 +674,13 @@ Partial Public Class AnalytischeGeometrie
                     Using pfeil As New System.Drawing.Drawing2D.AdjustableArrowCap(8, 16)
                         myPen.CustomEndCap = pfeil
 
-                        g.DrawLine(myPen, Punkteart(0), Punkteart(1))
+                        g.DrawLine(myPen, Eckpunkte(0), Eckpunkte(1))
                     End Using
                 Else
                     ' This resets the cap so an arrowhead set for an earlier vector does not carry
                     ' over to a plain segment.
                     myPen.EndCap = Drawing2D.LineCap.NoAnchor
-                    g.DrawLine(myPen, Punkteart(0), Punkteart(1))
+                    g.DrawLine(myPen, Eckpunkte(0), Eckpunkte(1))
 
                 End If
 
@@ -695,33 +695,33 @@ Partial Public Class AnalytischeGeometrie
         If Not chkAchsen.Checked Then
             'Achsenbezeichnungen ausgeben
 
-            y = d - BoxHoehe
+            y = yEnde - BoxHoehe
 
-            If h > 0 Then
+            If yMin > 0 Then
                 'geändert am 10.5.12
-                y = cm_to_pt(Int(2 * pt_to_cm(d - c)) / 2) + mm_to_pt(1)
+                y = cm_to_pt(Int(2 * pt_to_cm(yEnde - yAnfang)) / 2) + mm_to_pt(1)
             End If
 
             ' In both modes the x1 axis is labelled "x". Only the subscript digit, offset 0.75 box
             ' widths right and half a box down, tells the modes apart.
             If xyzAchsenflag Then
-                TextAusgabeVorschau(g, "y", (deltaX + b - a) + mm_to_pt(5), deltaY + y + (BoxHoehe / 2), 1, True)
+                TextAusgabeVorschau(g, "y", (deltaX + xEnde - xAnfang) + mm_to_pt(5), deltaY + y + (BoxHoehe / 2), 1, True)
             Else
-                TextAusgabeVorschau(g, "x", (deltaX + b - a), deltaY + y, 1, True)
-                TextAusgabeVorschau(g, "2", (deltaX + b - a) + 0.75 * Boxbreite, deltaY + y + BoxHoehe / 2, 1, True)
+                TextAusgabeVorschau(g, "x", (deltaX + xEnde - xAnfang), deltaY + y, 1, True)
+                TextAusgabeVorschau(g, "2", (deltaX + xEnde - xAnfang) + 0.75 * Boxbreite, deltaY + y + BoxHoehe / 2, 1, True)
             End If
             '
             If xyzAchsenflag Then
-                TextAusgabeVorschau(g, "z", (deltaX + mm_to_pt(8)) - a, deltaY, 1, True)
+                TextAusgabeVorschau(g, "z", (deltaX + mm_to_pt(8)) - xAnfang, deltaY, 1, True)
             Else
-                TextAusgabeVorschau(g, "x", (deltaX + mm_to_pt(8)) - a, deltaY, 1, True)
-                TextAusgabeVorschau(g, "3", (deltaX + mm_to_pt(8)) - a + 0.75 * Boxbreite, deltaY + BoxHoehe / 2, 1, True)
+                TextAusgabeVorschau(g, "x", (deltaX + mm_to_pt(8)) - xAnfang, deltaY, 1, True)
+                TextAusgabeVorschau(g, "3", (deltaX + mm_to_pt(8)) - xAnfang + 0.75 * Boxbreite, deltaY + BoxHoehe / 2, 1, True)
             End If
 
             'Bezeichnung der x1-Achse ausgeben
             '
-            yy = d + cm_to_pt(p / (x1inverseEinheit * 2)) + mm_to_pt(5)
-            xx = -cm_to_pt((p / (x1inverseEinheit * 2)) + 0.4) - a
+            yy = yEnde + cm_to_pt(x1Max / (x1inverseEinheit * 2)) + mm_to_pt(5)
+            xx = -cm_to_pt((x1Max / (x1inverseEinheit * 2)) + 0.4) - xAnfang
             If xyzAchsenflag Then
                 TextAusgabeVorschau(g, "x", (deltaX + xx) + mm_to_pt(9), deltaY + yy, 1, True)
             Else

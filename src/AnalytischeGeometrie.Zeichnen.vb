@@ -9,16 +9,16 @@ Partial Public Class AnalytischeGeometrie
 
     Sub zeichnen()
 
+        Dim xMin As Single
+        Dim xMax As Single
+        Dim yMin As Single
+        Dim yMax As Single
         Dim x1Min As Single
         Dim x1Max As Single
-        Dim x2Min As Single
-        Dim x2Max As Single
-        Dim x3Min As Single
-        Dim x3Max As Single
-        Dim x1Einh As Single
-        Dim x1Ende As Single
-        Dim x2Einh As Single
-        Dim x2Ende As Single
+        Dim xAnfang As Single
+        Dim xEnde As Single
+        Dim yAnfang As Single
+        Dim yEnde As Single
 
         Dim zahlText As String
 
@@ -39,26 +39,26 @@ Partial Public Class AnalytischeGeometrie
         Dim yStart As Single = WdApp.Selection.Information(WdInformation.wdVerticalPositionRelativeToPage)
 
         'Grenzen und Achseneinheiten aus den Texteingabe-Elementen holen
-        x1Min = Fix(KommaPunkt(txtxMin.Text))
+        xMin = Fix(KommaPunkt(txtxMin.Text))
         ' Fix truncates toward zero, so the bounds become whole numbers. For example, 2.7 becomes
         ' 2 and -2.7 becomes -2.
-        x1Max = Fix(KommaPunkt(txtxMax.Text))
-        x2Min = Fix(KommaPunkt(txtyMin.Text))
-        x2Max = Fix(KommaPunkt(txtyMax.Text))
+        xMax = Fix(KommaPunkt(txtxMax.Text))
+        yMin = Fix(KommaPunkt(txtyMin.Text))
+        yMax = Fix(KommaPunkt(txtyMax.Text))
 
 
-        ' The depth range is derived from the other two ranges: x3Min is -2 times the smaller
-        ' maximum and x3Max is -2 times the larger minimum. For x1 -3..4 and x2 -2..5 this gives
-        ' x3Min = -8 and x3Max = 4.
-        If x2Max > x1Max Then
-            x3Min = -2 * x1Max
+        ' The depth range is derived from the other two ranges: x1Min is -2 times the smaller
+        ' maximum and x1Max is -2 times the larger minimum. For x -3..4 and y -2..5 this gives
+        ' x1Min = -8 and x1Max = 4.
+        If yMax > xMax Then
+            x1Min = -2 * xMax
         Else
-            x3Min = -2 * x2Max
+            x1Min = -2 * yMax
         End If
-        If x2Min < x1Min Then
-            x3Max = -2 * x1Min
+        If yMin < xMin Then
+            x1Max = -2 * xMin
         Else
-            x3Max = -2 * x2Min
+            x1Max = -2 * yMin
 
         End If
 
@@ -67,10 +67,10 @@ Partial Public Class AnalytischeGeometrie
         x1Einheit = KommaPunkt(txtx1Einheit.Text)
 
         'Grenzen und Einheiten im internen Einheitensystem ausdrücken
-        x1Einh = cm_to_pt(x1Min / x2Einheit - 0.5)
-        x1Ende = cm_to_pt(x1Max / x2Einheit + 0.5)
-        x2Einh = cm_to_pt(x2Min / x3Einheit - 0.5)
-        x2Ende = cm_to_pt(x2Max / x3Einheit + 0.5)
+        xAnfang = cm_to_pt(xMin / x2Einheit - 0.5)
+        xEnde = cm_to_pt(xMax / x2Einheit + 0.5)
+        yAnfang = cm_to_pt(yMin / x3Einheit - 0.5)
+        yEnde = cm_to_pt(yMax / x3Einheit + 0.5)
 
 
         Registry_Schreiben()
@@ -100,73 +100,73 @@ Partial Public Class AnalytischeGeometrie
             ' Heftdarstellung draws a plain 5 mm square grid over the whole area plus 10 mm.
             If Heftdarstellung.Checked Then
                 xStrich = 0 ' Startpunkt Gitterlinien vertikal
-                yStrich = x2Ende - x2Einh + mm_to_pt(10)
-                For xStrich0 = 0 To x1Ende - x1Einh + mm_to_pt(10) Step mm_to_pt(5)
+                yStrich = yEnde - yAnfang + mm_to_pt(10)
+                For xStrich0 = 0 To xEnde - xAnfang + mm_to_pt(10) Step mm_to_pt(5)
                     ObjShapes.AddLine(xStrich0 + xStart, xStrich + yStart, xStrich0 + xStart, yStrich + yStart)
                 Next xStrich0
 
 
                 xStrich = 0 'Start Gitterlinien horizontal
-                yStrich = x1Ende - x1Einh + mm_to_pt(10)
-                For yStrich0 = 0 To x2Ende - x2Einh + mm_to_pt(10) Step mm_to_pt(5)
+                yStrich = xEnde - xAnfang + mm_to_pt(10)
+                For yStrich0 = 0 To yEnde - yAnfang + mm_to_pt(10) Step mm_to_pt(5)
                     ObjShapes.AddLine(xStrich + xStart, yStrich0 + yStart, yStrich + xStart, yStrich0 + yStart)
                 Next yStrich0
             Else
                 xStrich = 0 ' Startpunkt Gitterlinien vertikal
-                yStrich = x2Ende + mm_to_pt(5)
+                yStrich = yEnde + mm_to_pt(5)
                 ' The plain grid covers only the region right of and above the origin. The loops
                 ' that follow add oblique lines for the two planes containing the depth axis.
-                For xStrich0 = -x1Einh + mm_to_pt(5) To x1Ende - x1Einh + mm_to_pt(10) Step mm_to_pt(5)
+                For xStrich0 = -xAnfang + mm_to_pt(5) To xEnde - xAnfang + mm_to_pt(10) Step mm_to_pt(5)
                     ObjShapes.AddLine(xStrich0 + xStart, xStrich + yStart, xStrich0 + xStart, yStrich + yStart)
                 Next xStrich0
 
-                xStrich = -x1Einh + mm_to_pt(5) 'Start Gitterlinien horizontal
-                yStrich = x1Ende - x1Einh + mm_to_pt(10) 'Start Gitterlinien am rechten Rand
+                xStrich = -xAnfang + mm_to_pt(5) 'Start Gitterlinien horizontal
+                yStrich = xEnde - xAnfang + mm_to_pt(10) 'Start Gitterlinien am rechten Rand
                 ' The extra point keeps the line on the origin row even when the Single steps do
                 ' not add up exactly.
-                For yStrich0 = 0 To x2Ende + mm_to_pt(5) + 1 Step mm_to_pt(5)
+                For yStrich0 = 0 To yEnde + mm_to_pt(5) + 1 Step mm_to_pt(5)
                     ObjShapes.AddLine(xStrich + xStart, yStrich0 + yStart, yStrich + xStart, yStrich0 + yStart)
                 Next yStrich0
 
-                xStrich = x2Ende + mm_to_pt(5)
+                xStrich = yEnde + mm_to_pt(5)
                 ' Oblique lines run at 45 degrees down-left. Their length equals the depth range
                 ' plus one unit, at 5 mm per unit.
-                xOtemp = mm_to_pt(5) * (x3Max / x1Einheit + 1)
+                xOtemp = mm_to_pt(5) * (x1Max / x1Einheit + 1)
                 yStrich = xStrich + xOtemp
-                For xStrich0 = 1 To 2 * x1Max / x2Einheit + 2
-                    ObjShapes.AddLine(-x1Einh + mm_to_pt(5) + xStrich0 * mm_to_pt(5) + xStart, xStrich + yStart, -x1Einh + mm_to_pt(5) + xStrich0 * mm_to_pt(5) - xOtemp + xStart, yStrich + yStart)
+                For xStrich0 = 1 To 2 * xMax / x2Einheit + 2
+                    ObjShapes.AddLine(-xAnfang + mm_to_pt(5) + xStrich0 * mm_to_pt(5) + xStart, xStrich + yStart, -xAnfang + mm_to_pt(5) + xStrich0 * mm_to_pt(5) - xOtemp + xStart, yStrich + yStart)
                 Next
 
-                xStrich = -x1Einh + mm_to_pt(5)
-                yStrich = x1Ende - x1Einh + mm_to_pt(10) 'Start Gitterlinien am rechten Rand
+                xStrich = -xAnfang + mm_to_pt(5)
+                yStrich = xEnde - xAnfang + mm_to_pt(10) 'Start Gitterlinien am rechten Rand
                 xOtemp = mm_to_pt(5)
                 ' Horizontal floor lines are placed every 2.5 mm down and shifted left by the same
                 ' amount. This follows the half-scale diagonal used for the depth axis.
-                For index = 1 To x3Max / x1Einheit + 1
+                For index = 1 To x1Max / x1Einheit + 1
                     ObjShapes.AddLine(xStrich + xStart - (2 * index - 1) * xOtemp / 2, _
-                                     yStart + (2 * index - 1) * xOtemp / 2 + xOtemp + x2Ende, _
+                                     yStart + (2 * index - 1) * xOtemp / 2 + xOtemp + yEnde, _
                               yStrich + xStart - (2 * index - 1) / 2 * xOtemp, _
-                              yStart + (2 * index - 1) * xOtemp / 2 + xOtemp + x2Ende)
+                              yStart + (2 * index - 1) * xOtemp / 2 + xOtemp + yEnde)
                     ObjShapes.AddLine(xStrich + xStart - index * xOtemp, _
-                             yStart + index * xOtemp + xOtemp + x2Ende, xStart + yStrich - index * xOtemp, yStart + index * xOtemp + xOtemp + x2Ende)
+                             yStart + index * xOtemp + xOtemp + yEnde, xStart + yStrich - index * xOtemp, yStart + index * xOtemp + xOtemp + yEnde)
                 Next index
 
                 xStrich = 0
-                yStrich = x2Ende + mm_to_pt(5)
+                yStrich = yEnde + mm_to_pt(5)
                 xOtemp = mm_to_pt(5)
-                xStrich0 = -x1Einh + mm_to_pt(5)
-                For index = 1 To x3Max / x1Einheit + 1
+                xStrich0 = -xAnfang + mm_to_pt(5)
+                For index = 1 To x1Max / x1Einheit + 1
                     ObjShapes.AddLine(xStart + xStrich0 - index * xOtemp, yStart + xStrich + index * xOtemp, _
                                      xStart + xStrich0 - index * xOtemp, yStart + yStrich + xOtemp * index)
                     ObjShapes.AddLine(xStart + xStrich0 - (2 * index - 1) * xOtemp / 2, yStart + xStrich + (2 * index - 1) * xOtemp / 2, _
                              xStart + xStrich0 - (2 * index - 1) * xOtemp / 2, yStart + yStrich + xOtemp * (2 * index - 1) / 2)
                 Next index
 
-                xStrich = -x1Einh + mm_to_pt(5)
-                yStrich = x1Einh + mm_to_pt(10)
-                xOtemp = mm_to_pt(5) * (x3Max / x1Einheit + 1)
+                xStrich = -xAnfang + mm_to_pt(5)
+                yStrich = xAnfang + mm_to_pt(10)
+                xOtemp = mm_to_pt(5) * (x1Max / x1Einheit + 1)
 
-                For yStrich0 = 0 To x2Ende + mm_to_pt(5) + 1 Step mm_to_pt(5)
+                For yStrich0 = 0 To yEnde + mm_to_pt(5) + 1 Step mm_to_pt(5)
                     ObjShapes.AddLine(xStart + xStrich, yStart + yStrich0, xStart + xStrich - xOtemp, yStart + yStrich0 + xOtemp)
                 Next yStrich0
             End If
@@ -189,18 +189,18 @@ Partial Public Class AnalytischeGeometrie
         ProgressBar1.Value = 10
 
         'x- und y-Richtung im cm-System
-        'x1Einh und x2Einh ~ Anfang Koordinaten
-        'x1Ende und x2Ende ~ Ende Koordinaten
+        'xAnfang und yAnfang ~ Anfang Koordinaten
+        'xEnde und yEnde ~ Ende Koordinaten
         'Ursprung
-        x1Einh = cm_to_pt(Int(2 * pt_to_cm(x1Einh)) / 2)
-        x2Ende = cm_to_pt(Int(2 * pt_to_cm(x2Ende)) / 2)
+        xAnfang = cm_to_pt(Int(2 * pt_to_cm(xAnfang)) / 2)
+        yEnde = cm_to_pt(Int(2 * pt_to_cm(yEnde)) / 2)
         ' Ticks reach Marklaenge to each side of the axis, so a tick is twice that long.
         Marklaenge = MarkierungstrichLaenge.Value
         If chkAchsen.Checked = False Then
-            For yStrich0 = x3Min / x1Einheit + 1 To x3Max / x1Einheit
+            For yStrich0 = x1Min / x1Einheit + 1 To x1Max / x1Einheit
                 If yStrich0 <> 0 And ((Chksx1.Checked = True And yStrich0 = 1) Or Chksxall.Checked = True) Then
-                    yy = x2Ende + cm_to_pt(yStrich0 / 2) + mm_to_pt(5)
-                    xStrich0 = -cm_to_pt(yStrich0 / 2) - x1Einh + mm_to_pt(5)
+                    yy = yEnde + cm_to_pt(yStrich0 / 2) + mm_to_pt(5)
+                    xStrich0 = -cm_to_pt(yStrich0 / 2) - xAnfang + mm_to_pt(5)
                     'Markierung zeichnen
                     If yStrich0 > 0 And chknx1Achse.Checked = False Or chknx1Achse.Checked Then
                         ObjShapes.AddLine(xStart + xStrich0 - Marklaenge, yStart + yy, xStart + xStrich0 + Marklaenge, yStart + yy)
@@ -210,13 +210,13 @@ Partial Public Class AnalytischeGeometrie
 
             ProgressBar1.Value = 20
 
-            yStrich0 = x2Ende + mm_to_pt(5)
+            yStrich0 = yEnde + mm_to_pt(5)
             ' When the vertical range starts above zero the origin row is off the chart, so the
             ' horizontal ticks move to the snapped lower edge.
-            If x2Min > 0 Then yStrich0 = cm_to_pt(Int(2 * pt_to_cm(x2Ende - x2Einh)) / 2)
-            For xStrich0 = Int(x1Min / x2Einheit) To Int(x1Max / x2Einheit)
+            If yMin > 0 Then yStrich0 = cm_to_pt(Int(2 * pt_to_cm(yEnde - yAnfang)) / 2)
+            For xStrich0 = Int(xMin / x2Einheit) To Int(xMax / x2Einheit)
                 If xStrich0 <> 0 And ((Chksx1.Checked = True And xStrich0 = 1) Or Chksxall.Checked = True) Then
-                    xx = cm_to_pt(xStrich0) - x1Einh + mm_to_pt(5)
+                    xx = cm_to_pt(xStrich0) - xAnfang + mm_to_pt(5)
                     If (xStrich0 > 0 And Chknx2Achse.Checked = False) Or Chknx2Achse.Checked = True Then
                         'x-Strich
                         ObjShapes.AddLine(xStart + xx, yStart + yStrich0 + Marklaenge, xStart + xx, yStart + yStrich0 - Marklaenge)
@@ -224,10 +224,10 @@ Partial Public Class AnalytischeGeometrie
                 End If
             Next xStrich0
 
-            xStrich0 = -x1Einh + mm_to_pt(5)
-            For yStrich0 = Int(x2Min / x3Einheit) To Int(x2Max / x3Einheit)
+            xStrich0 = -xAnfang + mm_to_pt(5)
+            For yStrich0 = Int(yMin / x3Einheit) To Int(yMax / x3Einheit)
                 If yStrich0 <> 0 And ((Chksx1.Checked = True And yStrich0 = 1) Or Chksxall.Checked = True) Then
-                    yy = x2Ende - cm_to_pt(yStrich0) + mm_to_pt(5)
+                    yy = yEnde - cm_to_pt(yStrich0) + mm_to_pt(5)
                     If (yStrich0 > 0 And Chknx3Achse.Checked = False) Or Chknx3Achse.Checked = True Then
                         ObjShapes.AddLine(xStart + xStrich0 - Marklaenge, yStart + yy, xStart + xStrich0 + Marklaenge, yStart + yy)
                     End If
@@ -253,13 +253,13 @@ Partial Public Class AnalytischeGeometrie
 
 
             'Beschriftung der x-Achse
-            xStrich0 = -x1Einh + mm_to_pt(5)
+            xStrich0 = -xAnfang + mm_to_pt(5)
             ' The depth labels stop one unit earlier than the depth ticks, so the outermost tick
             ' has no number.
-            For yStrich0 = x3Min / x1Einheit + 1 To x3Max / x1Einheit - 1
+            For yStrich0 = x1Min / x1Einheit + 1 To x1Max / x1Einheit - 1
                 If yStrich0 <> 0 And ((Chkx1.Checked = True And yStrich0 = 1) Or Chkxall.Checked = True) Then
-                    yy = x2Ende + cm_to_pt(yStrich0 / 2) + mm_to_pt(5)
-                    xStrich0 = -cm_to_pt(yStrich0 / 2) - x1Einh + mm_to_pt(5)
+                    yy = yEnde + cm_to_pt(yStrich0 / 2) + mm_to_pt(5)
+                    xStrich0 = -cm_to_pt(yStrich0 / 2) - xAnfang + mm_to_pt(5)
 
                     zahlText = Trim(Str(yStrich0 * x1Einheit))
                     If x1Einheit < 1 Then zahlText = Trim(RundDbl(yStrich0 * x1Einheit, 1))
@@ -272,11 +272,11 @@ Partial Public Class AnalytischeGeometrie
             Next yStrich0
 
             'Beschriftung der x-Achse
-            yStrich0 = x2Ende + mm_to_pt(5.5) + 1
-            If x2Min > 0 Then yStrich0 = cm_to_pt(Int(2 * pt_to_cm(x2Ende - x2Einh)) / 2) + mm_to_pt(0.5) + 1
-            For xStrich0 = Int(x1Min / x2Einheit) To Int(x1Max / x2Einheit)
+            yStrich0 = yEnde + mm_to_pt(5.5) + 1
+            If yMin > 0 Then yStrich0 = cm_to_pt(Int(2 * pt_to_cm(yEnde - yAnfang)) / 2) + mm_to_pt(0.5) + 1
+            For xStrich0 = Int(xMin / x2Einheit) To Int(xMax / x2Einheit)
                 If xStrich0 <> 0 And ((Chkx1.Checked = True And xStrich0 = 1) Or Chkxall.Checked = True) Then
-                    xx = cm_to_pt(xStrich0) - x1Einh + mm_to_pt(5)
+                    xx = cm_to_pt(xStrich0) - xAnfang + mm_to_pt(5)
 
                     zahlText = Trim(Str(xStrich0 * x2Einheit))
                     ' Label precision follows the unit: whole numbers through Str, one decimal
@@ -290,13 +290,13 @@ Partial Public Class AnalytischeGeometrie
 
             ProgressBar1.Value = 50
             'Beschriftung der y-Achse
-            y1 = Int(x2Min / x3Einheit)
-            If x2Min > 0 Then y1 = y1 + 1
-            For yStrich0 = y1 To Int(x2Max / x3Einheit)
+            y1 = Int(yMin / x3Einheit)
+            If yMin > 0 Then y1 = y1 + 1
+            For yStrich0 = y1 To Int(yMax / x3Einheit)
                 If yStrich0 <> 0 And ((Chkx1.Checked = True And yStrich0 = 1) Or Chkxall.Checked = True) Then
                     zahlText = Trim(Str(yStrich0 * x3Einheit))
-                    xStrich0 = -x1Einh + mm_to_pt(4) - 1
-                    yy = x2Ende - cm_to_pt(yStrich0) + mm_to_pt(5)
+                    xStrich0 = -xAnfang + mm_to_pt(4) - 1
+                    yy = yEnde - cm_to_pt(yStrich0) + mm_to_pt(5)
                     If x3Einheit < 1 Then zahlText = Trim(RundDbl(yStrich0 * x3Einheit, 1))
                     If x3Einheit < 0.1 Then zahlText = Trim(RundDbl(yStrich0 * x3Einheit, 2))
 
@@ -313,20 +313,20 @@ Partial Public Class AnalytischeGeometrie
             ShapesStart = WdApp.ActiveDocument.Shapes.Count + 1
 
             ' Neue X-Achse
-            xStrich = mm_to_pt(5) - x1Einh
-            yStrich = x2Ende + mm_to_pt(5)
+            xStrich = mm_to_pt(5) - xAnfang
+            yStrich = yEnde + mm_to_pt(5)
             ObjShapes.AddLine(xStart + xStrich, yStart + yStrich, xStart + xStrich, yStart)
             ' Neue Y-Achse
-            xStrich = -x1Einh
-            yStrich = x1Ende - x1Einh + mm_to_pt(10)
-            yStrich0 = x2Ende + mm_to_pt(5)
+            xStrich = -xAnfang
+            yStrich = xEnde - xAnfang + mm_to_pt(10)
+            yStrich0 = yEnde + mm_to_pt(5)
             ObjShapes.AddLine(xStart + xStrich + mm_to_pt(5), yStart + yStrich0, xStart + yStrich, yStart + yStrich0)
-            ' The depth axis runs from the origin down-left to half a cm beyond x3Max.
-            xx = -x1Einh + mm_to_pt(5) - cm_to_pt(x3Max / x1Einheit / 2 + 0.5)
-            yy = x2Ende + mm_to_pt(5) + cm_to_pt(x3Max / x1Einheit / 2 + 0.5)
+            ' The depth axis runs from the origin down-left to half a cm beyond x1Max.
+            xx = -xAnfang + mm_to_pt(5) - cm_to_pt(x1Max / x1Einheit / 2 + 0.5)
+            yy = yEnde + mm_to_pt(5) + cm_to_pt(x1Max / x1Einheit / 2 + 0.5)
             'Eine Einheit diagonal (#)
-            xStrich = cm_to_pt(0 / x2Einheit) - x1Einh + mm_to_pt(5)
-            yStrich = x2Ende - cm_to_pt(0 / x3Einheit) + mm_to_pt(5)
+            xStrich = cm_to_pt(0 / x2Einheit) - xAnfang + mm_to_pt(5)
+            yStrich = yEnde - cm_to_pt(0 / x3Einheit) + mm_to_pt(5)
             ObjShapes.AddLine(xStart + xStrich, yStart + yStrich, xStart + xx, yStart + yy)
 
             gruppiereObjekte(ShapesStart)
@@ -349,26 +349,26 @@ Partial Public Class AnalytischeGeometrie
             ShapesStart = WdApp.ActiveDocument.Shapes.Count + 1
 
             If Chknx3Achse.Checked = True Then
-                xStrich = mm_to_pt(5) - x1Einh
-                yStrich = x2Ende - x2Einh + mm_to_pt(5)
+                xStrich = mm_to_pt(5) - xAnfang
+                yStrich = yEnde - yAnfang + mm_to_pt(5)
                 ObjShapes.AddLine(xStart + xStrich, yStart + yStrich, xStart + xStrich, yStart)
             End If
             If Chknx2Achse.Checked = True Then
                 ' Neue X-Achse verlängert
                 xStrich = 0 + mm_to_pt(5)
-                yStrich = x1Ende - x1Einh + mm_to_pt(10)
-                yStrich0 = x2Ende + mm_to_pt(5)
+                yStrich = xEnde - xAnfang + mm_to_pt(10)
+                yStrich0 = yEnde + mm_to_pt(5)
                 ObjShapes.AddLine(xStart + xStrich, yStart + yStrich0, xStart + yStrich, yStart + yStrich0)
             End If
 
-            ' This extension runs through the origin from the x3Min end to the x3Max end of the
+            ' This extension runs through the origin from the x1Min end to the x1Max end of the
             ' depth axis.
             If chknx1Achse.Checked = True Then
                 'Mitte doppelte Verlängerung der y-Achse einfach zum Schneiden der x-Achse
-                xx = -x1Einh + mm_to_pt(5) - cm_to_pt(x3Max / x1Einheit / 2 + 0.5)
-                yy = x2Ende + mm_to_pt(5) + cm_to_pt(x3Max / x1Einheit / 2 + 0.5)
-                xStrich = -x1Einh + mm_to_pt(5) - cm_to_pt(x3Min / x1Einheit / 2 + 0.5)
-                yStrich = x2Ende + mm_to_pt(5) + cm_to_pt(x3Min / x1Einheit / 2 + 0.5)
+                xx = -xAnfang + mm_to_pt(5) - cm_to_pt(x1Max / x1Einheit / 2 + 0.5)
+                yy = yEnde + mm_to_pt(5) + cm_to_pt(x1Max / x1Einheit / 2 + 0.5)
+                xStrich = -xAnfang + mm_to_pt(5) - cm_to_pt(x1Min / x1Einheit / 2 + 0.5)
+                yStrich = yEnde + mm_to_pt(5) + cm_to_pt(x1Min / x1Einheit / 2 + 0.5)
                 ObjShapes.AddLine(xStart + xStrich, yStart + yStrich, xStart + xx, yStart + yy)
             End If
 
@@ -402,8 +402,8 @@ Partial Public Class AnalytischeGeometrie
             ' Oblique projection: the second coordinate goes right, the third goes up, and the
             ' first goes half a cm left and half a cm down per unit. For (2|3|1) with all units 1
             ' the point lands 2 cm right of the origin and on the origin row.
-            xx = cm_to_pt(xStrich0 / x2Einheit) - x1Einh + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
-            yy = x2Ende - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
+            xx = cm_to_pt(xStrich0 / x2Einheit) - xAnfang + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
+            yy = yEnde - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
 
             ' ListPunktArt, ListPunktGroesse, ListPunktfarbe and ListPunktBreite are read with the
             ' Punktliste index, so they must stay parallel to it. CByte fails on values outside
@@ -502,16 +502,16 @@ Partial Public Class AnalytischeGeometrie
                     xStrich0 = x2Wert(Punktliste.Items(index))
                     yStrich0 = x3Wert(Punktliste.Items(index))
                     z = x1Wert(Punktliste.Items(index))
-                    xx = cm_to_pt(xStrich0 / x2Einheit) - x1Einh + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
-                    yy = x2Ende - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
+                    xx = cm_to_pt(xStrich0 / x2Einheit) - xAnfang + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
+                    yy = yEnde - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
                 End If
             Next
 
             ' A polygon string of more than two names becomes a closed, filled freeform. Exactly
             ' two names become a vector from the first point to the second point.
             If Polygonliste.Items(indexPolygon).length.ToString > 2 Then
-                xx = cm_to_pt(xStrich0 / x2Einheit) - x1Einh + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
-                yy = x2Ende - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
+                xx = cm_to_pt(xStrich0 / x2Einheit) - xAnfang + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
+                yy = yEnde - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
                 With ObjShapes.BuildFreeform(MsoEditingType.msoEditingAuto, xx + xStart, yy + yStart)
                     For indexItem = 1 To Polygonliste.Items(indexPolygon).Length - 1
                         For index = 0 To Punktliste.Items.Count - 1
@@ -519,8 +519,8 @@ Partial Public Class AnalytischeGeometrie
                                 xStrich0 = x2Wert(Punktliste.Items(index))
                                 yStrich0 = x3Wert(Punktliste.Items(index))
                                 z = x1Wert(Punktliste.Items(index))
-                                xx = cm_to_pt(xStrich0 / x2Einheit) - x1Einh + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
-                                yy = x2Ende - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
+                                xx = cm_to_pt(xStrich0 / x2Einheit) - xAnfang + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
+                                yy = yEnde - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
                                 .AddNodes(MsoSegmentType.msoSegmentLine, MsoEditingType.msoEditingAuto, xx + xStart, yy + yStart, 0, 0, 0, 0)
                             End If
                         Next index
@@ -532,8 +532,8 @@ Partial Public Class AnalytischeGeometrie
                             xStrich0 = x2Wert(Punktliste.Items(index))
                             yStrich0 = x3Wert(Punktliste.Items(index))
                             z = x1Wert(Punktliste.Items(index))
-                            xx = cm_to_pt(xStrich0 / x2Einheit) - x1Einh + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
-                            yy = x2Ende - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
+                            xx = cm_to_pt(xStrich0 / x2Einheit) - xAnfang + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
+                            yy = yEnde - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
 
                             .AddNodes(MsoSegmentType.msoSegmentLine, MsoEditingType.msoEditingAuto, xx + xStart, yy + yStart, 0, 0, 0, 0)
                         End If
@@ -549,8 +549,8 @@ Partial Public Class AnalytischeGeometrie
                         xStrich0 = x2Wert(Punktliste.Items(index))
                         yStrich0 = x3Wert(Punktliste.Items(index))
                         z = x1Wert(Punktliste.Items(index))
-                        xStrich0 = cm_to_pt(xStrich0 / x2Einheit) - x1Einh + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
-                        yStrich0 = x2Ende - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
+                        xStrich0 = cm_to_pt(xStrich0 / x2Einheit) - xAnfang + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
+                        yStrich0 = yEnde - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
                     End If
                 Next index
                 ObjShapes.AddLine(xStart + xx, yStart + yy, xStrich0 + xStart, yStrich0 + yStart)
@@ -582,36 +582,36 @@ Partial Public Class AnalytischeGeometrie
         End If
 
         If chkAchsen.Checked = False Then
-            yStrich0 = x2Ende - BoxHoehe + 5
+            yStrich0 = yEnde - BoxHoehe + 5
 
-            If x2Min > 0 Then yStrich0 = cm_to_pt(Int(2 * pt_to_cm(x2Ende - x2Einh)) / 2) + mm_to_pt(1)
+            If yMin > 0 Then yStrich0 = cm_to_pt(Int(2 * pt_to_cm(yEnde - yAnfang)) / 2) + mm_to_pt(1)
 
             ' With xyzAchsenflag the axes are named y, z and x. Otherwise they are named x with
             ' subscripts 2, 3 and 1, set smaller and lowered by half a box height.
             If xyzAchsenflag = True Then
-                TextAusgabe("y", xStart + x1Ende - x1Einh + mm_to_pt(5),
+                TextAusgabe("y", xStart + xEnde - xAnfang + mm_to_pt(5),
                              yStart + yStrich0 + 2, 1, 1)
             Else
-                TextAusgabe("x", xStart + x1Ende - x1Einh + mm_to_pt(3),
+                TextAusgabe("x", xStart + xEnde - xAnfang + mm_to_pt(3),
                              yStart + yStrich0 + 2, 1, 1)
-                TextAusgabe("2", xStart + x1Ende - x1Einh + mm_to_pt(3) - 3 + Boxbreite,
+                TextAusgabe("2", xStart + xEnde - xAnfang + mm_to_pt(3) - 3 + Boxbreite,
                              yStart + yStrich0 + BoxHoehe / 2 + 2, 1, 0.6)
             End If
 
 
             If xyzAchsenflag = True Then
-                TextAusgabe("z", xStart + mm_to_pt(8) - x1Einh,
+                TextAusgabe("z", xStart + mm_to_pt(8) - xAnfang,
                              yStart + 1, 1, 1)
             Else
-                TextAusgabe("x", xStart + mm_to_pt(8) - x1Einh,
+                TextAusgabe("x", xStart + mm_to_pt(8) - xAnfang,
                              yStart + 1, 1, 1)
-                TextAusgabe("3", xStart + mm_to_pt(8) - x1Einh - 3 + Boxbreite,
+                TextAusgabe("3", xStart + mm_to_pt(8) - xAnfang - 3 + Boxbreite,
                              yStart + BoxHoehe / 2 + 1, 1, 0.6)
             End If
 
             'x-Achsenbezeichner
-            yy = x2Ende + cm_to_pt(x3Max / (x1Einheit * 2)) + mm_to_pt(5)
-            xx = -cm_to_pt(x3Max / (x1Einheit * 2) + 0.4) - x1Einh
+            yy = yEnde + cm_to_pt(x1Max / (x1Einheit * 2)) + mm_to_pt(5)
+            xx = -cm_to_pt(x1Max / (x1Einheit * 2) + 0.4) - xAnfang
 
             If xyzAchsenflag = True Then
                 TextAusgabe("x", xStart + xx + mm_to_pt(9),
@@ -646,7 +646,7 @@ Partial Public Class AnalytischeGeometrie
             WdApp.Selection.Copy() 'Kopiert die markierte Gruppe
             WdApp.Selection.Delete()
             ' Margins are set to zero so the pasted drawing starts at the box's corner.
-            With WdApp.ActiveDocument.Shapes.AddTextbox(1, xStart, yStart, xStart + x1Ende - x1Einh, yStart + x2Ende - x2Einh)
+            With WdApp.ActiveDocument.Shapes.AddTextbox(1, xStart, yStart, xStart + xEnde - xAnfang, yStart + yEnde - yAnfang)
                 .Line.Visible = MsoTriState.msoTrue
                 With .TextFrame
                     .MarginLeft = 0
