@@ -15,8 +15,7 @@ Partial Public Class AnalytischeGeometrie
         OpenFileDialog1.Filter = "Textdateien (*.txt)|*.txt|Alle Dateien (*.*)|*.*"
         If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             ' Daten vom Datentr/ger lesen
-            Dim sFileName As String = OpenFileDialog1.FileName
-            datei = System.IO.File.OpenText(sFileName) 'Anweisung zum ffnen
+            datei = System.IO.File.OpenText(OpenFileDialog1.FileName) 'Anweisung zum ffnen
             inhalt = datei.ReadLine 'Einlesen der ersten Zeile
             ' bertragen zum Beispiel in eine String Variable
             If inhalt = "MathGraph - AGeo" Then
@@ -227,10 +226,10 @@ Partial Public Class AnalytischeGeometrie
         ' This value must lie within the control's Minimum and Maximum, otherwise the assignment
         ' throws.
         Achsenlinienbreite.Value = 1.25
-        cmdAchsenfarbe.BackColor = FarbConverter.Farbe(CSng(0))
+        cmdAchsenfarbe.BackColor = FarbConverter.Farbe(0)
         Gitterlinienbreite.Value = 1
         MarkierungstrichLaenge.Value = 2
-        cmdKaestchenfarbe.BackColor = FarbConverter.Farbe(CSng(13160660))
+        cmdKaestchenfarbe.BackColor = FarbConverter.Farbe(13160660)
         KaestchenStil = 2
         Schriftart = "Arial"
         Schriftgroesse = 10.0#

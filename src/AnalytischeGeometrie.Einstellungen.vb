@@ -189,7 +189,7 @@ Partial Public Class AnalytischeGeometrie
 
     Private Sub aktualisieren()
         ' A stored value outside 1 to 4 leaves every radio button in its current state.
-        Select Case Val(KaestchenStil)
+        Select Case KaestchenStil
             Case 1
                 KStil1.Checked = True
             Case 2
@@ -200,7 +200,7 @@ Partial Public Class AnalytischeGeometrie
                 KStil4.Checked = True
         End Select
 
-        Select Case Val(Pfeilart)
+        Select Case Pfeilart
             Case 1
                 optPfeil1.Checked = True
             Case 2

@@ -145,8 +145,7 @@ Partial Public Class AnalytischeGeometrie
     ''' Resets both lists and restores the default axis, grid, font, point and polygon styles.
     ''' </summary>
     Private Sub cmdDefault_Click(sender As Object, e As EventArgs) Handles Button14.Click
-        Dim Index As Integer = 0
-        'PolygonEditor Schritt 1
+        'Polygon-Liste leeren
         Polygonliste.Items.Clear()
         ListFuellFarbe.Items.Clear()
         ListRandFarbe.Items.Clear()
@@ -189,12 +188,10 @@ Partial Public Class AnalytischeGeometrie
         chkGruppierung.Checked = True
         chkskalierbar.Checked = True
         Achsenlinienbreite.Value = 1.25D
-        Index = 0
-        cmdAchsenfarbe.BackColor = FarbConverter.Farbe(Index)
+        cmdAchsenfarbe.BackColor = FarbConverter.Farbe(0)
         Gitterlinienbreite.Value = 1                 'Breite 1 Pixel, 1.25 in Screen-Version
         MarkierungstrichLaenge.Value = 2
-        Index = 12632256
-        cmdKaestchenfarbe.BackColor = FarbConverter.Farbe(Index)
+        cmdKaestchenfarbe.BackColor = FarbConverter.Farbe(12632256)
         KaestchenStil = 2
         Schriftart = "Arial"
         Schriftgroesse = 10.0F

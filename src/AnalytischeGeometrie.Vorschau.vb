@@ -109,7 +109,7 @@ Partial Public Class AnalytischeGeometrie
         ' Outside the figure the image stays FloralWhite, which matches the PictureBox background
         ' set below.
         Using br As New SolidBrush(Color.FloralWhite)
-            g.FillRectangle(br, 0, 0, 512, 512)
+            g.FillRectangle(br, 0, 0, myBitMap.Width, myBitMap.Height)
         End Using
 
         Using br As New SolidBrush(Color.White)

@@ -509,7 +509,7 @@ Partial Public Class AnalytischeGeometrie
 
             ' A polygon string of more than two names becomes a closed, filled freeform. Exactly
             ' two names become a vector from the first point to the second point.
-            If Polygonliste.Items(indexPolygon).length.ToString > 2 Then
+            If Polygonliste.Items(indexPolygon).Length > 2 Then
                 xx = cm_to_pt(xStrich0 / x2Einheit) - xAnfang + mm_to_pt(5) - cm_to_pt(z / x1Einheit / 2)
                 yy = yEnde - cm_to_pt(yStrich0 / x3Einheit) + mm_to_pt(5) + cm_to_pt(z / x1Einheit / 2)
                 With ObjShapes.BuildFreeform(MsoEditingType.msoEditingAuto, xx + xStart, yy + yStart)
@@ -564,7 +564,7 @@ Partial Public Class AnalytischeGeometrie
                 .Weight = ListLinienBreite.Items(indexPolygon)
                 .DashStyle = ConvertDrawStyle(ListLinienArt.Items(indexPolygon))
             End With
-            If Polygonliste.Items(indexPolygon).length.ToString > 2 Then
+            If Polygonliste.Items(indexPolygon).Length > 2 Then
                 With ObjShapes.Range(ObjShapes.Count).Fill
                     .ForeColor.RGB = ListFuellFarbe.Items(indexPolygon)
                     ' Transparency is entered in percent. For example, 40 becomes 0.4.
