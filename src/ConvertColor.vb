@@ -19,7 +19,6 @@ Public Class ConvertColor
     ''' </summary>
     Public Function selectionColor(ByVal c1 As Long, ByVal c2 As Long, _
         ByVal nr As Integer, ByVal maxNr As Integer) As Long
-        Dim R, G, B As Integer
         If maxNr = 0 Then
             selectionColor = c1
             Return selectionColor

@@ -943,7 +943,7 @@ Friend Class TermInterpreter
     ''' 2.5 * Γ(2.5) ≈ 8.75 * 1.329 ≈ 11.63.
     ''' </summary>
     Private Function Gamma(x As Single) As Single
-        Dim erg, ganz, zaehl, betrag, nenn, z As Single
+        Dim ganz, zaehl, betrag, nenn, z As Single
         Dim vorz As Single = 1
         betrag = Math.Abs(x)
         If betrag > 33.0 Then
@@ -964,8 +964,7 @@ Friend Class TermInterpreter
             Else
                 z = GammaStirF(x)
             End If
-            erg = vorz * z
-            Gamma = erg
+            Gamma = vorz * z
         Else
             z = 1
             Do While x >= 3.0
@@ -976,8 +975,7 @@ Friend Class TermInterpreter
                 ' Near 0 or a negative integer, Γ is approximated by 1/(x(1 + γx)), γ being the
                 ' Euler-Mascheroni constant.
                 If x > -0.000000001 Then
-                    erg = z / ((1.0 + 0.5772156649015329 * x) * x)
-                    Gamma = erg
+                    Gamma = z / ((1.0 + 0.5772156649015329 * x) * x)
                     Exit Function
                 End If
                 z = z / x
@@ -985,16 +983,14 @@ Friend Class TermInterpreter
             Loop
             Do While x < 2.0
                 If x < 0.000000001 Then
-                    erg = z / ((1.0 + 0.5772156649015329 * x) * x)
-                    Gamma = erg
+                    Gamma = z / ((1.0 + 0.5772156649015329 * x) * x)
                     Exit Function
                 End If
                 z = z / x
                 x = x + 1.0
             Loop
             If x = 2.0 Then
-                erg = z
-                Gamma = erg
+                Gamma = z
             Else
                 ' Rational approximation of Γ(2 + x) for x in [0, 1).
                 x = x - 2.0
@@ -1013,8 +1009,7 @@ Friend Class TermInterpreter
                 nenn = -0.23459179571824335 + x * nenn
                 nenn = 0.0714304917030273 + x * nenn
                 nenn = 1.0 + x * nenn
-                erg = z * zaehl / nenn
-                Gamma = erg
+                Gamma = z * zaehl / nenn
             End If
         End If
     End Function

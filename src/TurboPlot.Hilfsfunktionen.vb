@@ -12,21 +12,15 @@ Partial Public Class TurboPlot
 #Region "PlotFrame"
 
     Private Function mm_to_pt(ByVal x As Single) As Single
-        Dim y As Single
-        y = WdApp.MillimetersToPoints(x)
-        Return y
+        Return WdApp.MillimetersToPoints(x)
     End Function
 
     Private Function cm_to_pt(ByVal x As Single) As Single
-        Dim y As Single
-        y = WdApp.CentimetersToPoints(x)
-        Return y
+        Return WdApp.CentimetersToPoints(x)
     End Function
 
     Private Function pt_to_cm(ByVal x As Single) As Single
-        Dim y As Single
-        y = WdApp.PointsToCentimeters(x)
-        Return y
+        Return WdApp.PointsToCentimeters(x)
     End Function
 
     Private Sub gruppiereObjekte(ByVal start As Integer)
