@@ -1,6 +1,4 @@
 Imports System.IO
-Imports MathGraphAddIn.FarbConverter
-Imports MathGraphAddIn.Interpreter
 Imports System.Math
 
 
@@ -191,7 +189,7 @@ Partial Public Class TurboPlot
 
         ' Enter moves focus to the next tab stop and wraps after the last one. A new input field
         ' only gets this behaviour if it is added to the Handles list.
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
         End If
     End Sub
@@ -354,9 +352,9 @@ Partial Public Class TurboPlot
                 UpDowndx.Value = New Decimal(dx)
                 ' Fifteen pairs, line style then colour, interleaved. Both arrays need at least 15
                 ' entries.
-                For Anzahl = 0 To 14
-                    Linieneinstellungen(Anzahl) = CByte(sReader.ReadLine())
-                    Farbeinstellungen(Anzahl) = CInt(sReader.ReadLine)
+                For Nr = 0 To 14
+                    Linieneinstellungen(Nr) = CByte(sReader.ReadLine())
+                    Farbeinstellungen(Nr) = CInt(sReader.ReadLine)
                 Next
 
                 ' aktualisieren runs only after every field is filled, so it sees the complete
@@ -370,7 +368,7 @@ Partial Public Class TurboPlot
 
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
 
-        Dim AnzWerteTab As Integer, ii As Integer
+        Dim ii As Integer
         Dim sWriter As StreamWriter
         Dim fname As String
 
@@ -419,12 +417,12 @@ Partial Public Class TurboPlot
             sWriter.WriteLine(nPunktArt)
             sWriter.WriteLine(wRandfarbe)
             sWriter.WriteLine(wRandfarbe2)
-            sWriter.WriteLine(RGB(CInt(cmdfuellfarbe1.BackColor.R), cmdfuellfarbe1.BackColor.G, cmdfuellfarbe1.BackColor.B))
-            sWriter.WriteLine(RGB(CInt(cmdfuellfarbe2.BackColor.R), cmdfuellfarbe2.BackColor.G, cmdfuellfarbe2.BackColor.B))
-            sWriter.WriteLine(RGB(CInt(cmdfuellfarbe3.BackColor.R), cmdfuellfarbe3.BackColor.G, cmdfuellfarbe3.BackColor.B))
-            sWriter.WriteLine(RGB(CInt(cmdfuellfarbe4.BackColor.R), cmdfuellfarbe4.BackColor.G, cmdfuellfarbe4.BackColor.B))
-            sWriter.WriteLine(RGB(CInt(cmdfuellfarbe5.BackColor.R), cmdfuellfarbe5.BackColor.G, cmdfuellfarbe5.BackColor.B))
-            sWriter.WriteLine(RGB(CInt(cmdfuellfarbe6.BackColor.R), cmdfuellfarbe6.BackColor.G, cmdfuellfarbe6.BackColor.B))
+            sWriter.WriteLine(RGB(cmdfuellfarbe1.BackColor.R, cmdfuellfarbe1.BackColor.G, cmdfuellfarbe1.BackColor.B))
+            sWriter.WriteLine(RGB(cmdfuellfarbe2.BackColor.R, cmdfuellfarbe2.BackColor.G, cmdfuellfarbe2.BackColor.B))
+            sWriter.WriteLine(RGB(cmdfuellfarbe3.BackColor.R, cmdfuellfarbe3.BackColor.G, cmdfuellfarbe3.BackColor.B))
+            sWriter.WriteLine(RGB(cmdfuellfarbe4.BackColor.R, cmdfuellfarbe4.BackColor.G, cmdfuellfarbe4.BackColor.B))
+            sWriter.WriteLine(RGB(cmdfuellfarbe5.BackColor.R, cmdfuellfarbe5.BackColor.G, cmdfuellfarbe5.BackColor.B))
+            sWriter.WriteLine(RGB(cmdfuellfarbe6.BackColor.R, cmdfuellfarbe6.BackColor.G, cmdfuellfarbe6.BackColor.B))
             sWriter.WriteLine(wLinienart)
             sWriter.WriteLine(wLinienart2)
             sWriter.WriteLine(wLinienbreite)
@@ -445,8 +443,7 @@ Partial Public Class TurboPlot
 
             ' The count and all six lists are indexed by xWertetabelle's count, so the other five
             ' lists must hold at least as many items.
-            AnzWerteTab = xWertetabelle.Items.Count
-            sWriter.WriteLine(AnzWerteTab)
+            sWriter.WriteLine(xWertetabelle.Items.Count)
             If xWertetabelle.Items.Count > 0 Then
                 For ii = 1 To xWertetabelle.Items.Count
                     sWriter.WriteLine(xWertetabelle.Items(ii - 1))
@@ -482,9 +479,9 @@ Partial Public Class TurboPlot
             sWriter.WriteLine(Achsenlinienbreite.Value)
             sWriter.WriteLine(MarkierungstrichLaenge.Value)
             ' Saved as an RGB integer so BtnLoad_Click can rebuild the colour with Farbe.
-            sWriter.WriteLine(RGB(CInt(cmdAchsenfarbe.BackColor.R), cmdAchsenfarbe.BackColor.G, cmdAchsenfarbe.BackColor.B))
+            sWriter.WriteLine(RGB(cmdAchsenfarbe.BackColor.R, cmdAchsenfarbe.BackColor.G, cmdAchsenfarbe.BackColor.B))
             sWriter.WriteLine(Gitterlinienbreite.Value)
-            sWriter.WriteLine(RGB(CInt(cmdKaestchenfarbe.BackColor.R), cmdKaestchenfarbe.BackColor.G, cmdKaestchenfarbe.BackColor.B))
+            sWriter.WriteLine(RGB(cmdKaestchenfarbe.BackColor.R, cmdKaestchenfarbe.BackColor.G, cmdKaestchenfarbe.BackColor.B))
             sWriter.WriteLine(KaestchenStil)
             sWriter.WriteLine(txtxBeschriftung.Text)
             sWriter.WriteLine(txtyBeschriftung.Text)
@@ -507,9 +504,9 @@ Partial Public Class TurboPlot
             ' The step is taken from the spin box, not from dx. BtnLoad_Click reads it back into
             ' dx and then the spin box.
             sWriter.WriteLine(UpDowndx.Value)
-            For Anzahl = 0 To 14
-                sWriter.WriteLine(CInt(Linieneinstellungen(Anzahl)))
-                sWriter.WriteLine(Farbeinstellungen(Anzahl))
+            For Nr = 0 To 14
+                sWriter.WriteLine(CInt(Linieneinstellungen(Nr)))
+                sWriter.WriteLine(Farbeinstellungen(Nr))
             Next
             sWriter.Close()
         End If
@@ -608,7 +605,7 @@ Partial Public Class TurboPlot
 
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click, Button19.Click
 
-        Dim xv, yv As Single
+        Dim xVon, xBis As Single
         Dim dxv, dyv As Single
         Dim xmin, xmax, ymin, ymax As Single
         Dim txtp As TextBox = txtptreffer, txtn As TextBox = txtnStichprobe, chkc As CheckBox = ChkCnk
@@ -625,18 +622,18 @@ Partial Public Class TurboPlot
 
         ' The x range is mean ± 4 sigma, cut to whole numbers. With the defaults: Int(1,056) = 1
         ' and Int(18,944) = 18.
-        xv = Int(Mittelwert - 4 * sigma)
-        yv = Int(Mittelwert + 4 * sigma)
+        xVon = Int(Mittelwert - 4 * sigma)
+        xBis = Int(Mittelwert + 4 * sigma)
 
         ' The range never starts below -1. If the upper end passes n, it is set to n + 1.
-        If xv < -1 Then
-            xv = -1
+        If xVon < -1 Then
+            xVon = -1
         End If
-        If yv > AnzN Then
-            yv = AnzN + 1
+        If xBis > AnzN Then
+            xBis = AnzN + 1
         End If
-        txtxMin.Text = Format(xv, "0.00")
-        txtxMax.Text = Format(yv, "0.00")
+        txtxMin.Text = Format(xVon, "0.00")
+        txtxMax.Text = Format(xBis, "0.00")
 
         ' 0,4 is close to the peak of the normal density, 1/sqrt(2π) ≈ 0,399, divided by sigma.
         ' With the defaults this gives about 0,18.

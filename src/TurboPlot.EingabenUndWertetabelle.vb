@@ -138,33 +138,33 @@ Partial Public Class TurboPlot
     End Sub
 
     Private Sub Panel2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel2.Paint
-        init2()
+        LinienVorschau()
     End Sub
 
     Private Sub Panel5_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel5.Paint
-        init4()
+        FolgenpunktVorschau()
     End Sub
 
     Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
-        init3()
+        ParameterLinienVorschau()
     End Sub
 
     Private Sub Panel4_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel4.Paint
-        init5()
+        MesspunktVorschau()
     End Sub
 
     ''' <summary>
     ''' Drawn through CreateGraphics on every Panel2 paint. The filled rectangle first wipes the
     ''' previous preview.
     ''' </summary>
-    Private Sub init2()
+    Private Sub LinienVorschau()
         Dim derStift As Pen
         derStift = New Pen(Color.White)
 
         Dim rec As New Rectangle(24, 6, 47, 170)
-        Dim e2 As Graphics = Panel2.CreateGraphics()
+        Dim Zeichenflaeche As Graphics = Panel2.CreateGraphics()
         Dim br As New SolidBrush(Color.WhiteSmoke)
-        e2.FillRectangle(br, rec)
+        Zeichenflaeche.FillRectangle(br, rec)
 
         ' Row k of the seven previews takes its colour from Farbeinstellungen(k), its dash style
         ' from Linieneinstellungen(k+7) and its width from Linieneinstellungen(k). The stored
@@ -174,38 +174,38 @@ Partial Public Class TurboPlot
         ' rejects it.
         derStift.DashStyle = Linieneinstellungen(8)
         derStift.Width = Linieneinstellungen(1) / 2
-        e2.DrawLine(derStift, 25, 12, 70, 12)
+        Zeichenflaeche.DrawLine(derStift, 25, 12, 70, 12)
 
 
         derStift.Color = FarbConverter.Farbe(Farbeinstellungen(2))
         derStift.DashStyle = Linieneinstellungen(9)
         derStift.Width = Linieneinstellungen(2) / 2
-        e2.DrawLine(derStift, 25, 36, 70, 36)
+        Zeichenflaeche.DrawLine(derStift, 25, 36, 70, 36)
 
         derStift.DashStyle = Linieneinstellungen(10)
         derStift.Color = FarbConverter.Farbe(Farbeinstellungen(3))
         derStift.Width = Linieneinstellungen(3) / 2
-        e2.DrawLine(derStift, 25, 60, 70, 60)
+        Zeichenflaeche.DrawLine(derStift, 25, 60, 70, 60)
 
         derStift.DashStyle = Linieneinstellungen(11)
         derStift.Color = FarbConverter.Farbe(Farbeinstellungen(4))
         derStift.Width = Linieneinstellungen(4) / 2
-        e2.DrawLine(derStift, 25, 84, 70, 84)
+        Zeichenflaeche.DrawLine(derStift, 25, 84, 70, 84)
 
         derStift.DashStyle = Linieneinstellungen(12)
         derStift.Color = FarbConverter.Farbe(Farbeinstellungen(5))
         derStift.Width = Linieneinstellungen(5) / 2
-        e2.DrawLine(derStift, 25, 108, 70, 108)
+        Zeichenflaeche.DrawLine(derStift, 25, 108, 70, 108)
 
         derStift.DashStyle = Linieneinstellungen(13)
         derStift.Color = FarbConverter.Farbe(Farbeinstellungen(6))
         derStift.Width = Linieneinstellungen(6) / 2
-        e2.DrawLine(derStift, 25, 136, 70, 136)
+        Zeichenflaeche.DrawLine(derStift, 25, 136, 70, 136)
 
         derStift.DashStyle = Linieneinstellungen(14)
         derStift.Color = FarbConverter.Farbe(Farbeinstellungen(7))
         derStift.Width = Linieneinstellungen(7) / 2
-        e2.DrawLine(derStift, 25, 160, 70, 160)
+        Zeichenflaeche.DrawLine(derStift, 25, 160, 70, 160)
 
         ' When tflags(k) is set, a second line is drawn 4 pixels below row k in colour
         ' Farbeinstellungen(k+7), with row k's dash style and width.
@@ -213,80 +213,80 @@ Partial Public Class TurboPlot
             derStift.DashStyle = Linieneinstellungen(8)
             derStift.Color = FarbConverter.Farbe(Farbeinstellungen(8))
             derStift.Width = Linieneinstellungen(1) / 2
-            e2.DrawLine(derStift, 25, 16, 70, 16)
+            Zeichenflaeche.DrawLine(derStift, 25, 16, 70, 16)
 
         End If
         If Interpreter.tflags(2) = True Then
             derStift.DashStyle = Linieneinstellungen(9)
             derStift.Color = FarbConverter.Farbe(Farbeinstellungen(9))
             derStift.Width = Linieneinstellungen(2) / 2
-            e2.DrawLine(derStift, 25, 40, 70, 40)
+            Zeichenflaeche.DrawLine(derStift, 25, 40, 70, 40)
         End If
         If Interpreter.tflags(3) = True Then
             derStift.DashStyle = Linieneinstellungen(10)
             derStift.Color = FarbConverter.Farbe(Farbeinstellungen(10))
             derStift.Width = Linieneinstellungen(3) / 2
-            e2.DrawLine(derStift, 25, 64, 70, 64)
+            Zeichenflaeche.DrawLine(derStift, 25, 64, 70, 64)
         End If
         If Interpreter.tflags(4) = True Then
             derStift.DashStyle = Linieneinstellungen(11)
             derStift.Color = FarbConverter.Farbe(Farbeinstellungen(11))
             derStift.Width = Linieneinstellungen(4) / 2
-            e2.DrawLine(derStift, 25, 88, 70, 88)
+            Zeichenflaeche.DrawLine(derStift, 25, 88, 70, 88)
         End If
         If Interpreter.tflags(5) = True Then
             derStift.DashStyle = Linieneinstellungen(12)
             derStift.Color = FarbConverter.Farbe(Farbeinstellungen(12))
             derStift.Width = Linieneinstellungen(5) / 2
-            e2.DrawLine(derStift, 25, 112, 70, 112)
+            Zeichenflaeche.DrawLine(derStift, 25, 112, 70, 112)
         End If
         If Interpreter.tflags(6) = True Then
             derStift.DashStyle = Linieneinstellungen(13)
             derStift.Color = FarbConverter.Farbe(Farbeinstellungen(13))
             derStift.Width = Linieneinstellungen(6) / 2
-            e2.DrawLine(derStift, 25, 140, 70, 140)
+            Zeichenflaeche.DrawLine(derStift, 25, 140, 70, 140)
         End If
         If Interpreter.tflags(7) = True Then
             derStift.DashStyle = Linieneinstellungen(14)
             derStift.Color = FarbConverter.Farbe(Farbeinstellungen(14))
             derStift.Width = Linieneinstellungen(7) / 2
-            e2.DrawLine(derStift, 25, 164, 70, 164)
+            Zeichenflaeche.DrawLine(derStift, 25, 164, 70, 164)
         End If
         derStift.Dispose()
         br.Dispose()
-        e2.Dispose()
+        Zeichenflaeche.Dispose()
     End Sub
 
     ''' <summary>
     ''' Panel1 repeats the style of row 5 from the Panel2 preview.
     ''' </summary>
-    Private Sub init3()
+    Private Sub ParameterLinienVorschau()
         Dim derStift As Pen
         derStift = New Pen(Color.White)
         Dim rec As New Rectangle(4, 6, 55, 20)
-        Dim e1 As Graphics = Panel1.CreateGraphics()
+        Dim Zeichenflaeche As Graphics = Panel1.CreateGraphics()
         Dim br As New SolidBrush(Color.WhiteSmoke)
-        e1.FillRectangle(br, rec)
+        Zeichenflaeche.FillRectangle(br, rec)
 
         derStift.Color = FarbConverter.Farbe(Farbeinstellungen(5))
         derStift.DashStyle = Linieneinstellungen(12)
         derStift.Width = Linieneinstellungen(5) / 2
-        e1.DrawLine(derStift, 5, 12, 50, 12)
+        Zeichenflaeche.DrawLine(derStift, 5, 12, 50, 12)
         derStift.Dispose()
         br.Dispose()
-        e1.Dispose()
+        Zeichenflaeche.Dispose()
     End Sub
 
-    Private Sub init4()
+    Private Sub FolgenpunktVorschau()
 
         Dim derStift As Pen
-        Dim e4 As Graphics
+        Dim Zeichenflaeche As Graphics
         derStift = New Pen(Color.White)
         Dim br As New SolidBrush(Color.White)
         Dim rec As New Rectangle(4, 4, 20, 20)
-        e4 = Panel5.CreateGraphics()
+        Zeichenflaeche = Panel5.CreateGraphics()
         Dim br1 As New SolidBrush(Color.WhiteSmoke)
-        e4.FillRectangle(br1, rec)
+        Zeichenflaeche.FillRectangle(br1, rec)
 
         ' nPunktFarbe packs red in the low byte, green in the next and blue in the third, so 33023
         ' (255 + 128*256) gives R=255, G=128, B=0. A negative value yields negative components and
@@ -300,35 +300,35 @@ Partial Public Class TurboPlot
         Select Case nPunktArt
             Case 0
             Case 1
-                e4.DrawLine(derStift, 6, 6, 16, 16)
-                e4.DrawLine(derStift, 6, 16, 16, 6)
+                Zeichenflaeche.DrawLine(derStift, 6, 6, 16, 16)
+                Zeichenflaeche.DrawLine(derStift, 6, 16, 16, 6)
             Case 2
-                e4.DrawEllipse(derStift, 8, 8, 10, 10)
+                Zeichenflaeche.DrawEllipse(derStift, 8, 8, 10, 10)
             Case 3
-                e4.DrawRectangle(derStift, 8, 8, 10, 10)
+                Zeichenflaeche.DrawRectangle(derStift, 8, 8, 10, 10)
             Case 4
-                e4.FillEllipse(br, 8, 8, 10, 10)
+                Zeichenflaeche.FillEllipse(br, 8, 8, 10, 10)
             Case 5
-                e4.DrawEllipse(derStift, 8, 8, 10, 10)
-                e4.DrawLine(derStift, 11, 11, 15, 15)
-                e4.DrawLine(derStift, 11, 15, 15, 11)
+                Zeichenflaeche.DrawEllipse(derStift, 8, 8, 10, 10)
+                Zeichenflaeche.DrawLine(derStift, 11, 11, 15, 15)
+                Zeichenflaeche.DrawLine(derStift, 11, 15, 15, 11)
         End Select
         derStift.Dispose()
         br.Dispose()
         br1.Dispose()
-        e4.Dispose()
+        Zeichenflaeche.Dispose()
 
     End Sub
 
-    Private Sub init5()
+    Private Sub MesspunktVorschau()
 
         Dim derStift As Pen
-        Dim e5 As Graphics
+        Dim Zeichenflaeche As Graphics
         derStift = New Pen(Color.White)
         Dim rec As New Rectangle(4, 4, 20, 20)
-        e5 = Panel4.CreateGraphics()
+        Zeichenflaeche = Panel4.CreateGraphics()
         Dim br1 As New SolidBrush(Color.WhiteSmoke)
-        e5.FillRectangle(br1, rec)
+        Zeichenflaeche.FillRectangle(br1, rec)
 
         derStift.Color = Color.FromArgb(255, PunktFarbe Mod 256, Int(PunktFarbe / 256) Mod 256, Int(PunktFarbe / 256 / 256) Mod 256)
         derStift.DashStyle = Drawing2D.DashStyle.Solid
@@ -336,24 +336,24 @@ Partial Public Class TurboPlot
         Select Case PunktArt
             Case 0
             Case 1
-                e5.DrawLine(derStift, 6, 6, 16, 16)
-                e5.DrawLine(derStift, 6, 16, 16, 6)
+                Zeichenflaeche.DrawLine(derStift, 6, 6, 16, 16)
+                Zeichenflaeche.DrawLine(derStift, 6, 16, 16, 6)
             Case 2
-                e5.DrawEllipse(derStift, 11, 11, 6, 6)
+                Zeichenflaeche.DrawEllipse(derStift, 11, 11, 6, 6)
             Case 3
-                e5.DrawRectangle(derStift, 6, 6, 12, 12)
+                Zeichenflaeche.DrawRectangle(derStift, 6, 6, 12, 12)
             Case 4
-                e5.DrawEllipse(derStift, 11, 11, 6, 6)
-                e5.DrawEllipse(derStift, 11, 11, 4, 4)
-                e5.DrawEllipse(derStift, 11, 11, 2, 2)
+                Zeichenflaeche.DrawEllipse(derStift, 11, 11, 6, 6)
+                Zeichenflaeche.DrawEllipse(derStift, 11, 11, 4, 4)
+                Zeichenflaeche.DrawEllipse(derStift, 11, 11, 2, 2)
             Case 5
-                e5.DrawEllipse(derStift, 8, 8, 10, 10)
-                e5.DrawLine(derStift, 11, 11, 15, 15)
-                e5.DrawLine(derStift, 11, 15, 15, 11)
+                Zeichenflaeche.DrawEllipse(derStift, 8, 8, 10, 10)
+                Zeichenflaeche.DrawLine(derStift, 11, 11, 15, 15)
+                Zeichenflaeche.DrawLine(derStift, 11, 15, 15, 11)
         End Select
         derStift.Dispose()
         br1.Dispose()
-        e5.Dispose()
+        Zeichenflaeche.Dispose()
 
     End Sub
 
@@ -424,7 +424,7 @@ Partial Public Class TurboPlot
             ListPunktGroesse.Items.RemoveAt(index)
 
             ' Redraws Panel4 so the preview shows the style just restored from the deleted point.
-            init5()
+            MesspunktVorschau()
         End If
 
     End Sub

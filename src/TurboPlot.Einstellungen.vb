@@ -40,7 +40,7 @@ Partial Public Class TurboPlot
 
         Dim xmin, xmax, ymin, ymax, xeinheit, yeinheit As Single
         'Kästchenenstil wählen
-        Select Case Val(KaestchenStil)
+        Select Case KaestchenStil
             Case 1
                 KStil1.Checked = True
             Case 2
@@ -51,7 +51,7 @@ Partial Public Class TurboPlot
                 KStil4.Checked = True
         End Select
         'Pfeilart wählen
-        Select Case Val(Pfeilart)
+        Select Case Pfeilart
             Case 1
                 optPfeil1.Checked = True
             Case 2
@@ -92,10 +92,10 @@ Partial Public Class TurboPlot
             txtyEinheit.ReadOnly = False
         End If
 
-        init2()
-        init3()
-        init4()
-        init5()
+        LinienVorschau()
+        ParameterLinienVorschau()
+        FolgenpunktVorschau()
+        MesspunktVorschau()
 
     End Sub
 

@@ -74,15 +74,15 @@ Partial Class TurboPlot
     Private Sub TextAusgabe(ByVal Text As String, ByVal X As Single, ByVal Y As Single, ByVal Ausr As Single, ByVal transparent As Boolean)
 
         Dim LfX, LfY, L, H As Single
-        Dim N As String
-        Dim GrN As Double
-        Dim LfB, LfI As Boolean
+        Dim Schriftname As String
+        Dim Schriftgrad As Double
+        Dim Fett, Kursiv As Boolean
 
-        N = lblBreite.Font.Name
+        Schriftname = lblBreite.Font.Name
         ' 0.75 is points per pixel at 96 dpi. A 16-pixel line height gives font size 12.
-        GrN = lblBreite.Font.Height * 0.75
-        LfB = lblBreite.Font.Bold
-        LfI = lblBreite.Font.Italic
+        Schriftgrad = lblBreite.Font.Height * 0.75
+        Fett = lblBreite.Font.Bold
+        Kursiv = lblBreite.Font.Italic
         ' The label is given the text so that its width can size the text box. L keeps 90 % of
         ' that width.
         lblBreite.Text = Text
@@ -121,10 +121,10 @@ Partial Class TurboPlot
         TextfeldPlot.TextFrame.MarginTop = 0
         TextfeldPlot.TextFrame.MarginBottom = 0
         TextfeldPlot.TextFrame.TextRange.Text = Text
-        TextfeldPlot.TextFrame.TextRange.Font.Name = N
-        TextfeldPlot.TextFrame.TextRange.Font.Size = GrN
-        TextfeldPlot.TextFrame.TextRange.Font.Bold = LfB
-        TextfeldPlot.TextFrame.TextRange.Font.Italic = LfI
+        TextfeldPlot.TextFrame.TextRange.Font.Name = Schriftname
+        TextfeldPlot.TextFrame.TextRange.Font.Size = Schriftgrad
+        TextfeldPlot.TextFrame.TextRange.Font.Bold = Fett
+        TextfeldPlot.TextFrame.TextRange.Font.Italic = Kursiv
         ' This indent applies to the paragraph inside the box, not to the box position.
         TextfeldPlot.TextFrame.TextRange.ParagraphFormat.LeftIndent = 3
 

@@ -6,22 +6,22 @@ Partial Public Class TurboPlot
         ' Redraws the whole preview from the form values, in layers: grid, ticks, labels, axes
         ' and arrows, graphs, parametric curve, sequence, table points, normal-curve dots,
         ' bars and captions. Later layers paint over earlier ones.
-        Dim pppx05, pppy05 As Single
+        Dim xVorher, yVorher As Single
         Dim xlinks, xrechts, yunten, yoben As Single
         ' Slots 1–5 hold y = f(x) graphs, 6 and 7 vertical lines, 8 and 9 the x and y parts of
-        ' the parametric curve, and 10 the sequence term. Index 0 is unused, as in b.
+        ' the parametric curve, and 10 the sequence term. Index 0 is unused, as in Fcheck.
         Dim formel(10) As String
         Dim xmin, xmax, ymin, ymax, ny1, ny2 As Single
-        Dim positiv, schaltercase, frei As Boolean
+        Dim vorherGueltig, Randpunkt, frei As Boolean
         Dim m, t_ As Single
         Dim realbeschriftung As String
         Dim pm1Loop, AnzWertFunk As Integer
-        Dim von, bis, xwert, ywert, pm1, xbeschriftung, ybeschriftung As Single
+        Dim von, bis, xwert, ywert, pm1, xEinheit, yEinheit As Single
         Dim k, i, j As Integer
-        Dim wwx1, dp1, dp2, dpx As Single
-        Dim index, istart, iend As Integer
-        Dim b(7) As Boolean
-        Dim Punktart As Byte
+        Dim tWert, dp1, dp2, dpx As Single
+        Dim index, AnzahlSchritte, PSchritte As Integer
+        Dim Fcheck(7) As Boolean
+        Dim TabPunktart As Byte
 
         ' One pen serves every element. Color, DashStyle and Width carry over between
         ' sections, so each section sets all three before it draws.
@@ -30,13 +30,13 @@ Partial Public Class TurboPlot
         g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
         g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
 
-        b(1) = ChkG1.Checked
-        b(2) = ChkG2.Checked
-        b(3) = ChkG3.Checked
-        b(4) = ChkG4.Checked
-        b(5) = ChkG5.Checked
-        b(6) = ChkG6.Checked
-        b(7) = ChkG7.Checked
+        Fcheck(1) = ChkG1.Checked
+        Fcheck(2) = ChkG2.Checked
+        Fcheck(3) = ChkG3.Checked
+        Fcheck(4) = ChkG4.Checked
+        Fcheck(5) = ChkG5.Checked
+        Fcheck(6) = ChkG6.Checked
+        Fcheck(7) = ChkG7.Checked
         frei = Not chktransparent.Checked
 
         formel(1) = txtFkt1.Text
@@ -143,13 +143,13 @@ Partial Public Class TurboPlot
         ' With auto scale the unit is computed and written back to the unit boxes; otherwise
         ' it is read from them.
         If chkautoscale.Checked Then
-            xbeschriftung = skalieren(xmax, xmin)
-            ybeschriftung = skalieren(ymax, ymin)
-            txtxEinheit.Text = Format(xbeschriftung, "0.000")
-            txtyEinheit.Text = Format(ybeschriftung, "0.000")
+            xEinheit = skalieren(xmax, xmin)
+            yEinheit = skalieren(ymax, ymin)
+            txtxEinheit.Text = Format(xEinheit, "0.000")
+            txtyEinheit.Text = Format(yEinheit, "0.000")
         Else
-            xbeschriftung = Interpreter.fWert(normstr(txtxEinheit.Text), 0, 0, 0)
-            ybeschriftung = Interpreter.fWert(normstr(txtyEinheit.Text), 0, 0, 0)
+            xEinheit = Interpreter.fWert(normstr(txtxEinheit.Text), 0, 0, 0)
+            yEinheit = Interpreter.fWert(normstr(txtyEinheit.Text), 0, 0, 0)
         End If
 
         Interpreter.KonstA = Interpreter.fWert(normstr(txtKonstA.Text), 0, 0, 0)
@@ -162,10 +162,10 @@ Partial Public Class TurboPlot
         ' Each axis unit takes 1 cm, with half a centimetre extra on every side. Example: xmin
         ' -7, xmax 7 and a unit of 1 give xlinks = -7.5 cm and xrechts = 7.5 cm, converted by
         ' cm_to_pt, for 15 cm in all.
-        xlinks = cm_to_pt(xmin / xbeschriftung - 0.5)
-        xrechts = cm_to_pt(xmax / xbeschriftung + 0.5)
-        yunten = cm_to_pt(ymin / ybeschriftung - 0.5)
-        yoben = cm_to_pt(ymax / ybeschriftung + 0.5)
+        xlinks = cm_to_pt(xmin / xEinheit - 0.5)
+        xrechts = cm_to_pt(xmax / xEinheit + 0.5)
+        yunten = cm_to_pt(ymin / yEinheit - 0.5)
+        yoben = cm_to_pt(ymax / yEinheit + 0.5)
 
         lblBreite.Font = cmdFont.Font
 
@@ -202,8 +202,8 @@ Partial Public Class TurboPlot
         ' the grid drawn above from the canvas edge. Example: xmin = -7.3 with a unit of 1
         ' gives -7.8 cm, which snaps to -8 cm. Everything below uses the snapped values, while
         ' xrechts and yunten stay as they were.
-        xlinks = cm_to_pt(Int(2 * (0 + pt_to_cm(xlinks))) / 2)
-        yoben = cm_to_pt(Int(2 * (0 + pt_to_cm(yoben))) / 2)
+        xlinks = cm_to_pt(Int(2 * pt_to_cm(xlinks)) / 2)
+        yoben = cm_to_pt(Int(2 * pt_to_cm(yoben)) / 2)
 
         'Tricks zum zeichnen der Achsen --------------------------------------------------------------
         Marklaenge = CByte(MarkierungstrichLaenge.Value)
@@ -217,9 +217,9 @@ Partial Public Class TurboPlot
             ywert = yoben + mm_to_pt(5)
             ' If y = 0 lies below the view, the axis is pinned near the bottom, at the plot
             ' height rounded down to half a centimetre.
-            If ymin > 0 Then ywert = cm_to_pt(Int(2 * (0 + pt_to_cm(yoben - yunten))) / 2)
+            If ymin > 0 Then ywert = cm_to_pt(Int(2 * pt_to_cm(yoben - yunten)) / 2)
 
-            For xwert = Int(xmin / xbeschriftung) To Int(xmax / xbeschriftung)
+            For xwert = Int(xmin / xEinheit) To Int(xmax / xEinheit)
                 ' And binds tighter than Or. The test is therefore: not zero, and at least one
                 ' ticked rule matches (1 only, every even, every fifth, or all). Tick 0 never
                 ' gets a mark. xwert counts units, not axis values.
@@ -232,9 +232,9 @@ Partial Public Class TurboPlot
             xwert = -xlinks + mm_to_pt(5)
             ' Likewise, when x = 0 lies left of the view, the y axis moves to the first whole
             ' unit at or below xmin.
-            If xmin > 0 Then xwert = cm_to_pt(Int(xmin / xbeschriftung)) - xlinks + mm_to_pt(5)
+            If xmin > 0 Then xwert = cm_to_pt(Int(xmin / xEinheit)) - xlinks + mm_to_pt(5)
 
-            For ywert = Int(ymin / ybeschriftung) To Int(ymax / ybeschriftung)
+            For ywert = Int(ymin / yEinheit) To Int(ymax / yEinheit)
                 If (ywert <> 0) And ((chksy1.Checked) And (ywert = 1) Or (Chksy2.Checked) And ((ywert Mod 2) = 0) Or (Chksy5.Checked) And ((ywert Mod 5) = 0) Or (Chksyall.Checked)) Then
                     yy = yoben - cm_to_pt(ywert) + mm_to_pt(5)
                     g.DrawLine(myPen, CInt(xwert - Marklaenge), CInt(yy), CInt(xwert + Marklaenge), CInt(yy))
@@ -245,48 +245,48 @@ Partial Public Class TurboPlot
         If chkAchsen.Checked = False Then
             'x-achse
             ywert = yoben + mm_to_pt(6 - 0.5) + 2       '+0.5mm 5,5 mm
-            x1 = Int(xmin / xbeschriftung)
+            x1 = Int(xmin / xEinheit)
             ' When xmin > 0 the y axis is pinned at the first whole unit, so the label there
             ' is skipped.
             If xmin > 0 Then x1 += 1
 
-            If ymin > 0 Then ywert = cm_to_pt(Int(2 * (0 + pt_to_cm(yoben - yunten))) / 2) + mm_to_pt(0.5) + 1
+            If ymin > 0 Then ywert = cm_to_pt(Int(2 * pt_to_cm(yoben - yunten)) / 2) + mm_to_pt(0.5) + 1
 
             ' Ticks stop at Int(xmax / unit), but labels stop at Math.Round, which rounds
             ' halves to even: 7.5 gives 8 and 6.5 gives 6.
-            For xwert = x1 To Math.Round(xmax / xbeschriftung)
+            For xwert = x1 To Math.Round(xmax / xEinheit)
                 If (xwert <> 0) And ((Chkx1.Checked) And (xwert = 1) Or (Chkx2.Checked) And ((xwert Mod 2) = 0) Or (Chkx5.Checked) And ((xwert Mod 5) = 0) Or (Chkxall.Checked)) Then
                     xx = cm_to_pt(xwert) - xlinks + mm_to_pt(5)
 
-                    realbeschriftung = Trim(CStr(xwert * xbeschriftung))
+                    realbeschriftung = Trim(CStr(xwert * xEinheit))
                     ' The tests run in order and later ones overwrite earlier ones, so the
                     ' smallest threshold the unit falls under wins. Example: a unit of 0.05
                     ' gives two decimals, so 3 × 0.05 becomes "0.15". Format writes the
                     ' current culture's decimal separator.
-                    If xbeschriftung < 1 Then realbeschriftung = Trim(Format(RundDbl(xwert * xbeschriftung, 2), "0.0"))
-                    If xbeschriftung < 0.1 Then realbeschriftung = Trim(Format(RundDbl(xwert * xbeschriftung, 3), "0.00"))
-                    If xbeschriftung < 0.01 Then realbeschriftung = Trim(Format(RundDbl(xwert * xbeschriftung, 4), "0.000"))
+                    If xEinheit < 1 Then realbeschriftung = Trim(Format(RundDbl(xwert * xEinheit, 2), "0.0"))
+                    If xEinheit < 0.1 Then realbeschriftung = Trim(Format(RundDbl(xwert * xEinheit, 3), "0.00"))
+                    If xEinheit < 0.01 Then realbeschriftung = Trim(Format(RundDbl(xwert * xEinheit, 4), "0.000"))
 
                     TextAusgabeVorschau(realbeschriftung, xx, ywert, 2, frei)
                 End If
             Next
 
             'y-achse
-            y1 = Int(ymin / ybeschriftung)
+            y1 = Int(ymin / yEinheit)
             ' y labels go 2 mm left of the y axis line, which sits at +5 mm.
             xwert = -xlinks + mm_to_pt(3)
-            If xmin > 0 Then xwert = cm_to_pt(Int(xmin / xbeschriftung)) - xlinks + mm_to_pt(3)
+            If xmin > 0 Then xwert = cm_to_pt(Int(xmin / xEinheit)) - xlinks + mm_to_pt(3)
 
             If ymin > 0 Then y1 += 1
 
-            For ywert = y1 To Math.Round(ymax / ybeschriftung)
+            For ywert = y1 To Math.Round(ymax / yEinheit)
                 If (ywert <> 0) And ((Chky1.Checked) And (ywert = 1) Or (Chky2.Checked) And ((ywert Mod 2) = 0) Or (Chky5.Checked) And ((ywert Mod 5) = 0) Or (Chkyall.Checked)) Then
                     yy = yoben - cm_to_pt(ywert) + mm_to_pt(5)
 
-                    realbeschriftung = Trim(CStr(ywert * ybeschriftung))
-                    If ybeschriftung < 1 Then realbeschriftung = Trim(Format(RundDbl(ywert * ybeschriftung, 2), "0.0"))
-                    If ybeschriftung < 0.1 Then realbeschriftung = Trim(Format(RundDbl(ywert * ybeschriftung, 3), "0.00"))
-                    If ybeschriftung < 0.01 Then realbeschriftung = Trim(Format(RundDbl(ywert * ybeschriftung, 4), "0.000"))
+                    realbeschriftung = Trim(CStr(ywert * yEinheit))
+                    If yEinheit < 1 Then realbeschriftung = Trim(Format(RundDbl(ywert * yEinheit, 2), "0.0"))
+                    If yEinheit < 0.1 Then realbeschriftung = Trim(Format(RundDbl(ywert * yEinheit, 3), "0.00"))
+                    If yEinheit < 0.01 Then realbeschriftung = Trim(Format(RundDbl(ywert * yEinheit, 4), "0.000"))
 
                     TextAusgabeVorschau(Trim(realbeschriftung), xwert, yy, 6, frei)
 
@@ -304,7 +304,7 @@ Partial Public Class TurboPlot
             von = 0
             bis = yoben - yunten + mm_to_pt(10)
             xwert = mm_to_pt(5) - xlinks
-            If xmin > 0 Then xwert = cm_to_pt(Int(xmin / xbeschriftung)) - xlinks + mm_to_pt(5)
+            If xmin > 0 Then xwert = cm_to_pt(Int(xmin / xEinheit)) - xlinks + mm_to_pt(5)
             ' The vertical axis runs from 5 mm above the bottom edge to 2 mm below the top.
             ' The arrow tip sits at 2 mm and its strokes end 3 mm lower, 1 mm to each side.
             g.DrawLine(myPen, CInt(xwert), CInt(bis - mm_to_pt(5)), CInt(xwert), CInt(von + mm_to_pt(2)))
@@ -347,7 +347,7 @@ Partial Public Class TurboPlot
             von = 0.0!
             bis = xrechts - xlinks + mm_to_pt(10)
             ywert = yoben + mm_to_pt(5)
-            If ymin > 0 Then ywert = cm_to_pt(Int(2 * (0 + pt_to_cm(yoben - yunten))) / 2)
+            If ymin > 0 Then ywert = cm_to_pt(Int(2 * pt_to_cm(yoben - yunten)) / 2)
             g.DrawLine(myPen, CInt(von + mm_to_pt(5)), CInt(ywert), CInt(bis - mm_to_pt(2)), CInt(ywert))
 
             Select Case Pfeilart
@@ -384,23 +384,23 @@ Partial Public Class TurboPlot
 
         ' Funktionen Zeichnen--------------------------------------------------------------------------
         index = 0
-        For xwert = xmin - 0.5 * xbeschriftung To xmax + 0.5 * xbeschriftung Step dx / 10 * xbeschriftung
+        For xwert = xmin - 0.5 * xEinheit To xmax + 0.5 * xEinheit Step dx / 10 * xEinheit
             index = index + 1
         Next
-        istart = index
+        AnzahlSchritte = index
 
         index = 0
         For xwert = dp1 To dp2 Step dpx
             index = index + 1
         Next
-        iend = index
+        PSchritte = index
 
         ' index ends up as the larger of the two sample counts, from the function sweep and
         ' from the parameter sweep, because both runs store into xArray. Example: xmin -7,
         ' xmax 7, a unit of 1 and dx 1 give a span of 15 with a step of 0.1, about 151
         ' samples. The 200 extra rows leave room for crossing points added on top of the
         ' samples.
-        If istart > iend Then index = istart
+        If AnzahlSchritte > PSchritte Then index = AnzahlSchritte
 
         ReDim xArray(index + 200, 1)
 
@@ -409,8 +409,8 @@ Partial Public Class TurboPlot
         If Trim(formel(1) + formel(2) + formel(3) + formel(4) + formel(5) + formel(6) + formel(7)) <> "" Then
 
             'Achsen einstellen
-            ny1 = CSng(ymin / ybeschriftung - 0.5)
-            ny2 = CSng(ymax / ybeschriftung + 0.5)
+            ny1 = CSng(ymin / yEinheit - 0.5)
+            ny2 = CSng(ymax / yEinheit + 0.5)
 
             For k = 1 To 7 'Funktionsnummer
 
@@ -423,7 +423,7 @@ Partial Public Class TurboPlot
                 xwert = Interpreter.fWert(formel(k), xwert, 1, 1)
 
                 'Funktionsdefinition
-                If (Trim(formel(k)) <> "") And b(k) Then
+                If (Trim(formel(k)) <> "") And Fcheck(k) Then
 
                     ' Without a parameter the formula is drawn once; otherwise the count is
                     ' left to Parameterkontrolle.
@@ -444,7 +444,7 @@ Partial Public Class TurboPlot
                         ' line per parameter value.
                         If k < 6 Then
 
-                            positiv = False 'neu
+                            vorherGueltig = False 'neu
                             ' -1 marks an empty run. Each stored point increments index first,
                             ' so the first one lands in row 0.
                             index = -1  'neu
@@ -452,11 +452,11 @@ Partial Public Class TurboPlot
                             myPen.DashStyle = CType(ConvertDrawStyle(Linieneinstellungen(k + 7)) - 1, Drawing2D.DashStyle)
                             myPen.Width = CSng(Linieneinstellungen(k) / 4)
 
-                            For xwert = xmin - 0.5 * xbeschriftung To xmax + 0.5 * xbeschriftung Step dx / 10 * xbeschriftung
-                                schaltercase = False
+                            For xwert = xmin - 0.5 * xEinheit To xmax + 0.5 * xEinheit Step dx / 10 * xEinheit
+                                Randpunkt = False
                                 Interpreter.Fehler = ""
                                 Interpreter.IntervallFlag = False
-                                ywert = fvonx(formel(k), xwert, pm1) / ybeschriftung
+                                ywert = fvonx(formel(k), xwert, pm1) / yEinheit
 
                                 ' The clamp keeps extreme values within yminZahl..ymaxZahl
                                 ' before the point maths.
@@ -468,7 +468,7 @@ Partial Public Class TurboPlot
                                 ' only when the interpreter raised IntervallFlag.
                                 If Interpreter.Fehler <> "" Or ywert = 0 And Interpreter.IntervallFlag = True Then
                                     ywert = 0.0!
-                                    positiv = False
+                                    vorherGueltig = False
                                 Else
                                     ' m and t_ describe the straight line through the previous
                                     ' sample (yy) and this one, and serve only to place the
@@ -476,17 +476,17 @@ Partial Public Class TurboPlot
                                     ' unit of 1 and a step of 0.1: yy = 6 at x = 1.9 and ywert
                                     ' = 8 at x = 2.0 give m = 20 and t_ = -32. The edge ny2 =
                                     ' 7.5 is then met at x = (7.5 + 32) / 20 = 1.975.
-                                    m = (ywert - yy) / (dx / 10) * xbeschriftung
+                                    m = (ywert - yy) / (dx / 10) * xEinheit
                                     t_ = ywert - m * xwert
 
-                                    If positiv = True Then
+                                    If vorherGueltig = True Then
 
                                         ' When the curve comes back into the band from above
                                         ' or below, the crossing on the edge is stored first,
                                         ' so the new run starts on the border rather than at
                                         ' the first inside sample.
                                         If ny1 < ywert And ywert < ny2 And yy > ny2 Then
-                                            x0 = cm_to_pt((ny2 - t_) / m / xbeschriftung) - xlinks + mm_to_pt(5)
+                                            x0 = cm_to_pt((ny2 - t_) / m / xEinheit) - xlinks + mm_to_pt(5)
                                             y0 = yoben - cm_to_pt(ny2) + mm_to_pt(5)
                                             index = index + 1
                                             xArray(index, 0) = x0
@@ -494,7 +494,7 @@ Partial Public Class TurboPlot
                                         End If
 
                                         If ny1 < ywert And ywert < ny2 And yy < ny1 Then
-                                            x0 = cm_to_pt((ny1 - t_) / m / xbeschriftung) - xlinks + mm_to_pt(5)
+                                            x0 = cm_to_pt((ny1 - t_) / m / xEinheit) - xlinks + mm_to_pt(5)
                                             y0 = yoben - cm_to_pt(ny1) + mm_to_pt(5)
                                             index = index + 1
                                             xArray(index, 0) = x0
@@ -503,26 +503,26 @@ Partial Public Class TurboPlot
 
                                     End If
 
-                                    x0 = cm_to_pt(xwert / xbeschriftung) - xlinks + mm_to_pt(5)
+                                    x0 = cm_to_pt(xwert / xEinheit) - xlinks + mm_to_pt(5)
                                     y0 = yoben - cm_to_pt(ywert) + mm_to_pt(5)
                                     ' When the curve leaves the band, the current point is
-                                    ' replaced by the crossing on the edge, and schaltercase
+                                    ' replaced by the crossing on the edge, and Randpunkt
                                     ' forces it to be kept. The next sample outside the band
                                     ' then ends the run. A jump from above the band to below
                                     ' it in one step gets no point at all.
                                     If ny1 < yy And yy < ny2 And ywert > ny2 Then
-                                        x0 = cm_to_pt((ny2 - t_) / m / xbeschriftung) - xlinks + mm_to_pt(5)
+                                        x0 = cm_to_pt((ny2 - t_) / m / xEinheit) - xlinks + mm_to_pt(5)
                                         y0 = yoben - cm_to_pt(ny2) + mm_to_pt(5)
-                                        schaltercase = True
+                                        Randpunkt = True
                                     End If
 
                                     If ny1 < yy And yy < ny2 And ywert < ny1 Then
-                                        x0 = cm_to_pt((ny1 - t_) / m / xbeschriftung) - xlinks + mm_to_pt(5)
+                                        x0 = cm_to_pt((ny1 - t_) / m / xEinheit) - xlinks + mm_to_pt(5)
 
                                         y0 = yoben - cm_to_pt(ny1) + mm_to_pt(5)
-                                        schaltercase = True
+                                        Randpunkt = True
                                     End If
-                                    positiv = True 'neu
+                                    vorherGueltig = True 'neu
 
                                 End If
 
@@ -532,7 +532,7 @@ Partial Public Class TurboPlot
                                 ' back to -1. So a curve that leaves the view or hits an error
                                 ' breaks into separate pieces instead of being joined across
                                 ' the gap.
-                                If positiv = True And (schaltercase = True Or ny1 <= ywert And ywert <= ny2) Then
+                                If vorherGueltig = True And (Randpunkt = True Or ny1 <= ywert And ywert <= ny2) Then
                                     index = index + 1
                                     xArray(index, 0) = x0
                                     xArray(index, 1) = y0
@@ -543,12 +543,9 @@ Partial Public Class TurboPlot
                                         ' into an array of exactly index + 1 points. index > 0
                                         ' means at least two points, so a run of a single
                                         ' point is dropped.
-                                        Dim xKopie1(index, 1) As Single
                                         Dim xPunkte1(index) As Point
                                         For i = 0 To index
-                                            xKopie1(i, 0) = xArray(i, 0)
-                                            xKopie1(i, 1) = xArray(i, 1)
-                                            xPunkte1(i) = New Point(CInt(xKopie1(i, 0)), CInt(xKopie1(i, 1)))
+                                            xPunkte1(i) = New Point(CInt(xArray(i, 0)), CInt(xArray(i, 1)))
                                         Next
                                         g.DrawLines(myPen, xPunkte1)
                                     End If
@@ -561,12 +558,9 @@ Partial Public Class TurboPlot
                             Next
 
                             If index > 0 Then
-                                Dim xKopie2(index, 1) As Single
                                 Dim xPunkte2(index) As Point
                                 For i = 0 To index
-                                    xKopie2(i, 0) = xArray(i, 0)
-                                    xKopie2(i, 1) = xArray(i, 1)
-                                    xPunkte2(i) = New Point(CInt(xKopie2(i, 0)), CInt(xKopie2(i, 1)))
+                                    xPunkte2(i) = New Point(CInt(xArray(i, 0)), CInt(xArray(i, 1)))
                                 Next
                                 g.DrawLines(myPen, xPunkte2)
                             End If
@@ -576,12 +570,12 @@ Partial Public Class TurboPlot
                             ' Vertical lines are drawn only strictly inside xmin..xmax, and
                             ' they run from the lower band edge ny1 upward.
                             If xwert > xmin And xwert < xmax Then
-                                xx = cm_to_pt(xwert / xbeschriftung) - xlinks + mm_to_pt(5)
+                                xx = cm_to_pt(xwert / xEinheit) - xlinks + mm_to_pt(5)
                                 myPen.Color = ColorTranslator.FromOle(CInt(FarbConverter.selectionColor(Farbeinstellungen(k), Farbeinstellungen(k + 7), pm1Loop, AnzWertFunk)))
                                 myPen.DashStyle = CType(ConvertDrawStyle(Linieneinstellungen(k + 7)) - 1, Drawing2D.DashStyle)
                                 myPen.Width = CSng(Linieneinstellungen(k) / 4)
 
-                                g.DrawLine(myPen, CInt(xx), CInt(yoben - cm_to_pt(ny1) + mm_to_pt(5)), CInt(xx), CInt(yoben - cm_to_pt(ymax / ybeschriftung)))
+                                g.DrawLine(myPen, CInt(xx), CInt(yoben - cm_to_pt(ny1) + mm_to_pt(5)), CInt(xx), CInt(yoben - cm_to_pt(ymax / yEinheit)))
 
                             End If
 
@@ -599,10 +593,10 @@ Partial Public Class TurboPlot
 
         If Trim(formel(8)) <> "" And Trim(formel(9)) <> "" Then
             'Achsen einstellen
-            ny1 = CSng(ymin / ybeschriftung - 0.5)
-            ny2 = CSng(ymax / ybeschriftung + 0.5)
+            ny1 = CSng(ymin / yEinheit - 0.5)
+            ny2 = CSng(ymax / yEinheit + 0.5)
 
-            positiv = False
+            vorherGueltig = False
             index = -1
             ' Colour and line style come from slot 5 and its partner 12, the same settings as
             ' graph 5.
@@ -611,28 +605,28 @@ Partial Public Class TurboPlot
             myPen.Width = CSng(Linieneinstellungen(5) / 4)
             ' The parameter steps from dp1 to dp2 by dpx, with the same band clipping in y as
             ' the graphs above. x is not clipped.
-            For wwx1 = dp1 To dp2 Step dpx
-                schaltercase = False
+            For tWert = dp1 To dp2 Step dpx
+                Randpunkt = False
                 Interpreter.Fehler = ""
                 Interpreter.IntervallFlag = False
-                xwert = fvonx(formel(8), xwert, wwx1)
+                xwert = fvonx(formel(8), xwert, tWert)
                 ' The y formula receives the x just computed as its x argument.
-                ywert = fvonx(formel(9), xwert, wwx1) / ybeschriftung
+                ywert = fvonx(formel(9), xwert, tWert) / yEinheit
 
                 If ywert > ymaxZahl Then ywert = ymaxZahl
                 If ywert < yminZahl Then ywert = yminZahl
 
                 If Interpreter.Fehler <> "" Or ywert = 0 And Interpreter.IntervallFlag = True Then
                     ywert = 0.0!
-                    positiv = False
+                    vorherGueltig = False
                 Else
-                    m = (ywert - yy) / (dx / 10) * xbeschriftung
+                    m = (ywert - yy) / (dx / 10) * xEinheit
                     t_ = ywert - m * xwert
 
-                    If positiv = True Then
+                    If vorherGueltig = True Then
 
                         If ny1 < ywert And ywert < ny2 And yy > ny2 Then
-                            x0 = cm_to_pt((ny2 - t_) / m / xbeschriftung) - xlinks + mm_to_pt(5)
+                            x0 = cm_to_pt((ny2 - t_) / m / xEinheit) - xlinks + mm_to_pt(5)
                             y0 = yoben - cm_to_pt(ny2) + mm_to_pt(5)
                             index += 1
                             xArray(index, 0) = x0
@@ -640,7 +634,7 @@ Partial Public Class TurboPlot
                         End If
 
                         If ny1 < ywert And ywert < ny2 And yy < ny1 Then
-                            x0 = cm_to_pt((ny1 - t_) / m / xbeschriftung) - xlinks + mm_to_pt(5)
+                            x0 = cm_to_pt((ny1 - t_) / m / xEinheit) - xlinks + mm_to_pt(5)
                             y0 = yoben - cm_to_pt(ny1) + mm_to_pt(5)
                             index += 1
                             xArray(index, 0) = x0
@@ -649,36 +643,33 @@ Partial Public Class TurboPlot
 
                     End If
 
-                    x0 = cm_to_pt(xwert / xbeschriftung) - xlinks + mm_to_pt(5)
+                    x0 = cm_to_pt(xwert / xEinheit) - xlinks + mm_to_pt(5)
                     y0 = yoben - cm_to_pt(ywert) + mm_to_pt(5)
                     If ny1 < yy And yy < ny2 And ywert > ny2 Then
-                        x0 = cm_to_pt((ny2 - t_) / m / xbeschriftung) - xlinks + mm_to_pt(5)
+                        x0 = cm_to_pt((ny2 - t_) / m / xEinheit) - xlinks + mm_to_pt(5)
                         y0 = yoben - cm_to_pt(ny2) + mm_to_pt(5)
-                        schaltercase = True
+                        Randpunkt = True
                     End If
 
                     If ny1 < yy And yy < ny2 And ywert < ny1 Then
-                        x0 = cm_to_pt((ny1 - t_) / m / xbeschriftung) - xlinks + mm_to_pt(5)
+                        x0 = cm_to_pt((ny1 - t_) / m / xEinheit) - xlinks + mm_to_pt(5)
 
                         y0 = yoben - cm_to_pt(ny1) + mm_to_pt(5)
-                        schaltercase = True
+                        Randpunkt = True
                     End If
-                    positiv = True
+                    vorherGueltig = True
 
                 End If
 
-                If positiv = True And (schaltercase = True Or ny1 <= ywert And ywert <= ny2) Then
+                If vorherGueltig = True And (Randpunkt = True Or ny1 <= ywert And ywert <= ny2) Then
                     index = index + 1
                     xArray(index, 0) = x0
                     xArray(index, 1) = y0
                 Else
                     If index > 0 Then
-                        Dim xKopie3(index, 1) As Single
                         Dim xPunkte3(index) As Point
                         For i = 0 To index
-                            xKopie3(i, 0) = xArray(i, 0)
-                            xKopie3(i, 1) = xArray(i, 1)
-                            xPunkte3(i) = New Point(CInt(xKopie3(i, 0)), CInt(xKopie3(i, 1)))
+                            xPunkte3(i) = New Point(CInt(xArray(i, 0)), CInt(xArray(i, 1)))
                         Next
                         g.DrawLines(myPen, xPunkte3)
                     End If
@@ -686,16 +677,12 @@ Partial Public Class TurboPlot
                 End If
                 yy = ywert
 
-            Next wwx1
+            Next tWert
 
             If index > 0 Then
-                Dim xKopie4(index, 1) As Single
                 Dim xPunkte4(index) As Point
                 For i = 0 To index
-                    xKopie4(i, 0) = xArray(i, 0)
-                    xKopie4(i, 1) = xArray(i, 1)
-                    xKopie4(i, 1) = xArray(i, 1)
-                    xPunkte4(i) = New Point(CInt(xKopie4(i, 0)), CInt(xKopie4(i, 1)))
+                    xPunkte4(i) = New Point(CInt(xArray(i, 0)), CInt(xArray(i, 1)))
                 Next
                 g.DrawLines(myPen, xPunkte4)
             End If
@@ -716,10 +703,10 @@ Partial Public Class TurboPlot
 
                 ' A term is drawn only when n lies inside xmin..xmax and its value lies at
                 ' most one unit outside ymin..ymax.
-                If xwert >= xmin And xwert <= xmax And ywert >= ymin - ybeschriftung And ywert <= ymax + ybeschriftung Then
+                If xwert >= xmin And xwert <= xmax And ywert >= ymin - yEinheit And ywert <= ymax + yEinheit Then
 
-                    xx = cm_to_pt(xwert / xbeschriftung) - xlinks + mm_to_pt(5)
-                    yy = yoben - cm_to_pt(ywert / ybeschriftung) + mm_to_pt(5)
+                    xx = cm_to_pt(xwert / xEinheit) - xlinks + mm_to_pt(5)
+                    yy = yoben - cm_to_pt(ywert / yEinheit) + mm_to_pt(5)
 
                     Select Case nPunktArt
                         ' Here the arms reach nPunktGroesse in each direction, so this cross
@@ -747,11 +734,11 @@ Partial Public Class TurboPlot
                     ' The joining line starts at the last point that passed the range check,
                     ' so skipped terms are bridged.
                     If k > nvon And ChbLinie.Checked = True Then
-                        g.DrawLine(myPen, CInt(pppx05), CInt(pppy05), CInt(xx), CInt(yy))
+                        g.DrawLine(myPen, CInt(xVorher), CInt(yVorher), CInt(xx), CInt(yy))
                     End If
 
-                    pppx05 = xx
-                    pppy05 = yy
+                    xVorher = xx
+                    yVorher = yy
 
                 End If
 
@@ -765,16 +752,16 @@ Partial Public Class TurboPlot
             xwert = Interpreter.fWert(normstr(CStr(xWertetabelle.Items(k))), 0, 0, 0)
             ywert = Interpreter.fWert(normstr(CStr(yWertetabelle.Items(k))), 0, 0, 0)
 
-            If xwert >= xmin - xbeschriftung And xwert <= xmax + xbeschriftung And ywert >= ymin - ybeschriftung And ywert <= ymax + ybeschriftung Then
-                xx = cm_to_pt(xwert / xbeschriftung) - xlinks + mm_to_pt(5)
-                yy = yoben - cm_to_pt(ywert / ybeschriftung) + mm_to_pt(5)
+            If xwert >= xmin - xEinheit And xwert <= xmax + xEinheit And ywert >= ymin - yEinheit And ywert <= ymax + yEinheit Then
+                xx = cm_to_pt(xwert / xEinheit) - xlinks + mm_to_pt(5)
+                yy = yoben - cm_to_pt(ywert / yEinheit) + mm_to_pt(5)
 
-                Punktart = CByte(ListPunktArt.Items(k))
+                TabPunktart = CByte(ListPunktArt.Items(k))
                 myPen.Color = ColorTranslator.FromOle(CInt(ListPunktfarbe.Items(k)))
                 myPen.DashStyle = Drawing2D.DashStyle.Solid
                 myPen.Width = CSng(ListPunktBreite.Items(k))
 
-                Select Case Punktart
+                Select Case TabPunktart
                     Case 1
                         g.DrawLine(myPen, CInt(xx + mm_to_pt(CSng(ListPunktGroesse.Items(k)))), CInt(yy + mm_to_pt(CSng(ListPunktGroesse.Items(k)))), CInt(xx - mm_to_pt(CSng(ListPunktGroesse.Items(k)))), CInt(yy - mm_to_pt(CSng(ListPunktGroesse.Items(k)))))
                         g.DrawLine(myPen, CInt(xx + mm_to_pt(CSng(ListPunktGroesse.Items(k)))), CInt(yy - mm_to_pt(CSng(ListPunktGroesse.Items(k)))), CInt(xx - mm_to_pt(CSng(ListPunktGroesse.Items(k)))), CInt(yy + mm_to_pt(CSng(ListPunktGroesse.Items(k)))))
@@ -802,12 +789,12 @@ Partial Public Class TurboPlot
             Mittelwert = AnzN * TreffP
 
             ' Werte berechnen
-            xx = cm_to_pt(Mittelwert / xbeschriftung) - xlinks + mm_to_pt(5)
+            xx = cm_to_pt(Mittelwert / xEinheit) - xlinks + mm_to_pt(5)
             ' 0.39894 / sigma is the height of the normal density at the mean (1 / √(2π) ≈
             ' 0.39894), and 0.24197 / sigma is its height one sigma away. Example: AnzN = 100
             ' and TreffP = 0.5 give sigma = 5, a mean of 50 and dot heights of 0.0798 and
             ' 0.0484.
-            yy = yoben - cm_to_pt(CSng(0.39894 / sigma / ybeschriftung)) + mm_to_pt(5)
+            yy = yoben - cm_to_pt(CSng(0.39894 / sigma / yEinheit)) + mm_to_pt(5)
 
             myPen.Color = Drawing.Color.Black
             myPen.DashStyle = Drawing2D.DashStyle.Solid
@@ -816,13 +803,13 @@ Partial Public Class TurboPlot
             g.FillEllipse(New SolidBrush(Drawing.Color.Black), CInt(xx - mm_to_pt(1)), CInt(yy - mm_to_pt(1)), CInt(mm_to_pt(2)), CInt(mm_to_pt(2)))
 
             ' Werte berechnen
-            xx = cm_to_pt((Mittelwert + sigma) / xbeschriftung) - xlinks + mm_to_pt(5)
-            yy = yoben - cm_to_pt(CSng(0.24197 / sigma / ybeschriftung)) + mm_to_pt(5)
+            xx = cm_to_pt((Mittelwert + sigma) / xEinheit) - xlinks + mm_to_pt(5)
+            yy = yoben - cm_to_pt(CSng(0.24197 / sigma / yEinheit)) + mm_to_pt(5)
 
             g.FillEllipse(New SolidBrush(Drawing.Color.Black), CInt(xx - mm_to_pt(1)), CInt(yy - mm_to_pt(1)), CInt(mm_to_pt(2)), mm_to_pt(2))
 
             ' Werte berechnen
-            xx = cm_to_pt((Mittelwert - sigma) / xbeschriftung) - xlinks + mm_to_pt(5)
+            xx = cm_to_pt((Mittelwert - sigma) / xEinheit) - xlinks + mm_to_pt(5)
 
             ' The density is symmetric, so the left dot reuses yy from the right one and only
             ' xx changes.
@@ -849,8 +836,8 @@ Partial Public Class TurboPlot
 
             For xwert = von To bis
                 ywert = Interpreter.DBinomial(CInt(xwert), AnzN, TreffP)
-                xx = cm_to_pt(xwert / xbeschriftung) - xlinks + mm_to_pt(5)
-                yy = yoben - cm_to_pt(ywert / ybeschriftung) + mm_to_pt(5)
+                xx = cm_to_pt(xwert / xEinheit) - xlinks + mm_to_pt(5)
+                yy = yoben - cm_to_pt(ywert / yEinheit) + mm_to_pt(5)
 
                 ' wk1 ≤ wk2 after the swap above, which gives three colour bands: values up to
                 ' wk1, values above wk1 and below wk2, and values from wk2 on. Example: wk1 =
@@ -862,12 +849,12 @@ Partial Public Class TurboPlot
                 ' Alpha is 255 minus the transparency percentage of 255: 0 % is opaque, 40 %
                 ' gives 153 and 100 % gives 0. The bar is one x value wide, centred on xwert,
                 ' and runs from yy down to the line y = 0.
-                g.FillRectangle(New SolidBrush(Drawing.Color.FromArgb(CInt(255 - 255 * spnwTransparenz.Value / 100), FarbConverter.ColorRed(wfuellfarbe), FarbConverter.ColorGreen(wfuellfarbe), FarbConverter.ColorBlue(wfuellfarbe))), CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
+                g.FillRectangle(New SolidBrush(Drawing.Color.FromArgb(CInt(255 - 255 * spnwTransparenz.Value / 100), FarbConverter.ColorRed(wfuellfarbe), FarbConverter.ColorGreen(wfuellfarbe), FarbConverter.ColorBlue(wfuellfarbe))), CInt(xx - cm_to_pt(0.5 / xEinheit)), CInt(yy), CInt(cm_to_pt(1 / xEinheit)), CInt(cm_to_pt(ywert / yEinheit)))
                 myPen.Color = ColorTranslator.FromOle(wRandfarbe)
                 myPen.DashStyle = CType(ConvertDrawStyle(CByte(wLinienart)) - 1, Drawing2D.DashStyle)
-                myPen.Width = CSng(wLinienbreite)
+                myPen.Width = wLinienbreite
 
-                g.DrawRectangle(myPen, CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
+                g.DrawRectangle(myPen, CInt(xx - cm_to_pt(0.5 / xEinheit)), CInt(yy), CInt(cm_to_pt(1 / xEinheit)), CInt(cm_to_pt(ywert / yEinheit)))
 
             Next
         End If
@@ -890,19 +877,19 @@ Partial Public Class TurboPlot
                 ' The staircase uses the same mean ± 3.5 sigma window as the bars, so it ends
                 ' at bis.
                 ywert = Interpreter.CBinomial(CInt(xwert), AnzN, TreffP)
-                xx = cm_to_pt(xwert / xbeschriftung) - xlinks + mm_to_pt(5)
-                yy = yoben - cm_to_pt(ywert / ybeschriftung) + mm_to_pt(5)
+                xx = cm_to_pt(xwert / xEinheit) - xlinks + mm_to_pt(5)
+                yy = yoben - cm_to_pt(ywert / yEinheit) + mm_to_pt(5)
 
                 wfuellfarbe = w1fuellfarbe1
                 If xwert > wk1 Then wfuellfarbe = w2fuellfarbe2
                 If xwert >= wk2 Then wfuellfarbe = w3fuellfarbe3
 
-                g.FillRectangle(New SolidBrush(Drawing.Color.FromArgb(CInt(255 - 255 * spnwTransparenz.Value / 100), FarbConverter.ColorRed(wfuellfarbe), FarbConverter.ColorGreen(wfuellfarbe), FarbConverter.ColorBlue(wfuellfarbe))), CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
+                g.FillRectangle(New SolidBrush(Drawing.Color.FromArgb(CInt(255 - 255 * spnwTransparenz.Value / 100), FarbConverter.ColorRed(wfuellfarbe), FarbConverter.ColorGreen(wfuellfarbe), FarbConverter.ColorBlue(wfuellfarbe))), CInt(xx - cm_to_pt(0.5 / xEinheit)), CInt(yy), CInt(cm_to_pt(1 / xEinheit)), CInt(cm_to_pt(ywert / yEinheit)))
                 myPen.Color = ColorTranslator.FromOle(wRandfarbe)
                 myPen.DashStyle = CType(ConvertDrawStyle(CByte(wLinienart)) - 1, Drawing2D.DashStyle)
-                myPen.Width = CSng(wLinienbreite)
+                myPen.Width = wLinienbreite
 
-                g.DrawRectangle(myPen, CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
+                g.DrawRectangle(myPen, CInt(xx - cm_to_pt(0.5 / xEinheit)), CInt(yy), CInt(cm_to_pt(1 / xEinheit)), CInt(cm_to_pt(ywert / yEinheit)))
 
             Next
 
@@ -926,19 +913,19 @@ Partial Public Class TurboPlot
 
             For xwert = von To bis
                 ywert = Interpreter.DBinomial(CInt(xwert), AnzN2, TreffP2)
-                xx = cm_to_pt(xwert / xbeschriftung) - xlinks + mm_to_pt(5)
-                yy = yoben - cm_to_pt(ywert / ybeschriftung) + mm_to_pt(5)
+                xx = cm_to_pt(xwert / xEinheit) - xlinks + mm_to_pt(5)
+                yy = yoben - cm_to_pt(ywert / yEinheit) + mm_to_pt(5)
 
                 wfuellfarbe = w4fuellfarbe4
                 If xwert > wk3 Then wfuellfarbe = w5fuellfarbe5
                 If xwert >= wk4 Then wfuellfarbe = w6fuellfarbe6
 
-                g.FillRectangle(New SolidBrush(Drawing.Color.FromArgb(CInt(255 - 255 * spnwTransparenz2.Value / 100), FarbConverter.ColorRed(wfuellfarbe), FarbConverter.ColorGreen(wfuellfarbe), FarbConverter.ColorBlue(wfuellfarbe))), CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
+                g.FillRectangle(New SolidBrush(Drawing.Color.FromArgb(CInt(255 - 255 * spnwTransparenz2.Value / 100), FarbConverter.ColorRed(wfuellfarbe), FarbConverter.ColorGreen(wfuellfarbe), FarbConverter.ColorBlue(wfuellfarbe))), CInt(xx - cm_to_pt(0.5 / xEinheit)), CInt(yy), CInt(cm_to_pt(1 / xEinheit)), CInt(cm_to_pt(ywert / yEinheit)))
                 myPen.Color = ColorTranslator.FromOle(wRandfarbe2)
                 myPen.DashStyle = CType(ConvertDrawStyle(CByte(wLinienart2)) - 1, Drawing2D.DashStyle)
-                myPen.Width = CSng(wLinienbreite2)
+                myPen.Width = wLinienbreite2
 
-                g.DrawRectangle(myPen, CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
+                g.DrawRectangle(myPen, CInt(xx - cm_to_pt(0.5 / xEinheit)), CInt(yy), CInt(cm_to_pt(1 / xEinheit)), CInt(cm_to_pt(ywert / yEinheit)))
             Next
         End If
 
@@ -959,19 +946,19 @@ Partial Public Class TurboPlot
             For xwert = von To bis
                 ywert = Interpreter.CBinomial(CInt(xwert), AnzN2, TreffP2)
 
-                xx = cm_to_pt(xwert / xbeschriftung) - xlinks + mm_to_pt(5)
-                yy = yoben - cm_to_pt(ywert / ybeschriftung) + mm_to_pt(5)
+                xx = cm_to_pt(xwert / xEinheit) - xlinks + mm_to_pt(5)
+                yy = yoben - cm_to_pt(ywert / yEinheit) + mm_to_pt(5)
 
                 wfuellfarbe = w4fuellfarbe4
                 If xwert > wk3 Then wfuellfarbe = w5fuellfarbe5
                 If xwert >= wk4 Then wfuellfarbe = w6fuellfarbe6
 
-                g.FillRectangle(New SolidBrush(Drawing.Color.FromArgb(CInt(255 - 255 * spnwTransparenz2.Value / 100), FarbConverter.ColorRed(wfuellfarbe), FarbConverter.ColorGreen(wfuellfarbe), FarbConverter.ColorBlue(wfuellfarbe))), CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
+                g.FillRectangle(New SolidBrush(Drawing.Color.FromArgb(CInt(255 - 255 * spnwTransparenz2.Value / 100), FarbConverter.ColorRed(wfuellfarbe), FarbConverter.ColorGreen(wfuellfarbe), FarbConverter.ColorBlue(wfuellfarbe))), CInt(xx - cm_to_pt(0.5 / xEinheit)), CInt(yy), CInt(cm_to_pt(1 / xEinheit)), CInt(cm_to_pt(ywert / yEinheit)))
                 myPen.Color = ColorTranslator.FromOle(wRandfarbe2)
                 myPen.DashStyle = CType(ConvertDrawStyle(CByte(wLinienart2)) - 1, Drawing2D.DashStyle)
-                myPen.Width = CSng(wLinienbreite2)
+                myPen.Width = wLinienbreite2
 
-                g.DrawRectangle(myPen, CInt(xx - cm_to_pt(0.5 / xbeschriftung)), CInt(yy), CInt(cm_to_pt(1 / xbeschriftung)), CInt(cm_to_pt(ywert / ybeschriftung)))
+                g.DrawRectangle(myPen, CInt(xx - cm_to_pt(0.5 / xEinheit)), CInt(yy), CInt(cm_to_pt(1 / xEinheit)), CInt(cm_to_pt(ywert / yEinheit)))
 
             Next
 
@@ -989,7 +976,7 @@ Partial Public Class TurboPlot
 
             'Y-Beschriftung
             xwert = -xlinks + mm_to_pt(7)
-            If xmin > 0 Then xwert = cm_to_pt(Int(xmin / xbeschriftung)) - xlinks + mm_to_pt(7)
+            If xmin > 0 Then xwert = cm_to_pt(Int(xmin / xEinheit)) - xlinks + mm_to_pt(7)
 
             If chkyA.Checked = True Then
                 TextAusgabeVorschau(txtyBeschriftung.Text, xwert, 1.0!, 1, frei)

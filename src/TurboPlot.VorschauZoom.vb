@@ -122,9 +122,9 @@ Partial Public Class TurboPlot
 
     'dient zur berechung der werte nach einen rubberband zoom
     Private Sub Zoomwerteberechnen()
-        Dim x1, x2, y1, y2, z2, z1 As Double
+        Dim x1, x2, y1, y2, yMaxWert, xMinWert As Double
         Dim n As Double
-        Dim Einheit As Double
+        Dim xEinheit As Double
         Dim Xstw As Double
         Dim Ystw As Double
 
@@ -132,29 +132,29 @@ Partial Public Class TurboPlot
         ' Both drag extents must exceed 20 pixels, so a click or thin drag leaves the ranges
         ' unchanged.
         If Math.Abs(Xstart - Xziel) > 20 And Math.Abs(Ystart - Yziel) > 20 Then
-            z1 = Interpreter.fWert(normstr(txtxMin.Text), 0, 0, 0)
-            z2 = Interpreter.fWert(normstr(txtyMax.Text), 0, 0, 0)
-            Einheit = Interpreter.fWert(normstr(txtxEinheit.Text), 0, 0, 0) 'in cm
-            Dim DyyEinheit As Double = Interpreter.fWert(normstr(txtyEinheit.Text), 0, 0, 0) 'in cm
+            xMinWert = Interpreter.fWert(normstr(txtxMin.Text), 0, 0, 0)
+            yMaxWert = Interpreter.fWert(normstr(txtyMax.Text), 0, 0, 0)
+            xEinheit = Interpreter.fWert(normstr(txtxEinheit.Text), 0, 0, 0) 'in cm
+            Dim yEinheit As Double = Interpreter.fWert(normstr(txtyEinheit.Text), 0, 0, 0) 'in cm
 
-            Xstw = cm_to_pt(z1 / Einheit - 0.5)
-            Ystw = cm_to_pt(z2 / DyyEinheit + 0.5)
+            Xstw = cm_to_pt(xMinWert / xEinheit - 0.5)
+            Ystw = cm_to_pt(yMaxWert / yEinheit + 0.5)
             n = 28.49002849002849
 
             ' Pixel n maps to xMin and every n pixels is one x unit step. With xMin -7 and unit 1,
             ' Xstart 85.47 gives (85.47 - 28.49) / 28.49 - 7 = -5.
-            x1 = (Xstart - n) / n * Einheit + z1
-            x2 = (Xziel - n) / n * Einheit + z1
+            x1 = (Xstart - n) / n * xEinheit + xMinWert
+            x2 = (Xziel - n) / n * xEinheit + xMinWert
 
             ' Screen y grows downward, so the offset is reversed and measured from yMax at pixel
             ' n.
-            y1 = (n - Ystart) / n * DyyEinheit + z2
-            y2 = (n - Yziel) / n * DyyEinheit + z2
+            y1 = (n - Ystart) / n * yEinheit + yMaxWert
+            y2 = (n - Yziel) / n * yEinheit + yMaxWert
 
-            x1 = WerteRunden(x1, Einheit)
-            x2 = WerteRunden(x2, Einheit)
-            y1 = WerteRunden(y1, DyyEinheit)
-            y2 = WerteRunden(y2, DyyEinheit)
+            x1 = WerteRunden(x1, xEinheit)
+            x2 = WerteRunden(x2, xEinheit)
+            y1 = WerteRunden(y1, yEinheit)
+            y2 = WerteRunden(y2, yEinheit)
 
             ' The drag may go left or up, so each pair is ordered before writing min and max.
             If x2 < x1 Then SwapR(x1, x2)
@@ -183,13 +183,13 @@ Partial Public Class TurboPlot
 
         ' Half the span is added on each side, doubling the range. For example, -7..7 becomes
         ' -14..14, and rounding with unit 1 then gives -14.5..14.5.
-        Dwdx = (CDbl(Xmaxw) - CDbl(Xminw)) / 2
-        Dwdy = (CDbl(Ymaxw) - CDbl(Yminw)) / 2
+        Dwdx = (Xmaxw - Xminw) / 2
+        Dwdy = (Ymaxw - Yminw) / 2
 
-        Xminw = CDbl(Xminw) - CDbl(Dwdx)
-        Xmaxw = CDbl(Xmaxw) + CDbl(Dwdx)
-        Yminw = CDbl(Yminw) - CDbl(Dwdy)
-        Ymaxw = CDbl(Ymaxw) + CDbl(Dwdy)
+        Xminw = Xminw - Dwdx
+        Xmaxw = Xmaxw + Dwdx
+        Yminw = Yminw - Dwdy
+        Ymaxw = Ymaxw + Dwdy
 
 
         DxEinheit = Interpreter.fWert(normstr(txtxEinheit.Text), 0, 0, 0)

@@ -15,14 +15,14 @@ Partial Public Class TurboPlot
     ''' </summary>
     Private Sub zeichnen()
         Dim Fx(10) As String
-        Dim xmin, xmax, ymin, ymax, yy, ag, ah, xx, yy0, dstrich, yWert, xWert As Single
+        Dim xmin, xmax, ymin, ymax, yy, xVorher, yVorher, xx, yy0, dstrich, yWert, tWert As Single
         Dim i As Integer
         Dim X0, Y0 As Single
-        Dim qdrawvor, r As Boolean
+        Dim vorherGueltig, Randpunkt As Boolean
         Dim M, n As Single
         Dim StrichText As String
         Dim TF As Boolean
-        Dim Flast As Short
+        Dim Tausch As Short
         Dim Fkt, yy1, yy2, xx1, Px1, Px2, dP As Single
         Dim PSchritte As Integer
         Dim x1, y1 As Single
@@ -30,7 +30,7 @@ Partial Public Class TurboPlot
         Dim Farbindex As Byte
         Dim Parameterwert As Single
         Dim P0x0, P0x1, P0y0, P0y1 As Single
-        Dim x00, y00 As Single
+        Dim xEinheit, yEinheit As Single
         Dim yminGrenze, ymaxGrenze As Single
         Dim Fkt1, Fkt2 As Single
         Dim ststrich, strich2, xstrich, ystrich As Single
@@ -84,9 +84,9 @@ Partial Public Class TurboPlot
 
         ' Swapped so that n1 ≤ n2.
         If n1 > n2 Then
-            Flast = n1
+            Tausch = n1
             n1 = n2
-            n2 = Flast
+            n2 = Tausch
         End If
 
         ' A zero step is replaced by 1.
@@ -100,9 +100,9 @@ Partial Public Class TurboPlot
         If nvon < 0 Then nvon = 1
         If nbis < 1 Then nbis = 1
         If nvon > nbis Then
-            Flast = nbis
+            Tausch = nbis
             nbis = nvon
-            nvon = Flast
+            nvon = Tausch
         End If
 
         wk1 = Fix(Interpreter.fWert(normstr(txtk1.Text), 0, 0, 0))
@@ -112,9 +112,9 @@ Partial Public Class TurboPlot
         If wk1 < 0 Then wk1 = 0
         If wk2 < 0 Then wk2 = 1
         If wk1 > wk2 Then
-            Flast = wk2
+            Tausch = wk2
             wk2 = wk1
-            wk1 = Flast
+            wk1 = Tausch
         End If
 
         wk3 = Fix(Interpreter.fWert(normstr(txtk3.Text), 0, 0, 0))
@@ -122,9 +122,9 @@ Partial Public Class TurboPlot
         If wk3 < 0 Then wk3 = 0
         If wk4 < 0 Then wk4 = 1
         If wk3 > wk4 Then
-            Flast = wk4
+            Tausch = wk4
             wk4 = wk3
-            wk3 = Flast
+            wk3 = Tausch
         End If
 
         TreffP = Interpreter.fWert(normstr(txtptreffer.Text), 0, 0, 0)
@@ -144,13 +144,13 @@ Partial Public Class TurboPlot
         ' Autoscale overwrites the unit fields with the computed units per cm, shown to three
         ' decimals.
         If chkautoscale.Checked = True Then
-            x00 = skalieren(xmax, xmin)
-            y00 = skalieren(ymax, ymin)
-            txtxEinheit.Text = Format(x00, "0.000")
-            txtyEinheit.Text = Format(y00, "0.000")
+            xEinheit = skalieren(xmax, xmin)
+            yEinheit = skalieren(ymax, ymin)
+            txtxEinheit.Text = Format(xEinheit, "0.000")
+            txtyEinheit.Text = Format(yEinheit, "0.000")
         Else
-            x00 = Interpreter.fWert(normstr(txtxEinheit.Text), 0, 0, 0)
-            y00 = Interpreter.fWert(normstr(txtyEinheit.Text), 0, 0, 0)
+            xEinheit = Interpreter.fWert(normstr(txtxEinheit.Text), 0, 0, 0)
+            yEinheit = Interpreter.fWert(normstr(txtyEinheit.Text), 0, 0, 0)
         End If
 
 
@@ -159,14 +159,14 @@ Partial Public Class TurboPlot
         Interpreter.KonstC = Interpreter.fWert(normstr(txtKonstC.Text), 0, 0, 0)
         Interpreter.KonstD = Interpreter.fWert(normstr(txtKonstD.Text), 0, 0, 0)
 
-        ' Curve samples are dx / 10 cm of paper apart, which is dx / 10 * x00 in x units. Example:
-        ' dx = 1 and x00 = 2 give 0.2 x units per step.
-        dx = UpDowndx.Value                                     'Schrittfaktor für x-Werte
+        ' Curve samples are dx / 10 cm of paper apart, which is dx / 10 * xEinheit in x units. Example:
+        ' dx = 1 and xEinheit = 2 give 0.2 x units per step.
+        dx = UpDowndx.Value                                     'Schrittfaktor füRandpunkt x-Werte
         'Position fester Punkt
-        P0x0 = cm_to_pt(xmin / x00 - 0.5)
-        P0x1 = cm_to_pt(xmax / x00 + 0.5)
-        P0y0 = cm_to_pt(ymin / y00 - 0.5)
-        P0y1 = cm_to_pt(ymax / y00 + 0.5)
+        P0x0 = cm_to_pt(xmin / xEinheit - 0.5)
+        P0x1 = cm_to_pt(xmax / xEinheit + 0.5)
+        P0y0 = cm_to_pt(ymin / yEinheit - 0.5)
+        P0y1 = cm_to_pt(ymax / yEinheit + 0.5)
 
         Call Registry_Schreiben()
 
@@ -233,13 +233,13 @@ Partial Public Class TurboPlot
         Marklaenge = MarkierungstrichLaenge.Value           'Länge Markierungsstriche x Achse in mm
 
         If Not (chkAchsen.Checked) Then
-            yy = P0y1 + mm_to_pt(5)                             'y für die Position der Beschriftung1 x-Achse ohne Text
+            yy = P0y1 + mm_to_pt(5)                             'y füRandpunkt die Position der Beschriftung1 x-Achse ohne Text
             ' With ymin above zero, the x axis sits at the bottom of the plot, snapped to half a
             ' cm, instead of at y = 0.
             If ymin > 0 Then yy = cm_to_pt(Int(2 * pt_to_cm(P0y1 - P0y0)) / 2)
 
-            X1 = Int(xmin / x00)
-            yy1 = Int(xmax / x00)
+            X1 = Int(xmin / xEinheit)
+            yy1 = Int(xmax / xEinheit)
             For xstrich = X1 To yy1
 
                 If xstrich = 0 Then GoTo nextxstrich
@@ -256,12 +256,12 @@ nextxstrich:
             ProgressBar1.Value = 20
 
             xx = -P0x0 + mm_to_pt(5)
-            ' When xmin is above zero, the y axis moves to the whole-cm column Int(xmin / x00)
+            ' When xmin is above zero, the y axis moves to the whole-cm column Int(xmin / xEinheit)
             ' instead of x = 0.
-            If xmin > 0 Then xx = cm_to_pt(Int(xmin / x00)) - P0x0 + mm_to_pt(5)
+            If xmin > 0 Then xx = cm_to_pt(Int(xmin / xEinheit)) - P0x0 + mm_to_pt(5)
 
-            Y1 = Int(ymin / y00)
-            yy2 = Int(ymax / y00)
+            Y1 = Int(ymin / yEinheit)
+            yy2 = Int(ymax / yEinheit)
             For ystrich = Y1 To yy2
                 If ystrich = 0 Then GoTo nextystrich
                 If Not (chksy1.Checked And ystrich = 1 Or Chksy2.Checked And (ystrich Mod 2) = 0 Or Chksy5.Checked And (ystrich Mod 5) = 0 Or Chksyall.Checked) Then GoTo nextystrich
@@ -291,42 +291,42 @@ nextystrich:
         'Teilstriche: Textausgabe Achsbeschriftung
 
         If Not (chkAchsen.Checked) Then
-            yy = P0y1 + mm_to_pt(5.5) + 1               'y für die Position der Beschriftung1 x-Achse ohne Text
-            x1 = Int(xmin / x00)
+            yy = P0y1 + mm_to_pt(5.5) + 1               'y füRandpunkt die Position der Beschriftung1 x-Achse ohne Text
+            x1 = Int(xmin / xEinheit)
             ' Labels start one column further when xmin > 0, so no label sits on the y axis moved
             ' there.
             If xmin > 0 Then x1 = x1 + 1
             If ymin > 0 Then yy = cm_to_pt(Int(2 * pt_to_cm(P0y1 - P0y0)) / 2) + mm_to_pt(0.5) + 1
-            For xstrich = x1 To Round(xmax / x00)
+            For xstrich = x1 To Round(xmax / xEinheit)
                 If xstrich = 0 Then GoTo nxTA
                 If Not (Chkx1.Checked And xstrich = 1 Or Chkx2.Checked And (xstrich Mod 2) = 0 Or Chkx5.Checked And (xstrich Mod 5) = 0 Or Chkxall.Checked) Then GoTo nxTA
 
                 xx = cm_to_pt(xstrich) - P0x0 + mm_to_pt(5)
-                ' Label precision follows the unit: x00 below 1, 0.1 and 0.01 gives one, two and
-                ' three decimals. Example: x00 = 0.05 and tick 3 give "0.15".
-                StrichText = Trim(xstrich * x00)
-                If x00 < 1 Then StrichText = Trim(Format(RundDbl(xstrich * x00, 2), "0.0"))
-                If x00 < 0.1 Then StrichText = Trim(Format(RundDbl(xstrich * x00, 3), "0.00"))
-                If x00 < 0.01 Then StrichText = Trim(Format(RundDbl(xstrich * x00, 4), "0.000"))
+                ' Label precision follows the unit: xEinheit below 1, 0.1 and 0.01 gives one, two and
+                ' three decimals. Example: xEinheit = 0.05 and tick 3 give "0.15".
+                StrichText = Trim(xstrich * xEinheit)
+                If xEinheit < 1 Then StrichText = Trim(Format(RundDbl(xstrich * xEinheit, 2), "0.0"))
+                If xEinheit < 0.1 Then StrichText = Trim(Format(RundDbl(xstrich * xEinheit, 3), "0.00"))
+                If xEinheit < 0.01 Then StrichText = Trim(Format(RundDbl(xstrich * xEinheit, 4), "0.000"))
                 Call TextAusgabe(StrichText, xx + ow, yy + oh, 2, TF)
 nxTA:
             Next xstrich
 
             ProgressBar1.Value = 70
-            y1 = Int(ymin / y00)
+            y1 = Int(ymin / yEinheit)
             yy = -P0x0 + mm_to_pt(4)
 
-            If xmin > 0 Then yy = cm_to_pt(Int(xmin / x00)) - P0x0 + mm_to_pt(4)
+            If xmin > 0 Then yy = cm_to_pt(Int(xmin / xEinheit)) - P0x0 + mm_to_pt(4)
             If ymin > 0 Then y1 = y1 + 1
-            For ystrich = y1 To Round(ymax / y00)
+            For ystrich = y1 To Round(ymax / yEinheit)
                 If ystrich = 0 Then GoTo nxTB
                 If Not (Chky1.Checked And ystrich = 1 Or Chky2.Checked And (ystrich Mod 2) = 0 Or Chky5.Checked And (ystrich Mod 5) = 0 Or Chkyall.Checked) Then GoTo nxTB
 
                 xx = P0y1 - cm_to_pt(ystrich) + mm_to_pt(5)
-                StrichText = Trim(ystrich * y00)
-                If y00 < 1 Then StrichText = Trim(Format(RundDbl(ystrich * y00, 2), "0.0"))
-                If y00 < 0.1 Then StrichText = Trim(Format(RundDbl(ystrich * y00, 3), "0.00"))
-                If y00 < 0.01 Then StrichText = Trim(Format(RundDbl(ystrich * y00, 4), "0.000"))
+                StrichText = Trim(ystrich * yEinheit)
+                If yEinheit < 1 Then StrichText = Trim(Format(RundDbl(ystrich * yEinheit, 2), "0.0"))
+                If yEinheit < 0.1 Then StrichText = Trim(Format(RundDbl(ystrich * yEinheit, 3), "0.00"))
+                If yEinheit < 0.01 Then StrichText = Trim(Format(RundDbl(ystrich * yEinheit, 4), "0.000"))
                 ' Here yy holds the page x of the y labels and xx holds their page y, swapped
                 ' against the rest of the method.
                 Call TextAusgabe(Trim(StrichText), yy + ow, xx + oh, 6, TF)
@@ -346,7 +346,7 @@ nxTB:
             xx = 0
             yy = (P0y1 - P0y0) + mm_to_pt(10)
             xx1 = mm_to_pt(5) - P0x0
-            If xmin > 0 Then xx1 = cm_to_pt(Int(xmin / x00)) - P0x0 + mm_to_pt(5)
+            If xmin > 0 Then xx1 = cm_to_pt(Int(xmin / xEinheit)) - P0x0 + mm_to_pt(5)
             ' The vertical arrow is drawn from bottom to top and the horizontal one from left to
             ' right. Only the end arrowhead is set below, so reversing the endpoints would put the
             ' heads at the origin.
@@ -381,8 +381,8 @@ nxTB:
         iTeilung = 0
 
         ' Dry run of the curve loop below, used only to count its samples. Example: xmin = -5,
-        ' xmax = 5, x00 = 1 and dx = 1 give step 0.1 over -5.5 to 5.5, about 111 samples.
-        For Fkt = xmin - 0.5 * x00 To xmax + 0.5 * x00 Step dx / 10 * x00
+        ' xmax = 5, xEinheit = 1 and dx = 1 give step 0.1 over -5.5 to 5.5, about 111 samples.
+        For Fkt = xmin - 0.5 * xEinheit To xmax + 0.5 * xEinheit Step dx / 10 * xEinheit
             iTeilung = iTeilung + 1
         Next Fkt
         AnzahlSchritte = iTeilung
@@ -404,8 +404,8 @@ nxTB:
         If Trim(Fx(1) & Fx(2) & Fx(3) & Fx(4) & Fx(5) & Fx(6) & Fx(7)) <> "" Then
             ShapesStart = ED.Count + 1
 
-            yminGrenze = ymin / y00 - 0.5
-            ymaxGrenze = ymax / y00 + 0.5
+            yminGrenze = ymin / yEinheit - 0.5
+            ymaxGrenze = ymax / yEinheit + 0.5
 
             ' Slots 1 to 5 are curves y = f(x). Slots 6 and 7 are vertical lines x = value,
             ' handled in the Else branch.
@@ -433,15 +433,15 @@ nxTB:
                     numval = iparameter
 
                     If i < 6 Then                                         'Funktion oder Senkrechte
-                        qdrawvor = False
+                        vorherGueltig = False
                         ' Starts at -1 so the first stored point lands at index 0.
                         iTeilung = -1
 
-                        For Fkt = xmin - 0.5 * x00 To xmax + 0.5 * x00 Step dx / 10 * x00     ' Einstellung x-Achse und Infostring
-                            r = False
+                        For Fkt = xmin - 0.5 * xEinheit To xmax + 0.5 * xEinheit Step dx / 10 * xEinheit     ' Einstellung x-Achse und Infostring
+                            Randpunkt = False
                             Interpreter.Fehler = ""
                             Interpreter.IntervallFlag = False
-                            yy = fvonx(Fx(i), Fkt, Parameterwert) / y00
+                            yy = fvonx(Fx(i), Fkt, Parameterwert) / yEinheit
                             ' Values are clamped to yminZahl..ymaxZahl before any slope or
                             ' crossing is computed.
                             If yy > ymaxZahl Then yy = ymaxZahl
@@ -452,24 +452,24 @@ nxTB:
                             ' sample.
                             If Interpreter.Fehler <> "" Or (yy = 0 And Interpreter.IntervallFlag) Then
                                 yy = 0          'Außerhalb des Definitionsbereichs
-                                qdrawvor = False
+                                vorherGueltig = False
                                 GoTo verzweigen
                             End If
 
                             ' Slope and intercept of the chord from the previous sample. yy is
-                            ' already in cm (divided by y00) while Fkt stays in x units, so (bound
+                            ' already in cm (divided by yEinheit) while Fkt stays in x units, so (bound
                             ' - n) / M is the x value where the chord meets a clip bound, and the
-                            ' extra / x00 turns that into cm. Example: yy0 = 4, yy = 6, step 0.1
+                            ' extra / xEinheit turns that into cm. Example: yy0 = 4, yy = 6, step 0.1
                             ' and bound 5.5 give M = 20 and a crossing 0.075 x units after the
                             ' previous sample.
-                            M = (yy - yy0) / (dx / 10 * x00)
+                            M = (yy - yy0) / (dx / 10 * xEinheit)
                             n = yy - M * Fkt
-                            If qdrawvor = True Then
+                            If vorherGueltig = True Then
                                 ' The curve re-enters from above the upper clip bound. The entry
                                 ' point on the bound goes into the buffer first, so the polyline
                                 ' starts at the edge rather than at the first inside sample.
                                 If (yminGrenze < yy And yy < ymaxGrenze) And (yy0 > ymaxGrenze) Then
-                                    X0 = cm_to_pt((ymaxGrenze - n) / M / x00) - P0x0 + mm_to_pt(5)
+                                    X0 = cm_to_pt((ymaxGrenze - n) / M / xEinheit) - P0x0 + mm_to_pt(5)
                                     Y0 = P0y1 - cm_to_pt(ymaxGrenze) + mm_to_pt(5)
                                     iTeilung = iTeilung + 1
                                     Werte(iTeilung, 0) = X0 + ow
@@ -478,7 +478,7 @@ nxTB:
 
                                 ' Same as above for re-entry from below the lower bound.
                                 If (yminGrenze < yy And yy < ymaxGrenze) And (yy0 < yminGrenze) Then
-                                    X0 = cm_to_pt((yminGrenze - n) / M / x00) - P0x0 + mm_to_pt(5)
+                                    X0 = cm_to_pt((yminGrenze - n) / M / xEinheit) - P0x0 + mm_to_pt(5)
                                     Y0 = P0y1 - cm_to_pt(yminGrenze) + mm_to_pt(5)
                                     iTeilung = iTeilung + 1
                                     Werte(iTeilung, 0) = X0 + ow
@@ -486,30 +486,30 @@ nxTB:
                                 End If
                             End If
 
-                            X0 = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
+                            X0 = cm_to_pt(Fkt / xEinheit) - P0x0 + mm_to_pt(5)
                             Y0 = P0y1 - cm_to_pt(yy) + mm_to_pt(5)
                             ' The curve leaves the band here. The current point is replaced by the
-                            ' exit point on the bound, and r forces it to be stored although yy
+                            ' exit point on the bound, and Randpunkt forces it to be stored although yy
                             ' itself is outside.
                             If (yminGrenze < yy0 And yy0 < ymaxGrenze) And (yy > ymaxGrenze) Then
-                                X0 = cm_to_pt((ymaxGrenze - n) / M / x00) - P0x0 + mm_to_pt(5)
+                                X0 = cm_to_pt((ymaxGrenze - n) / M / xEinheit) - P0x0 + mm_to_pt(5)
                                 Y0 = P0y1 - cm_to_pt(ymaxGrenze) + mm_to_pt(5)
-                                r = True
+                                Randpunkt = True
                             End If
 
                             If (yminGrenze < yy0 And yy0 < ymaxGrenze) And (yy < yminGrenze) Then
-                                X0 = cm_to_pt((yminGrenze - n) / M / x00) - P0x0 + mm_to_pt(5)
+                                X0 = cm_to_pt((yminGrenze - n) / M / xEinheit) - P0x0 + mm_to_pt(5)
                                 Y0 = P0y1 - cm_to_pt(yminGrenze) + mm_to_pt(5)
-                                r = True
+                                Randpunkt = True
                             End If
-                            qdrawvor = True
+                            vorherGueltig = True
 
 verzweigen:
                             ' A point is stored while the curve is drawable and it is either
                             ' inside the band or an exit point. Any other sample ends the run,
                             ' flushes it as one polyline and restarts the buffer at -1, so the
                             ' next point lands at index 0.
-                            If qdrawvor And (r Or (yminGrenze <= yy And yy <= ymaxGrenze)) Then
+                            If vorherGueltig And (Randpunkt Or (yminGrenze <= yy And yy <= ymaxGrenze)) Then
                                 iTeilung = iTeilung + 1
                                 Werte(iTeilung, 0) = X0 + ow
                                 Werte(iTeilung, 1) = Y0 + oh
@@ -568,8 +568,8 @@ verzweigen:
                         ' Only drawn when the value lies strictly inside xmin..xmax. The line runs
                         ' from the lower clip bound up to ymax, without the upper margin.
                         If Fkt > xmin And Fkt < xmax Then                ' Einstellung x-Achse senkrechte Kurve
-                            xx = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
-                            ED.AddLine(xx + ow, P0y1 - cm_to_pt(yminGrenze) + mm_to_pt(5) + oh, xx + ow, P0y1 - cm_to_pt(ymax / y00) + oh)
+                            xx = cm_to_pt(Fkt / xEinheit) - P0x0 + mm_to_pt(5)
+                            ED.AddLine(xx + ow, P0y1 - cm_to_pt(yminGrenze) + mm_to_pt(5) + oh, xx + ow, P0y1 - cm_to_pt(ymax / yEinheit) + oh)
                             With ED.Range(ED.Count).Line
                                 .ForeColor.RGB = FarbConverter.selectionColor(Farbeinstellungen(i), Farbeinstellungen(i + 7), numval, anzl)
                                 .Weight = Linieneinstellungen(i) / 4
@@ -589,33 +589,33 @@ NextFunktion:
         'Funktionszeichnung
         If Trim(Fx(8)) <> "" And Trim(Fx(9)) <> "" Then
             ShapesStart = ED.Count + 1
-            yminGrenze = ymin / y00 - 0.5
-            ymaxGrenze = ymax / y00 + 0.5
-            qdrawvor = False
+            yminGrenze = ymin / yEinheit - 0.5
+            ymaxGrenze = ymax / yEinheit + 0.5
+            vorherGueltig = False
 
             iTeilung = -1
 
-            For xWert = Px1 To Px2 Step dP
-                r = False
+            For tWert = Px1 To Px2 Step dP
+                Randpunkt = False
                 Interpreter.Fehler = ""
                 Interpreter.IntervallFlag = False
-                Fkt = fvonx(Fx(8), Fkt, xWert)
-                yy = fvonx(Fx(9), Fkt, xWert) / y00
+                Fkt = fvonx(Fx(8), Fkt, tWert)
+                yy = fvonx(Fx(9), Fkt, tWert) / yEinheit
 
 
                 If yy > ymaxZahl Then yy = ymaxZahl
                 If yy < yminZahl Then yy = yminZahl
                 If Interpreter.Fehler <> "" Or (yy = 0 And Interpreter.IntervallFlag) Then
                     yy = 0          'Außerhalb des Definitionsbereichs
-                    qdrawvor = False
+                    vorherGueltig = False
                     GoTo verzweigenXY
                 End If
 
-                M = (yy - yy0) / (dx / 10 * x00)
+                M = (yy - yy0) / (dx / 10 * xEinheit)
                 n = yy - M * Fkt
-                If qdrawvor = True Then
+                If vorherGueltig = True Then
                     If (yminGrenze < yy And yy < ymaxGrenze) And (yy0 > ymaxGrenze) Then
-                        X0 = cm_to_pt((ymaxGrenze - n) / M / x00) - P0x0 + mm_to_pt(5)
+                        X0 = cm_to_pt((ymaxGrenze - n) / M / xEinheit) - P0x0 + mm_to_pt(5)
                         Y0 = P0y1 - cm_to_pt(ymaxGrenze) + mm_to_pt(5)
                         iTeilung = iTeilung + 1
                         Werte(iTeilung, 0) = X0 + ow
@@ -623,7 +623,7 @@ NextFunktion:
                     End If
 
                     If (yminGrenze < yy And yy < ymaxGrenze) And (yy0 < yminGrenze) Then
-                        X0 = cm_to_pt((yminGrenze - n) / M / x00) - P0x0 + mm_to_pt(5)
+                        X0 = cm_to_pt((yminGrenze - n) / M / xEinheit) - P0x0 + mm_to_pt(5)
                         Y0 = P0y1 - cm_to_pt(yminGrenze) + mm_to_pt(5)
                         iTeilung = iTeilung + 1
                         Werte(iTeilung, 0) = X0 + ow
@@ -631,23 +631,23 @@ NextFunktion:
                     End If
                 End If
 
-                X0 = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
+                X0 = cm_to_pt(Fkt / xEinheit) - P0x0 + mm_to_pt(5)
                 Y0 = P0y1 - cm_to_pt(yy) + mm_to_pt(5)
                 If (yminGrenze < yy0 And yy0 < ymaxGrenze) And (yy > ymaxGrenze) Then
-                    X0 = cm_to_pt((ymaxGrenze - n) / M / x00) - P0x0 + mm_to_pt(5)
+                    X0 = cm_to_pt((ymaxGrenze - n) / M / xEinheit) - P0x0 + mm_to_pt(5)
                     Y0 = P0y1 - cm_to_pt(ymaxGrenze) + mm_to_pt(5)
-                    r = True
+                    Randpunkt = True
                 End If
 
                 If (yminGrenze < yy0 And yy0 < ymaxGrenze) And (yy < yminGrenze) Then
-                    X0 = cm_to_pt((yminGrenze - n) / M / x00) - P0x0 + mm_to_pt(5)
+                    X0 = cm_to_pt((yminGrenze - n) / M / xEinheit) - P0x0 + mm_to_pt(5)
                     Y0 = P0y1 - cm_to_pt(yminGrenze) + mm_to_pt(5)
-                    r = True
+                    Randpunkt = True
                 End If
-                qdrawvor = True
+                vorherGueltig = True
 verzweigenXY:
 
-                If qdrawvor And (r Or (yminGrenze <= yy And yy <= ymaxGrenze)) Then
+                If vorherGueltig And (Randpunkt Or (yminGrenze <= yy And yy <= ymaxGrenze)) Then
                     iTeilung = iTeilung + 1
                     Werte(iTeilung, 0) = X0 + ow
                     Werte(iTeilung, 1) = Y0 + oh
@@ -673,7 +673,7 @@ verzweigenXY:
                 End If
 
                 yy0 = yy
-            Next xWert
+            Next tWert
 
             If iTeilung > 0 Then
                 ReDim Wertezeichnen(iTeilung, 1)
@@ -706,10 +706,10 @@ verzweigenXY:
                 Fkt = i
                 yy = Interpreter.fWert(txtan.Text, 0, 0, i)
 
-                ' x must lie within xmin..xmax, while y may exceed the range by one unit y00.
-                If (Fkt >= xmin And Fkt <= xmax And yy >= ymin - y00 And yy <= ymax + y00) Then
-                    xx = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
-                    yy = P0y1 - cm_to_pt(yy / y00) + mm_to_pt(5)
+                ' x must lie within xmin..xmax, while y may exceed the range by one unit yEinheit.
+                If (Fkt >= xmin And Fkt <= xmax And yy >= ymin - yEinheit And yy <= ymax + yEinheit) Then
+                    xx = cm_to_pt(Fkt / xEinheit) - P0x0 + mm_to_pt(5)
+                    yy = P0y1 - cm_to_pt(yy / yEinheit) + mm_to_pt(5)
 
                     ' Marker kinds: 1 is a cross, 2 an oval (shape 9), 3 a rectangle (shape 1), 4
                     ' a filled oval and 5 an oval with a cross inside. The cross of kind 1 spans
@@ -733,7 +733,7 @@ verzweigenXY:
                             End With
 
                         Case 2
-                            ED.AddShape(9, xx - mm_to_pt(0.5 * nPunktGroesse) + ow, yy - mm_to_pt(0.5 * nPunktGroesse) + oh, mm_to_pt(nPunktGroesse), mm_to_pt(nPunktGroesse))
+                            ED.AddShape(MsoAutoShapeType.msoShapeOval, xx - mm_to_pt(0.5 * nPunktGroesse) + ow, yy - mm_to_pt(0.5 * nPunktGroesse) + oh, mm_to_pt(nPunktGroesse), mm_to_pt(nPunktGroesse))
                             With ED.Range(ED.Count).Line
                                 .ForeColor.RGB = nPunktFarbe
                                 .Weight = nPunktBreite
@@ -741,7 +741,7 @@ verzweigenXY:
                             End With
 
                         Case 3
-                            ED.AddShape(1, xx - mm_to_pt(0.5 * nPunktGroesse) + ow, yy - mm_to_pt(0.5 * nPunktGroesse) + oh, mm_to_pt(nPunktGroesse), mm_to_pt(nPunktGroesse))
+                            ED.AddShape(MsoAutoShapeType.msoShapeRectangle, xx - mm_to_pt(0.5 * nPunktGroesse) + ow, yy - mm_to_pt(0.5 * nPunktGroesse) + oh, mm_to_pt(nPunktGroesse), mm_to_pt(nPunktGroesse))
                             With ED.Range(ED.Count).Line
                                 .ForeColor.RGB = nPunktFarbe
                                 .Weight = nPunktBreite
@@ -749,7 +749,7 @@ verzweigenXY:
                             End With
 
                         Case 4
-                            ED.AddShape(9, xx - mm_to_pt(0.5 * nPunktGroesse) + ow, yy - mm_to_pt(0.5 * nPunktGroesse) + oh, mm_to_pt(nPunktGroesse), mm_to_pt(nPunktGroesse))
+                            ED.AddShape(MsoAutoShapeType.msoShapeOval, xx - mm_to_pt(0.5 * nPunktGroesse) + ow, yy - mm_to_pt(0.5 * nPunktGroesse) + oh, mm_to_pt(nPunktGroesse), mm_to_pt(nPunktGroesse))
                             With ED.Range(ED.Count).Line
                                 .ForeColor.RGB = nPunktFarbe
                                 .Weight = nPunktBreite
@@ -761,7 +761,7 @@ verzweigenXY:
                             End With
 
                         Case 5
-                            ED.AddShape(9, xx - mm_to_pt(0.5 * nPunktGroesse) + ow, yy - mm_to_pt(0.5 * nPunktGroesse) + oh, mm_to_pt(nPunktGroesse), mm_to_pt(nPunktGroesse))
+                            ED.AddShape(MsoAutoShapeType.msoShapeOval, xx - mm_to_pt(0.5 * nPunktGroesse) + ow, yy - mm_to_pt(0.5 * nPunktGroesse) + oh, mm_to_pt(nPunktGroesse), mm_to_pt(nPunktGroesse))
                             With ED.Range(ED.Count).Line
                                 .ForeColor.RGB = nPunktFarbe
                                 .Weight = nPunktBreite
@@ -789,10 +789,10 @@ verzweigenXY:
                     ' Connects to the last point that was drawn. Points outside the range are
                     ' skipped, so the line bridges them.
                     If i > nvon And ChbLinie.Checked = True Then
-                        ED.AddLine(ag + ow, ah + oh, xx + ow, yy + oh)
+                        ED.AddLine(xVorher + ow, yVorher + oh, xx + ow, yy + oh)
                     End If
-                    ag = xx ' x-Wert des vorherigen Punktes  (zur Verbindung der Einzelpunkte)
-                    ah = yy
+                    xVorher = xx ' x-Wert des vorherigen Punktes  (zur Verbindung der Einzelpunkte)
+                    yVorher = yy
                 End If
             Next
         End If
@@ -804,9 +804,9 @@ verzweigenXY:
             yy = Interpreter.fWert(normstr(yWertetabelle.Items(i)), 0, 0, 0)
 
             ' Unlike sequence points, listed points also allow one unit of overshoot on x.
-            If (Fkt >= xmin - x00 And Fkt <= xmax + x00 And yy >= ymin - y00 And yy <= ymax + y00) Then
-                xx = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
-                yy = P0y1 - cm_to_pt(yy / y00) + mm_to_pt(5)
+            If (Fkt >= xmin - xEinheit And Fkt <= xmax + xEinheit And yy >= ymin - yEinheit And yy <= ymax + yEinheit) Then
+                xx = cm_to_pt(Fkt / xEinheit) - P0x0 + mm_to_pt(5)
+                yy = P0y1 - cm_to_pt(yy / yEinheit) + mm_to_pt(5)
 
                 ' Farbindex holds the marker kind, using the same codes as nPunktArt.
                 Farbindex = ListPunktArt.Items(i)
@@ -829,7 +829,7 @@ verzweigenXY:
                         End With
 
                     Case 2
-                        ED.AddShape(9, xx - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + ow, yy - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + oh, mm_to_pt(ListPunktGroesse.Items(i)), mm_to_pt(ListPunktGroesse.Items(i)))
+                        ED.AddShape(MsoAutoShapeType.msoShapeOval, xx - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + ow, yy - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + oh, mm_to_pt(ListPunktGroesse.Items(i)), mm_to_pt(ListPunktGroesse.Items(i)))
                         With ED.Range(ED.Count).Line
                             .ForeColor.RGB = ListPunktfarbe.Items(i)
                             .Weight = ListPunktBreite.Items(i)
@@ -837,7 +837,7 @@ verzweigenXY:
                         End With
 
                     Case 3
-                        ED.AddShape(1, xx - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + ow, yy - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + oh, mm_to_pt(ListPunktGroesse.Items(i)), mm_to_pt(ListPunktGroesse.Items(i)))
+                        ED.AddShape(MsoAutoShapeType.msoShapeRectangle, xx - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + ow, yy - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + oh, mm_to_pt(ListPunktGroesse.Items(i)), mm_to_pt(ListPunktGroesse.Items(i)))
                         With ED.Range(ED.Count).Line
                             .ForeColor.RGB = ListPunktfarbe.Items(i)
                             .Weight = ListPunktBreite.Items(i)
@@ -845,7 +845,7 @@ verzweigenXY:
                         End With
 
                     Case 4
-                        ED.AddShape(9, xx - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + ow, yy - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + oh, mm_to_pt(ListPunktGroesse.Items(i)), mm_to_pt(ListPunktGroesse.Items(i)))
+                        ED.AddShape(MsoAutoShapeType.msoShapeOval, xx - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + ow, yy - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + oh, mm_to_pt(ListPunktGroesse.Items(i)), mm_to_pt(ListPunktGroesse.Items(i)))
                         With ED.Range(ED.Count).Line
                             .ForeColor.RGB = ListPunktfarbe.Items(i)
                             .Weight = ListPunktBreite.Items(i)
@@ -857,7 +857,7 @@ verzweigenXY:
                         End With
 
                     Case 5
-                        ED.AddShape(9, xx - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + ow, yy - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + oh, mm_to_pt(ListPunktGroesse.Items(i)), mm_to_pt(ListPunktGroesse.Items(i)))
+                        ED.AddShape(MsoAutoShapeType.msoShapeOval, xx - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + ow, yy - mm_to_pt(0.5 * ListPunktGroesse.Items(i)) + oh, mm_to_pt(ListPunktGroesse.Items(i)), mm_to_pt(ListPunktGroesse.Items(i)))
                         With ED.Range(ED.Count).Line
                             .ForeColor.RGB = ListPunktfarbe.Items(i)
                             .Weight = ListPunktBreite.Items(i)
@@ -888,11 +888,11 @@ verzweigenXY:
             'Mittelwert eintragen (P0x0)
             sigma = Sqrt(AnzN * TreffP * (1 - TreffP))
             Mittelwert = AnzN * TreffP
-            xx = cm_to_pt(Mittelwert / x00) - P0x0 + mm_to_pt(5)
+            xx = cm_to_pt(Mittelwert / xEinheit) - P0x0 + mm_to_pt(5)
             ' Marks the mean and mean ± sigma at heights scaled by 1 / sigma. Example: n = 100 and
             ' p = 0.5 give sigma = 5, a mean of 50 and the mean mark at 0.39894 / 5, about 0.08.
-            yy = P0y1 - cm_to_pt(0.39894 / sigma / y00) + mm_to_pt(5)
-            ED.AddShape(9, xx - mm_to_pt(0.5) + ow, yy - mm_to_pt(0.5) + oh, mm_to_pt(1), mm_to_pt(1))
+            yy = P0y1 - cm_to_pt(0.39894 / sigma / yEinheit) + mm_to_pt(5)
+            ED.AddShape(MsoAutoShapeType.msoShapeOval, xx - mm_to_pt(0.5) + ow, yy - mm_to_pt(0.5) + oh, mm_to_pt(1), mm_to_pt(1))
             With ED.Range(ED.Count).Line
                 .ForeColor.RGB = 0
                 .Weight = 1
@@ -903,9 +903,9 @@ verzweigenXY:
                 .Transparency = 0
             End With
 
-            xx = cm_to_pt((Mittelwert + sigma) / x00) - P0x0 + mm_to_pt(5)
-            yy = P0y1 - cm_to_pt(0.24197 / sigma / y00) + mm_to_pt(5)
-            ED.AddShape(9, xx - mm_to_pt(0.5) + ow, yy - mm_to_pt(0.5) + oh, mm_to_pt(1), mm_to_pt(1))
+            xx = cm_to_pt((Mittelwert + sigma) / xEinheit) - P0x0 + mm_to_pt(5)
+            yy = P0y1 - cm_to_pt(0.24197 / sigma / yEinheit) + mm_to_pt(5)
+            ED.AddShape(MsoAutoShapeType.msoShapeOval, xx - mm_to_pt(0.5) + ow, yy - mm_to_pt(0.5) + oh, mm_to_pt(1), mm_to_pt(1))
             With ED.Range(ED.Count).Line
                 .ForeColor.RGB = 0
                 .Weight = 1
@@ -916,8 +916,8 @@ verzweigenXY:
                 .Transparency = 0
             End With
 
-            xx = cm_to_pt((Mittelwert - sigma) / x00) - P0x0 + mm_to_pt(5)
-            ED.AddShape(9, xx - mm_to_pt(0.5) + ow, yy - mm_to_pt(0.5) + oh, mm_to_pt(1), mm_to_pt(1))
+            xx = cm_to_pt((Mittelwert - sigma) / xEinheit) - P0x0 + mm_to_pt(5)
+            ED.AddShape(MsoAutoShapeType.msoShapeOval, xx - mm_to_pt(0.5) + ow, yy - mm_to_pt(0.5) + oh, mm_to_pt(1), mm_to_pt(1))
             With ED.Range(ED.Count).Line
                 .ForeColor.RGB = 0
                 .Weight = 1
@@ -946,8 +946,8 @@ verzweigenXY:
             If Fkt2 > xmax Then Fkt2 = Int(xmax)
             For Fkt = Fkt1 To Fkt2
                 yWert = Interpreter.DBinomial(Fkt, AnzN, TreffP)
-                xx = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
-                yy = P0y1 - cm_to_pt(yWert / y00) + mm_to_pt(5)
+                xx = cm_to_pt(Fkt / xEinheit) - P0x0 + mm_to_pt(5)
+                yy = P0y1 - cm_to_pt(yWert / yEinheit) + mm_to_pt(5)
 
                 wfuellfarbe = w1fuellfarbe1
                 ' The fill colour depends on k: the first colour up to wk1, the second in between,
@@ -957,7 +957,7 @@ verzweigenXY:
                 If Fkt >= wk2 Then wfuellfarbe = w3fuellfarbe3
 
                 '2.Balken
-                ED.AddShape(1, xx - cm_to_pt(0.5 / x00) + ow, yy + oh, cm_to_pt(1 / x00), cm_to_pt(yWert / y00))
+                ED.AddShape(MsoAutoShapeType.msoShapeRectangle, xx - cm_to_pt(0.5 / xEinheit) + ow, yy + oh, cm_to_pt(1 / xEinheit), cm_to_pt(yWert / yEinheit))
                 With ED.Range(ED.Count).Line
                     .ForeColor.RGB = wRandfarbe
                     .Weight = wLinienbreite
@@ -984,15 +984,15 @@ verzweigenXY:
             If Fkt2 > xmax Then Fkt2 = Int(xmax)
             For Fkt = Fkt1 To Fkt2
                 yWert = Interpreter.CBinomial(Fkt, AnzN, TreffP)       '1.reduziert
-                xx = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
-                yy = P0y1 - cm_to_pt(yWert / y00) + mm_to_pt(5)
+                xx = cm_to_pt(Fkt / xEinheit) - P0x0 + mm_to_pt(5)
+                yy = P0y1 - cm_to_pt(yWert / yEinheit) + mm_to_pt(5)
 
                 wfuellfarbe = w1fuellfarbe1
                 If Fkt > wk1 Then wfuellfarbe = w2fuellfarbe2
                 If Fkt >= wk2 Then wfuellfarbe = w3fuellfarbe3
 
                 '2.Balken
-                ED.AddShape(1, xx - cm_to_pt(0.5 / x00) + ow, yy + oh, cm_to_pt(1 / x00), cm_to_pt(yWert / y00))
+                ED.AddShape(MsoAutoShapeType.msoShapeRectangle, xx - cm_to_pt(0.5 / xEinheit) + ow, yy + oh, cm_to_pt(1 / xEinheit), cm_to_pt(yWert / yEinheit))
                 With ED.Range(ED.Count).Line
                     .ForeColor.RGB = wRandfarbe
                     .Weight = wLinienbreite
@@ -1018,15 +1018,15 @@ verzweigenXY:
             For Fkt = Fkt1 To Fkt2
                 yWert = Interpreter.DBinomial(Fkt, AnzN2, TreffP2)
 
-                xx = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
-                yy = P0y1 - cm_to_pt(yWert / y00) + mm_to_pt(5)
+                xx = cm_to_pt(Fkt / xEinheit) - P0x0 + mm_to_pt(5)
+                yy = P0y1 - cm_to_pt(yWert / yEinheit) + mm_to_pt(5)
 
                 wfuellfarbe = w4fuellfarbe4
                 If Fkt > wk3 Then wfuellfarbe = w5fuellfarbe5
                 If Fkt >= wk4 Then wfuellfarbe = w6fuellfarbe6
 
                 '2.Balken
-                ED.AddShape(1, xx - cm_to_pt(0.5 / x00) + ow, yy + oh, cm_to_pt(1 / x00), cm_to_pt(yWert / y00))
+                ED.AddShape(MsoAutoShapeType.msoShapeRectangle, xx - cm_to_pt(0.5 / xEinheit) + ow, yy + oh, cm_to_pt(1 / xEinheit), cm_to_pt(yWert / yEinheit))
                 With ED.Range(ED.Count).Line
                     .ForeColor.RGB = wRandfarbe2
                     .Weight = wLinienbreite2
@@ -1052,15 +1052,15 @@ verzweigenXY:
             If Fkt2 > xmax Then Fkt2 = Int(xmax)
             For Fkt = Fkt1 To Fkt2
                 yWert = Interpreter.CBinomial(Fkt, AnzN2, TreffP2)       '1.reduziert
-                xx = cm_to_pt(Fkt / x00) - P0x0 + mm_to_pt(5)
-                yy = P0y1 - cm_to_pt(yWert / y00) + mm_to_pt(5)
+                xx = cm_to_pt(Fkt / xEinheit) - P0x0 + mm_to_pt(5)
+                yy = P0y1 - cm_to_pt(yWert / yEinheit) + mm_to_pt(5)
 
                 wfuellfarbe = w4fuellfarbe4
                 If Fkt > wk3 Then wfuellfarbe = w5fuellfarbe5
                 If Fkt >= wk4 Then wfuellfarbe = w6fuellfarbe6
 
                 '2.Balken
-                ED.AddShape(1, xx - cm_to_pt(0.5 / x00) + ow, yy + oh, cm_to_pt(1 / x00), cm_to_pt(yWert / y00))
+                ED.AddShape(MsoAutoShapeType.msoShapeRectangle, xx - cm_to_pt(0.5 / xEinheit) + ow, yy + oh, cm_to_pt(1 / xEinheit), cm_to_pt(yWert / yEinheit))
                 With ED.Range(ED.Count).Line
                     .ForeColor.RGB = wRandfarbe2
                     .Weight = wLinienbreite2
@@ -1077,14 +1077,14 @@ verzweigenXY:
 
         '----------------x-y-Achsenbeschriftung------------------------------------
         If Not (chkAchsen.Checked) Then
-            yy = P0y1 + mm_to_pt(7)                             'y für die Position des Achsennamens1 (x-Achse)
+            yy = P0y1 + mm_to_pt(7)                             'y füRandpunkt die Position des Achsennamens1 (x-Achse)
             If ymin > 0 Then yy = cm_to_pt(Int(2 * pt_to_cm(P0y1 - P0y0)) / 2) + mm_to_pt(1)
             If chkxA.Checked = True Then
                 Call TextAusgabe(txtxBeschriftung.Text, P0x1 - P0x0 + mm_to_pt(9) + ow, yy + oh - mm_to_pt(4), 9, TF)
             End If
 
             xx = -P0x0 + mm_to_pt(7)
-            If xmin > 0 Then xx = cm_to_pt(Int(xmin / x00)) - P0x0 + mm_to_pt(7)
+            If xmin > 0 Then xx = cm_to_pt(Int(xmin / xEinheit)) - P0x0 + mm_to_pt(7)
             If chkyA.Checked = True Then
                 Call TextAusgabe(txtyBeschriftung.Text, xx + ow, oh, 1, TF)
             End If
