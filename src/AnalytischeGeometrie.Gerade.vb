@@ -67,9 +67,9 @@ Partial Public Class AnalytischeGeometrie
         W3y_ = Ay_ + r2 * w2_
         W3z_ = Az_ + r2 * w3_
 
-        ' The limit is checked only once, before all five points are added, so the point lists can
-        ' reach 26 entries.
-        If Punktliste.Items.Count < 22 Then
+        ' The limit is checked only once, before all five points are added, so a free letter is
+        ' needed for each of them.
+        If Punktliste.Items.Count < 30 AndAlso FreieBuchstaben() >= 5 Then
 
             ' The origin label is fixed at 7 characters so it lines up with the padded coordinates
             ' below.
@@ -91,7 +91,7 @@ Partial Public Class AnalytischeGeometrie
             ' NameO stays "" and the entry starts with "(".
             Do While i < 26 And j > 0
                 Buchstabe = Alphabet.Substring(i, 1)
-                ' Vorhanden holds at most 25 characters here (fewer than 22 entries plus the four
+                ' Vorhanden holds at most 33 characters here (fewer than 30 entries plus the four
                 ' points added earlier in this handler), so the position InStr returns fits in the
                 ' Byte j.
                 j = InStr(Vorhanden, Buchstabe)
