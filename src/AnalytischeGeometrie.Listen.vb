@@ -421,12 +421,13 @@ Partial Public Class AnalytischeGeometrie
         End With
     End Sub
     ''' <summary>
-    ''' Moves the selected entry down by one and keeps it selected. The last entry does not move.
+    ''' Moves the selected entry down by one and keeps it selected. The last entry does not move, and
+    ''' nothing moves while no entry is selected.
     ''' </summary>
     Private Sub lb_MoveNext(sender As System.Windows.Forms.ListBox)
         With sender
             Dim Index As Integer = .SelectedIndex
-            If Index < .Items.Count - 1 Then
+            If Index >= 0 And Index < .Items.Count - 1 Then
                 Dim Item As Object = .SelectedItem
                 .Items.RemoveAt(Index)
                 .Items.Insert(Index + 1, Item)

@@ -197,15 +197,15 @@ Partial Public Class AnalytischeGeometrie
     End Sub
     ''' <summary>
     ''' Steps away from zero in half units until strictly past x. Examples with Einheit 1: 1.3 gives
-    ''' 1.5, 1.0 gives 1.5, and -1.3 gives -1.5. Values within 0.001 of zero come back unchanged.
-    ''' Einheit must be positive, otherwise the loop never ends.
+    ''' 1.5, 1.0 gives 1.5, and -1.3 gives -1.5. Values within 0.001 of zero come back unchanged,
+    ''' and so does every value when Einheit is not positive, where the loop would never end.
     ''' </summary>
     Private Function WerteRunden(ByVal x As Double, ByVal Einheit As Double) As Double
         ' suchen, welches Vielfache der Einheit ist immer größer und zugleich
         ' der nächste größere Wert in Bezug auf den Parameter x
         ' da die Einheit schon nur halb so groß ist, wie die Werte der Zahlenbeschriftung reicht
         Dim k As Double
-        If Math.Abs(x) > 0.001 Then
+        If Math.Abs(x) > 0.001 And Einheit > 0 Then
             k = 0
             If x > 0 Then
                 Do While k <= x

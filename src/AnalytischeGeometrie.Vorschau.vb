@@ -71,6 +71,10 @@ Partial Public Class AnalytischeGeometrie
             x2invers = Interpreter.fWert(normstr(txtx2Einheit.Text), 0, 0, 0)
             y2invers = Interpreter.fWert(normstr(txtx3Einheit.Text), 0, 0, 0)
         End If
+        ' A zero unit, as from an empty box, is replaced by 1.
+        If x2invers = 0 Then x2invers = 1
+        If y2invers = 0 Then y2invers = 1
+        If x1inverseEinheit = 0 Then x1inverseEinheit = 1
 
         'Damit die eingelesenen Werte bei der Funktion die gleiche Genauigkeit wie xMin, xMax, yMin und yMax aufweisen
 

@@ -65,6 +65,10 @@ Partial Public Class AnalytischeGeometrie
         x2Einheit = KommaPunkt(txtx2Einheit.Text)
         x3Einheit = KommaPunkt(txtx3Einheit.Text)
         x1Einheit = KommaPunkt(txtx1Einheit.Text)
+        ' A zero unit, as from an empty box, is replaced by 1, as in the preview.
+        If x2Einheit = 0 Then x2Einheit = 1
+        If x3Einheit = 0 Then x3Einheit = 1
+        If x1Einheit = 0 Then x1Einheit = 1
 
         'Grenzen und Einheiten im internen Einheitensystem ausdrücken
         xAnfang = cm_to_pt(xMin / x2Einheit - 0.5)
@@ -646,7 +650,7 @@ Partial Public Class AnalytischeGeometrie
             WdApp.Selection.Copy() 'Kopiert die markierte Gruppe
             WdApp.Selection.Delete()
             ' Margins are set to zero so the pasted drawing starts at the box's corner.
-            With WdApp.ActiveDocument.Shapes.AddTextbox(1, xStart, yStart, xStart + xEnde - xAnfang, yStart + yEnde - yAnfang)
+            With WdApp.ActiveDocument.Shapes.AddTextbox(1, xStart, yStart, xEnde - xAnfang + mm_to_pt(10), yEnde - yAnfang + mm_to_pt(10))
                 .Line.Visible = MsoTriState.msoTrue
                 With .TextFrame
                     .MarginLeft = 0

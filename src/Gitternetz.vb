@@ -145,7 +145,7 @@ Public Class Gitternetz
                 WdApp.Selection.Delete()
 
                 With WdApp.ActiveDocument.Shapes
-                    Dim dform As Word.Shape = .AddTextbox(Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal, sx, sy, xdl + sx, ydl + sy)
+                    Dim dform As Word.Shape = .AddTextbox(Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal, sx, sy, xdl, ydl)
                     dform.Line.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     With dform.TextFrame
                         .MarginLeft = 0

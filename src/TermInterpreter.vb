@@ -104,7 +104,7 @@ Friend Class TermInterpreter
     ''' <summary>
     ''' Inserts "*" for implied multiplication: "2x" becomes "2*x", "x2" becomes "x*2", "(x+1)(x-1)"
     ''' becomes "(x+1)*(x-1)" and ")x" becomes ")*x". A "y" next to a digit is left alone so that y1
-    ''' to y5 stay intact.
+    ''' to y5 stay intact, and so is the 2 of abl2, nderiv2 and df2.
     ''' </summary>
     Public Function SetzeMultiplikatioszeichen(Funktionsterm As String) As String
         If Funktionsterm <> "" Then
@@ -116,7 +116,9 @@ Friend Class TermInterpreter
                 If i > Len(Funktionsterm) - 1 Then Exit Do
                 Dim z1 As String = Mid(Funktionsterm, i, 1)
                 Dim z2 As String = Mid(Funktionsterm, i + 1, 1)
-                If InStr(Ziffern, z1) > 0 And InStr(Alphabet & "(", z2) > 0 And InStr("y", z2) = 0 Or InStr(Ziffern, z2) > 0 And InStr(Alphabet & ")", z1) > 0 And InStr("y", z1) = 0 Then
+                If System.Text.RegularExpressions.Regex.IsMatch(Left(Funktionsterm, i + 1), "(abl|nderiv|df)2\(?$") Then
+                    ' The 2 of these names and the bracket after it get no "*".
+                ElseIf InStr(Ziffern, z1) > 0 And InStr(Alphabet & "(", z2) > 0 And InStr("y", z2) = 0 Or InStr(Ziffern, z2) > 0 And InStr(Alphabet & ")", z1) > 0 And InStr("y", z1) = 0 Then
                     Funktionsterm = Left(Funktionsterm, i) & "*" & Mid(Funktionsterm, i + 1)
                 ElseIf InStr(Alphabet & ")", z1) > 0 And InStr(Ziffern, z2) > 0 And InStr("y", z1) = 0 Or InStr(")", z1) > 0 And InStr("(", z2) > 0 Or InStr(")", z1) > 0 And InStr("(", z2) > 0 Or InStr(")", z1) > 0 And InStr("x", z2) > 0 Then
                     Funktionsterm = Left(Funktionsterm, i) & "*" & Mid(Funktionsterm, i + 1)
@@ -339,14 +341,16 @@ Friend Class TermInterpreter
             End If
         Else
             ' With no top-level operator, the term is a function call or a single operand. The
-            ' leading run of letters is the function name, so "sin(x)" gives "sin". The loop stops
-            ' one short of the end, so a term made only of letters such as "pi" yields a shortened
-            ' name and ends up in Case Else.
+            ' leading run of letters is the function name, so "sin(x)" gives "sin", and a 2 right
+            ' before the bracket belongs to it, as in "abl2(x^3)". The loop stops one short of the
+            ' end, so a term made only of letters such as "pi" yields a shortened name and ends up
+            ' in Case Else.
             fkt = Term
             nr = 1
             Do While InStr(Alphabet, Mid(fkt, nr, 1)) <> 0 AndAlso nr < Len(fkt)
                 nr = nr + 1
             Loop
+            If nr > 1 And Mid(fkt, nr, 2) = "2(" Then nr = nr + 1
             fkt = Left(fkt, nr - 1)
             Dim p1, p2, p3 As Single
             Dim param As String

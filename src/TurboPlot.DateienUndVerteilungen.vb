@@ -549,13 +549,15 @@ Partial Public Class TurboPlot
         ' Start and end are swapped so the range always runs upward, then parsed again from the
         ' swapped text.
         If ParameterAnfang > ParameterEnde Then
-            dt = txtt1.Text
+            sListe = txtt1.Text
             txtt1.Text = txtt2.Text
-            txtt2.Text = dt
+            txtt2.Text = sListe
             ParameterAnfang = Interpreter.fWert(normstr(txtt1.Text), 0.0, 0.0, 0.0)
             ParameterEnde = Interpreter.fWert(normstr(txtt2.Text), 0.0, 0.0, 0.0)
         End If
         dt = Interpreter.fWert(normstr(txtdt.Text), 0.0, 0.0, 0.0)
+        ' A zero step is replaced by 1, as in the drawing.
+        If dt = 0 Then dt = 1
         'Die Anzahl ParameterRange der Parameterwerte berechnen
         ParameterRange = 1 + Round((ParameterEnde - ParameterAnfang) / dt)
         For p1 = 1 To ParameterRange

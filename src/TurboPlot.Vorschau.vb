@@ -18,7 +18,7 @@ Partial Public Class TurboPlot
         Dim pm1Loop, AnzWertFunk As Integer
         Dim von, bis, xwert, ywert, pm1, xEinheit, yEinheit As Single
         Dim k, i, j As Integer
-        Dim tWert, dp1, dp2, dpx As Single
+        Dim tWert, dp1, dp2, dpx, xwertVorher As Single
         Dim index, AnzahlSchritte, PSchritte As Integer
         Dim Fcheck(7) As Boolean
         Dim TabPunktart As Byte
@@ -92,7 +92,9 @@ Partial Public Class TurboPlot
             n1 = n2
             n2 = CInt(xwert)
         End If
+        ' A zero step is replaced by 1.
         If dn = 0 Then dn = 1
+        If dpx = 0 Then dpx = 1
 
         nvon = CInt(Fix(Interpreter.fWert(normstr(txtnvon.Text), 0, 0, 0)))
         nbis = CInt(Fix(Interpreter.fWert(normstr(txtnbis.Text), 0, 0, 0)))
@@ -150,6 +152,9 @@ Partial Public Class TurboPlot
         Else
             xEinheit = Interpreter.fWert(normstr(txtxEinheit.Text), 0, 0, 0)
             yEinheit = Interpreter.fWert(normstr(txtyEinheit.Text), 0, 0, 0)
+            ' A zero unit, as from an empty box, is replaced by 1, like the zero step dn.
+            If xEinheit = 0 Then xEinheit = 1
+            If yEinheit = 0 Then yEinheit = 1
         End If
 
         Interpreter.KonstA = Interpreter.fWert(normstr(txtKonstA.Text), 0, 0, 0)
@@ -476,7 +481,7 @@ Partial Public Class TurboPlot
                                     ' unit of 1 and a step of 0.1: yy = 6 at x = 1.9 and ywert
                                     ' = 8 at x = 2.0 give m = 20 and t_ = -32. The edge ny2 =
                                     ' 7.5 is then met at x = (7.5 + 32) / 20 = 1.975.
-                                    m = (ywert - yy) / (dx / 10) * xEinheit
+                                    m = (ywert - yy) / (dx / 10 * xEinheit)
                                     t_ = ywert - m * xwert
 
                                     If vorherGueltig = True Then
@@ -609,6 +614,7 @@ Partial Public Class TurboPlot
                 Randpunkt = False
                 Interpreter.Fehler = ""
                 Interpreter.IntervallFlag = False
+                xwertVorher = xwert
                 xwert = fvonx(formel(8), xwert, tWert)
                 ' The y formula receives the x just computed as its x argument.
                 ywert = fvonx(formel(9), xwert, tWert) / yEinheit
@@ -620,13 +626,15 @@ Partial Public Class TurboPlot
                     ywert = 0.0!
                     vorherGueltig = False
                 Else
-                    m = (ywert - yy) / (dx / 10) * xEinheit
-                    t_ = ywert - m * xwert
+                    ' x(t) need not move by the graphs' step, so the line through the previous point
+                    ' and this one is taken as x = t_ + m * y: an edge y = ny2 is met at t_ + m * ny2.
+                    m = (xwert - xwertVorher) / (ywert - yy)
+                    t_ = xwert - m * ywert
 
                     If vorherGueltig = True Then
 
                         If ny1 < ywert And ywert < ny2 And yy > ny2 Then
-                            x0 = cm_to_pt((ny2 - t_) / m / xEinheit) - xlinks + mm_to_pt(5)
+                            x0 = cm_to_pt((t_ + m * ny2) / xEinheit) - xlinks + mm_to_pt(5)
                             y0 = yoben - cm_to_pt(ny2) + mm_to_pt(5)
                             index += 1
                             xArray(index, 0) = x0
@@ -634,7 +642,7 @@ Partial Public Class TurboPlot
                         End If
 
                         If ny1 < ywert And ywert < ny2 And yy < ny1 Then
-                            x0 = cm_to_pt((ny1 - t_) / m / xEinheit) - xlinks + mm_to_pt(5)
+                            x0 = cm_to_pt((t_ + m * ny1) / xEinheit) - xlinks + mm_to_pt(5)
                             y0 = yoben - cm_to_pt(ny1) + mm_to_pt(5)
                             index += 1
                             xArray(index, 0) = x0
@@ -646,13 +654,13 @@ Partial Public Class TurboPlot
                     x0 = cm_to_pt(xwert / xEinheit) - xlinks + mm_to_pt(5)
                     y0 = yoben - cm_to_pt(ywert) + mm_to_pt(5)
                     If ny1 < yy And yy < ny2 And ywert > ny2 Then
-                        x0 = cm_to_pt((ny2 - t_) / m / xEinheit) - xlinks + mm_to_pt(5)
+                        x0 = cm_to_pt((t_ + m * ny2) / xEinheit) - xlinks + mm_to_pt(5)
                         y0 = yoben - cm_to_pt(ny2) + mm_to_pt(5)
                         Randpunkt = True
                     End If
 
                     If ny1 < yy And yy < ny2 And ywert < ny1 Then
-                        x0 = cm_to_pt((ny1 - t_) / m / xEinheit) - xlinks + mm_to_pt(5)
+                        x0 = cm_to_pt((t_ + m * ny1) / xEinheit) - xlinks + mm_to_pt(5)
 
                         y0 = yoben - cm_to_pt(ny1) + mm_to_pt(5)
                         Randpunkt = True
@@ -696,6 +704,7 @@ Partial Public Class TurboPlot
             myPen.DashStyle = Drawing2D.DashStyle.Solid
             myPen.Width = CSng(nPunktBreite)
 
+            vorherGueltig = False
             For k = nvon To nbis
                 'Normierter Punkt-------------------------------------------------------------------------
                 xwert = k
@@ -733,12 +742,13 @@ Partial Public Class TurboPlot
 
                     ' The joining line starts at the last point that passed the range check,
                     ' so skipped terms are bridged.
-                    If k > nvon And ChbLinie.Checked = True Then
+                    If vorherGueltig And ChbLinie.Checked = True Then
                         g.DrawLine(myPen, CInt(xVorher), CInt(yVorher), CInt(xx), CInt(yy))
                     End If
 
                     xVorher = xx
                     yVorher = yy
+                    vorherGueltig = True
 
                 End If
 
@@ -783,7 +793,8 @@ Partial Public Class TurboPlot
         Next
 
         ' Funktion Sigma und Mittelwert Zeichnen--------------------------------------------------------------------------
-        If ChkHW.Checked Then
+        ' With p 0 or 1, or n 0, sigma is 0 and the density has no finite height, so no dots.
+        If ChkHW.Checked And AnzN * TreffP * (1 - TreffP) > 0 Then
 
             sigma = CSng(Math.Sqrt(AnzN * TreffP * (1 - TreffP)))
             Mittelwert = AnzN * TreffP

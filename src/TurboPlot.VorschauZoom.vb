@@ -101,11 +101,13 @@ Partial Public Class TurboPlot
     ''' <summary>
     ''' Steps out from 0 in half-unit increments until strictly past x, so the result is the next
     ''' multiple of Einheit / 2 beyond x, away from zero. With Einheit 1, 2.3 gives 2.5, 2 gives
-    ''' 2.5, 0 gives -0.5 and -2.3 gives -2.5. Einheit must be positive or the loop never ends.
+    ''' 2.5, 0 gives -0.5 and -2.3 gives -2.5. A unit that is not positive would never end the loop,
+    ''' so x then comes back unchanged.
     ''' </summary>
     Private Function WerteRunden(ByVal x As Double, ByVal Einheit As Double) As Double
         Dim n As Double
 
+        If Not Einheit > 0 Then Return x
         n = 0
         If x > 0 Then
             While n <= x

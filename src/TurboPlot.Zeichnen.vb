@@ -23,7 +23,7 @@ Partial Public Class TurboPlot
         Dim StrichText As String
         Dim TF As Boolean
         Dim Tausch As Short
-        Dim Fkt, yy1, yy2, xx1, Px1, Px2, dP As Single
+        Dim Fkt, yy1, yy2, xx1, Px1, Px2, dP, FktVorher As Single
         Dim PSchritte As Integer
         Dim x1, y1 As Single
         Dim Fcheck(7) As Boolean
@@ -91,6 +91,7 @@ Partial Public Class TurboPlot
 
         ' A zero step is replaced by 1.
         If dn = 0 Then dn = 1
+        If dP = 0 Then dP = 1
 
 
         nvon = Fix(Interpreter.fWert(normstr(txtnvon.Text), 0, 0, 0))
@@ -151,6 +152,9 @@ Partial Public Class TurboPlot
         Else
             xEinheit = Interpreter.fWert(normstr(txtxEinheit.Text), 0, 0, 0)
             yEinheit = Interpreter.fWert(normstr(txtyEinheit.Text), 0, 0, 0)
+            ' A zero unit, as from an empty box, is replaced by 1, like the zero step dn.
+            If xEinheit = 0 Then xEinheit = 1
+            If yEinheit = 0 Then yEinheit = 1
         End If
 
 
@@ -599,6 +603,7 @@ NextFunktion:
                 Randpunkt = False
                 Interpreter.Fehler = ""
                 Interpreter.IntervallFlag = False
+                FktVorher = Fkt
                 Fkt = fvonx(Fx(8), Fkt, tWert)
                 yy = fvonx(Fx(9), Fkt, tWert) / yEinheit
 
@@ -611,11 +616,13 @@ NextFunktion:
                     GoTo verzweigenXY
                 End If
 
-                M = (yy - yy0) / (dx / 10 * xEinheit)
-                n = yy - M * Fkt
+                ' x(t) need not move by the graphs' step, so the line through the previous point and
+                ' this one is taken as x = n + M * y: an edge y = g is met at n + M * g.
+                M = (Fkt - FktVorher) / (yy - yy0)
+                n = Fkt - M * yy
                 If vorherGueltig = True Then
                     If (yminGrenze < yy And yy < ymaxGrenze) And (yy0 > ymaxGrenze) Then
-                        X0 = cm_to_pt((ymaxGrenze - n) / M / xEinheit) - P0x0 + mm_to_pt(5)
+                        X0 = cm_to_pt((n + M * ymaxGrenze) / xEinheit) - P0x0 + mm_to_pt(5)
                         Y0 = P0y1 - cm_to_pt(ymaxGrenze) + mm_to_pt(5)
                         iTeilung = iTeilung + 1
                         Werte(iTeilung, 0) = X0 + ow
@@ -623,7 +630,7 @@ NextFunktion:
                     End If
 
                     If (yminGrenze < yy And yy < ymaxGrenze) And (yy0 < yminGrenze) Then
-                        X0 = cm_to_pt((yminGrenze - n) / M / xEinheit) - P0x0 + mm_to_pt(5)
+                        X0 = cm_to_pt((n + M * yminGrenze) / xEinheit) - P0x0 + mm_to_pt(5)
                         Y0 = P0y1 - cm_to_pt(yminGrenze) + mm_to_pt(5)
                         iTeilung = iTeilung + 1
                         Werte(iTeilung, 0) = X0 + ow
@@ -634,13 +641,13 @@ NextFunktion:
                 X0 = cm_to_pt(Fkt / xEinheit) - P0x0 + mm_to_pt(5)
                 Y0 = P0y1 - cm_to_pt(yy) + mm_to_pt(5)
                 If (yminGrenze < yy0 And yy0 < ymaxGrenze) And (yy > ymaxGrenze) Then
-                    X0 = cm_to_pt((ymaxGrenze - n) / M / xEinheit) - P0x0 + mm_to_pt(5)
+                    X0 = cm_to_pt((n + M * ymaxGrenze) / xEinheit) - P0x0 + mm_to_pt(5)
                     Y0 = P0y1 - cm_to_pt(ymaxGrenze) + mm_to_pt(5)
                     Randpunkt = True
                 End If
 
                 If (yminGrenze < yy0 And yy0 < ymaxGrenze) And (yy < yminGrenze) Then
-                    X0 = cm_to_pt((yminGrenze - n) / M / xEinheit) - P0x0 + mm_to_pt(5)
+                    X0 = cm_to_pt((n + M * yminGrenze) / xEinheit) - P0x0 + mm_to_pt(5)
                     Y0 = P0y1 - cm_to_pt(yminGrenze) + mm_to_pt(5)
                     Randpunkt = True
                 End If
@@ -702,6 +709,7 @@ verzweigenXY:
         '-------------Punkt an Position P(i) zeichnen-------------------
         If Trim(Fx(10)) <> "" Then
             ' Sequence a(n): n itself is the x value, and fWert gets n as its last argument.
+            vorherGueltig = False
             For i = nvon To nbis
                 Fkt = i
                 yy = Interpreter.fWert(txtan.Text, 0, 0, i)
@@ -788,11 +796,12 @@ verzweigenXY:
 
                     ' Connects to the last point that was drawn. Points outside the range are
                     ' skipped, so the line bridges them.
-                    If i > nvon And ChbLinie.Checked = True Then
+                    If vorherGueltig And ChbLinie.Checked = True Then
                         ED.AddLine(xVorher + ow, yVorher + oh, xx + ow, yy + oh)
                     End If
                     xVorher = xx ' x-Wert des vorherigen Punktes  (zur Verbindung der Einzelpunkte)
                     yVorher = yy
+                    vorherGueltig = True
                 End If
             Next
         End If
@@ -884,7 +893,8 @@ verzweigenXY:
 
         '-----------------------
         'Histogramme B(n,p) erzeugen
-        If ChkHW.Checked = True Then
+        ' With p 0 or 1, or n 0, sigma is 0 and the density has no finite height, so no dots.
+        If ChkHW.Checked = True And AnzN * TreffP * (1 - TreffP) > 0 Then
             'Mittelwert eintragen (P0x0)
             sigma = Sqrt(AnzN * TreffP * (1 - TreffP))
             Mittelwert = AnzN * TreffP
@@ -1107,7 +1117,7 @@ verzweigenXY:
         If chkskalierbar.Checked Then
             WdApp.Selection.Copy()
             WdApp.Selection.Delete()
-            Dim shTextbox As Word.Shape = WdApp.ActiveDocument.Shapes.AddTextbox(MsoTextOrientation.msoTextOrientationHorizontal, ow, oh, ow + P0x1 - P0x0, oh + P0y1 - P0y0)
+            Dim shTextbox As Word.Shape = WdApp.ActiveDocument.Shapes.AddTextbox(MsoTextOrientation.msoTextOrientationHorizontal, ow, oh, P0x1 - P0x0 + mm_to_pt(10), P0y1 - P0y0 + mm_to_pt(10))
             With shTextbox
                 .Line.Visible = True
                 With .TextFrame

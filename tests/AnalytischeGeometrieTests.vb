@@ -51,6 +51,10 @@ Public Class AnalytischeGeometrieTests
                       AddPoint(p, "a", "1/2", "pi", "2")
                       Click(p, "Button10")
                       AddPoint(p, "B", "0", "1", "-1")
+                      ' With no row selected yet nothing moves (it threw).
+                      Assert.Equal(-1, Member(Of ListBox)(p, "Punktliste").SelectedIndex)
+                      Click(p, "btnPunktab")
+                      Assert.Equal("A(0,50|3,14|2,00) B(0,00|1,00|-1,00)", Rows(p, "Punktliste"))
                       UserClick(Member(Of ListBox)(p, "Punktliste"), 0)
                       Click(p, "btnPunktab")
                       Assert.Equal("B(0,00|1,00|-1,00) A(0,50|3,14|2,00)", Rows(p, "Punktliste"))
@@ -254,7 +258,13 @@ Public Class AnalytischeGeometrieTests
                  Click(p, "Button8")
                  Assert.Equal(5, Host.Word.ActiveDocument.Shapes.Count)
                  Member(Of CheckBox)(p, "chkGruppierung").Checked = True
+                 ' A scalable drawing sits in a text box of its own size, not one grown by the cursor's place on the page.
+                 Host.Word.ActiveDocument.Select() : Host.Word.Selection.Delete()
+                 Member(Of CheckBox)(p, "chkskalierbar").Checked = True
+                 Click(p, "Button8")
+                 Member(Of CheckBox)(p, "chkskalierbar").Checked = False
              End Sub)
+        Assert.StartsWith("TextBox at (70.87, 70.87) size 396.85 x 396.85", Listing())
     End Sub
 
     <Fact>
@@ -396,6 +406,10 @@ Public Class AnalytischeGeometrieTests
                  Click(p, "Button25")
                  Member(Of CheckBox)(p, "chkautoscale").Checked = False
                  Assert.Equal("0,00 7,00 0,00 6,00", range())
+                 ' A unit of 0 is taken: the rounding to half units never ended.
+                 Type(p, "txtx2Einheit", "0")
+                 mouse("OnMouseDown", 1, 5) : mouse("OnMouseUp", 5, 1)
+                 Type(p, "txtx2Einheit", "1")
              End Sub)
     End Sub
 

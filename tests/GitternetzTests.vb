@@ -44,7 +44,8 @@ Public Class GitternetzTests
                  Click(p, "cmdZeichnen")
              End Sub)
         Dim r = Rows()
-        Assert.StartsWith("TextBox at (70.87, 70.87)", r(0))
+        ' The text box has the grid's size, not one grown by the cursor's place on the page.
+        Assert.StartsWith("TextBox at (70.87, 70.87) size 340.16 x 170.08", r(0))
         Assert.StartsWith("  Group at (70.87, 70.87) size 340.16 x 170.08", r(1))
         ' 12 cm x 6 cm at 5 mm: 25 vertical, then 13 horizontal lines; every 5th of each, from the first, is bold.
         Dim lines = r.Skip(2).ToArray()

@@ -22,6 +22,10 @@ Public Class TurboPlotTests
         Assert.Single(Shapes(doc, "TextBox", "text ""x"""))
         Assert.Single(Shapes(doc, "TextBox", "text ""y"""))
         Assert.Equal(2, Shapes(doc, "Line", "arrows").Count)
+        ' A scalable graph sits in a text box of its own size, not one grown by the cursor's place on the page.
+        OnUi(Sub() Check(p, "chkskalierbar"))
+        Assert.StartsWith("TextBox at (70.87, 70.87) size 396.85 x 396.85", Draw(p))
+        OnUi(Sub() Uncheck(p, "chkskalierbar"))
     End Sub
 
     <Fact>
@@ -40,6 +44,14 @@ Public Class TurboPlotTests
         Assert.Matches("x 170\.", circle)
         Assert.Equal(4, Shapes(doc, "Oval", "fill RGB").Count)
         Assert.Equal(3, Shapes(doc, "Line", "size 28.35 x 14.17").Count)
+        ' A term left of the view starts no line (one came from the page corner).
+        OnUi(Sub() Fill(p, "txtxMin", "1,5"))
+        Dim joined = Draw(p)
+        OnUi(Sub() Uncheck(p, "ChbLinie"))
+        Assert.Equal(Shapes(joined, "Oval").Count - 1, Shapes(joined, "Line").Count - Shapes(Draw(p), "Line").Count)
+        ' x = 4t, y = t leaves the view at y = ±6,5 where x = ±26: the edge point comes from the curve's own step in x, not the graphs' one.
+        OnUi(Sub() Fill(p, "txtpfkt1", "4*t", "txtpfkt2", "t", "txtp1", "-9", "txtp2", "9", "txtdp", "1", "txtan", "", "txtxMin", "-32", "txtxMax", "32"))
+        Assert.Contains("Polyline at (136.06, 85.04) size 294.8 x 368.5", Shapes(Draw(p), "Polyline").Single())
     End Sub
 
     <Fact>
@@ -131,6 +143,37 @@ Public Class TurboPlotTests
                          End Function)
         Assert.Equal({"normal(x;10;2,236068)", "phi(x;10;2,236068)", "normal(x;5;1,581139)", "phi(x;5;1,581139)"}, terms)
         Assert.Equal(4, Shapes(Draw(p), "Polyline").Count)
+        ' The density's dots at the mean and one sigma off it; with p = 1 sigma is 0 and none are drawn (the preview overflowed).
+        OnUi(Sub() Check(p, "ChkHW"))
+        Assert.Equal(3, Shapes(Draw(p), "Oval").Count)
+        OnUi(Sub()
+                 Fill(p, "txtptreffer", "1")
+                 Click(p, "btnVorschau")
+             End Sub)
+        Assert.Empty(Shapes(Draw(p), "Oval"))
+    End Sub
+
+    <Fact>
+    Public Sub ZeroUnitsAndStepsAreTakenAsOneAndAReversedParameterRangeKeepsItsTerms()
+        Dim p = NewPane()
+        ' Empty boxes read as 0: the redraw divided by the units, and the t, curve and zoom loops never ended.
+        OnUi(Sub()
+                 Uncheck(p, "chkautoscale")
+                 Fill(p, "txtxEinheit", "", "txtyEinheit", "0", "txtFkt1", "x+t", "txtt1", "2*pi", "txtt2", "0", "txtdt", "0",
+                      "txtpfkt1", "t", "txtpfkt2", "t", "txtp1", "0", "txtp2", "3", "txtdp", "")
+                 Check(p, "ChkG1")
+                 Click(p, "btnVorschau")
+             End Sub)
+        Dim doc = Draw(p)
+        Assert.Equal("0..2*pi", OnUi(Function() Member(Of TextBox)(p, "txtt1").Text & ".." & Member(Of TextBox)(p, "txtt2").Text))
+        Assert.Equal(8, Shapes(doc, "Polyline").Count)
+        Assert.Contains("4 nodes (269.29, 269.29) (297.64, 240.94)", Shapes(doc, "Polyline").Last())
+        OnUi(Sub()
+                 Dim pb = Member(Of PictureBox)(p, "PictureBox5")
+                 Mouse(pb, "OnMouseDown", 60, 60)
+                 Mouse(pb, "OnMouseUp", 200, 180)
+                 Check(p, "chkautoscale")
+             End Sub)
     End Sub
 
     <Fact>
@@ -310,6 +353,18 @@ Public Class TurboPlotTests
                                  End Sub)
         Assert.Equal({"0,13", "-5,00", "0,00", "0,00", "fak(35)"}, shown)
         Assert.Equal({"Überlauf!"}, messages)
+        ' The 2 of abl2 stays in the name (a "*" went into it) and the name is found: y = 6x leaves the view at x = ±1,25.
+        messages = Answering(Sub()
+                                 Member(Of TextBox)(p, "txtxMin").Text = "-6"
+                                 Check(p, "ChkG1")
+                                 Dim box = Member(Of TextBox)(p, "txtFkt1")
+                                 box.Focus()
+                                 box.Text = "abl2(x^3)"
+                                 Member(Of TextBox)(p, "txtFkt2").Focus()
+                                 Assert.Equal("abl2(x^3)", box.Text)
+                             End Sub)
+        Assert.Empty(messages)
+        Assert.Contains("size 61.42 x 368.5", Shapes(Draw(p), "Polyline").Single())
     End Sub
 
     <Fact>
