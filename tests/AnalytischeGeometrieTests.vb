@@ -406,9 +406,11 @@ Public Class AnalytischeGeometrieTests
                  Click(p, "Button25")
                  Member(Of CheckBox)(p, "chkautoscale").Checked = False
                  Assert.Equal("0,00 7,00 0,00 6,00", range())
-                 ' A unit of 0 is taken: the rounding to half units never ended.
+                 ' A unit of 0 is taken as 1: the rounding to half units never ended, and preview and drawing overflowed.
                  Type(p, "txtx2Einheit", "0")
                  mouse("OnMouseDown", 1, 5) : mouse("OnMouseUp", 5, 1)
+                 Click(p, "Button8")
+                 Assert.DoesNotContain("NaN", Host.Listing())
                  Type(p, "txtx2Einheit", "1")
              End Sub)
     End Sub
