@@ -353,7 +353,7 @@ Public Class TurboPlotTests
                                  End Sub)
         Assert.Equal({"0,13", "-5,00", "0,00", "0,00", "fak(35)"}, shown)
         Assert.Equal({"Überlauf!"}, messages)
-        ' The 2 of abl2 stays in the name (a "*" went into it) and the name is found: y = 6x leaves the view at x = ±1,25.
+        ' The 2 of abl2 stays in the name (a "*" went into it) and the name is found: y = 6x leaves the view at y = ±6,5, where x = ±1,08 (61,42 pt apart).
         messages = Answering(Sub()
                                  Member(Of TextBox)(p, "txtxMin").Text = "-6"
                                  Check(p, "ChkG1")
